@@ -1,0 +1,112 @@
+Imports System.ComponentModel
+Imports MySql.Data.MySqlClient
+
+Partial Public Class summary
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ViewSourceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RemoveFromHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupManagerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bkmmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataSyncToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents downmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents notesmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents downcache As System.Windows.Forms.ListBox
+    Friend WithEvents CopyURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearBookmarksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearDownloadsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents hiscache As System.Windows.Forms.ListBox
+    Friend WithEvents ViewFullHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents fullhisloader As System.ComponentModel.BackgroundWorker
+
+    ''' <summary>
+    ''' Lists cached history entries whose address contains the filter text. An empty filter reloads
+    ''' the full list in the background instead.
+    ''' </summary>
+    Private Sub findhistory()
+        DataGridView1.Rows.Clear()
+        If Me.urlTextBox.Text = "" Then
+            ' A reload already running is left alone, since starting the worker again while busy
+            ' throws.
+            If historyloader.IsBusy <> True Then
+                historyloader.RunWorkerAsync()
+            End If
+        Else
+
+            ' Count compared with Nothing is a test for zero entries.
+            If hiscache.Items.Count <> Nothing Then
+                ' Walking backwards lists the last cached entry first.
+                For i As Integer = hiscache.Items.Count - 1 To 0 Step -1
+                    ' Each entry is read as "address²²title²²date"; for "a.com²²A²²1/1" the
+                    ' address ends at 5 and the date starts at 10.
+                    Dim strend As Integer = hiscache.Items.Item(i).IndexOf("²²")
+                    Dim dtend As Integer = hiscache.Items.Item(i).LastIndexOf("²²") + 2
+                    Dim dtstart As Integer = hiscache.Items.Item(i).IndexOf("²²", hiscache.Items.Item(i).IndexOf("²²", 3)) + 2
+
+                    Dim str As String = hiscache.Items.Item(i).Substring(0, strend)
+                    Dim dt As String = hiscache.Items.Item(i).Substring(dtend)
+                    ' Dropping through the first separator and then cutting at the last one leaves
+                    ' only the title, "A" in the example.
+                    Dim titsrc As String = hiscache.Items.Item(i).Remove(0, strend + 2)
+                    Dim tit As String = titsrc.Remove(titsrc.LastIndexOf("²²"))
+                    ' Contains is case-sensitive, so the filter must match the address's exact
+                    ' case.
+                    If str.Contains(Me.urlTextBox.Text) Then
+                        ' These variables are declared inside the loop, so each queued row keeps
+                        ' its own values. The rows are added after the synchronous Clear above.
+                        Me.DataGridView1.BeginInvoke(Sub()
+                                                         Me.DataGridView1.Rows.Add(str, tit, dt)
+                                                     End Sub)
+                    End If
+                Next
+            End If
+        End If
+    End Sub
+    Private Sub findbkm()
+        Me.DataGridView2.Rows.Clear()
+        If Me.TextBox1.Text = "" Then
+            If Me.bookmarksloader.IsBusy <> True Then
+                bookmarksloader.RunWorkerAsync()
+            End If
+        Else
+            If My.Settings.bkmcollection.Count <> Nothing Then
+                For Each bkm As String In My.Settings.bkmcollection
+                    ' Bookmarks are read as "title²²...²²date"; only the title is matched, and the
+                    ' middle part is not shown.
+                    Dim titend As Integer = bkm.IndexOf("²²")
+                    Dim dtend As Integer = bkm.LastIndexOf("²²") + 2
+
+                    Dim tit As String = bkm.Substring(0, titend)
+                    Dim dt As String = bkm.Substring(dtend)
+                    If tit.Contains(Me.TextBox1.Text) Then
+                        Me.DataGridView2.BeginInvoke(Sub()
+                                                         Me.DataGridView2.Rows.Add(tit, dt)
+                                                     End Sub)
+
+                    End If
+                Next
+            End If
+        End If
+    End Sub
+    Private Sub findnotes()
+        Me.DataGridView4.Rows.Clear()
+
+    End Sub
+End Class

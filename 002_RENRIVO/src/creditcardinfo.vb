@@ -1,0 +1,303 @@
+Imports System.Text.RegularExpressions
+
+Public Class creditcardinfo
+    Dim paskey As String = "Lu6U0Q3dFvdcg7sSrPWb6qwcJq2b4GNeDMIn0hGGQHPmwtx7uU+RC4rtILot+eNipBvXQltgG2N0YyR2jL23Uw==                                       crvLWwMykijGZNaPTtEsogS98Wh+bpfY164LAZBKB+0=                                                                                   04QRLn2rtgnLYDJdAEQbU3cZZj8FRYL3D7rOsM+GhjD6L1tpTr1C0KEpGWs4PoJCvBZI93owZGxRGg2ZPBy5h3DX5n1oMrILpMwxz0fpKSq0XkIjT3NFUd9roRZxtrQMMj+3HdCz36cTuVmv9q3F2cMPKKU6G/39eRP87wzAZbQgdpCUNPd1C0pW6MisYxHrpDiq53+vkBfL/KLeuTpHrecBZT/dV9BxkdH9QDLuK9cinSvqyphyqU1NFO+aGKH9J28qHg/Xp2nVZnjjBk/1Xe+pRDs+EaIT92OywKODdYheXzj/+elbsNEFVGTjTRp61yaLKERS2+24tAXMBxLzNX8Q=="
+    Dim ency As New TELNONEX.Crypto
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.DialogResult = DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        Me.DialogResult = DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If Not ComboBox1.SelectedItem = Nothing Then
+            If ComboBox1.Text = "Paypal" Then
+                paypalpanel.Enabled = True
+                gglpanel.Enabled = False
+                cardpanel.Enabled = False
+            ElseIf ComboBox1.Text = "Google Checkout" Then
+                gglpanel.Enabled = True
+                cardpanel.Enabled = False
+                paypalpanel.Enabled = False
+            Else
+                cardpanel.Enabled = True
+                paypalpanel.Enabled = False
+                gglpanel.Enabled = False
+            End If
+        End If
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        stp.start("http://en.wikipedia.org/wiki/Card_security_code")
+    End Sub
+
+    Private Function validates() As Boolean
+        If pname.Text = "" Then
+            Return False
+            Exit Function
+        Else
+
+            Select Case ComboBox1.SelectedIndex
+                Case (0)
+                    If CreditCardUtility.IsValidNumber(cardnumber.Text, CreditCardTypeType.Amex) Then
+                        If holdername.Text <> "" Then
+                            If mm.Text <> "" AndAlso yy.Text <> "" Then
+                                If csv.Text <> "" Then
+                                    Return True
+                                    Exit Function
+                                Else
+                                    Return False
+                                    Exit Function
+                                End If
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+                Case (1)
+                    If CreditCardUtility.IsValidNumber(cardnumber.Text, CreditCardTypeType.Discover) Then
+                        If holdername.Text <> "" Then
+                            If mm.Text <> "" AndAlso yy.Text <> "" Then
+                                If csv.Text <> "" Then
+                                    Return True
+                                    Exit Function
+                                Else
+                                    Return False
+                                    Exit Function
+                                End If
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+                Case (2)
+                    If CreditCardUtility.IsValidNumber(cardnumber.Text, CreditCardTypeType.MasterCard) Then
+                        If holdername.Text <> "" Then
+                            If mm.Text <> "" AndAlso yy.Text <> "" Then
+                                If csv.Text <> "" Then
+                                    Return True
+                                    Exit Function
+                                Else
+                                    Return False
+                                    Exit Function
+                                End If
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+                Case (3)
+                    If paypalemail.Text <> "" Then
+                        If paypalpassword.Text <> "" Then
+                            If EmailAddressChecker(paypalemail.Text) Then
+                                Return True
+                                Exit Function
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+                Case (4)
+                    If gglemail.Text <> "" Then
+                        If gglpassword.Text <> "" Then
+                            If EmailAddressChecker(gglemail.Text) Then
+                                Return True
+                                Exit Function
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+                Case (5)
+                    If CreditCardUtility.IsValidNumber(cardnumber.Text, CreditCardTypeType.Solo) Then
+                        If holdername.Text <> "" Then
+                            If mm.Text <> "" AndAlso yy.Text <> "" Then
+                                If csv.Text <> "" Then
+                                    Return True
+                                    Exit Function
+                                Else
+                                    Return False
+                                    Exit Function
+                                End If
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+                Case (6)
+                    If CreditCardUtility.IsValidNumber(cardnumber.Text, CreditCardTypeType.Visa) Then
+                        If holdername.Text <> "" Then
+                            If mm.Text <> "" AndAlso yy.Text <> "" Then
+                                If csv.Text <> "" Then
+                                    Return True
+                                    Exit Function
+                                Else
+                                    Return False
+                                    Exit Function
+                                End If
+                            Else
+                                Return False
+                                Exit Function
+                            End If
+                        Else
+                            Return False
+                            Exit Function
+                        End If
+                    Else
+                        Return False
+                        Exit Function
+                    End If
+            End Select
+        End If
+    End Function
+
+    Public Function EmailAddressChecker(ByVal emailAddress As String) As Boolean
+        Dim pattern As String = "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,4}$"
+        If Regex.IsMatch(emailAddress, pattern) Then
+            Return True
+        Else
+            Return False
+        End If
+    End Function
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        Dim passm As String = Nothing
+        If pass.Text <> "" Then
+            passm = CreditCardUtility.MD5(pass.Text)
+        End If
+        Dim pname1 As String = pname.Text
+        Dim hn1 As String = holdername.Text
+        Dim ct1 As String = ComboBox1.Text
+        Dim cn1 As String = cardnumber.Text
+        Dim ex1 As String = mm.Text & "\" & yy.Text
+        Dim csv1 As String = csv.Text
+        Dim pem As String = paypalemail.Text
+        Dim pep As String = paypalpassword.Text
+        Dim gem As String = gglemail.Text
+        Dim gep As String = gglpassword.Text
+        If ComboBox1.Text = "Paypal" Then
+            pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
+            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
+            pem = ency.EncryptStringToBase64String(pem, ency.gkey(paskey))
+            pep = ency.EncryptStringToBase64String(pep, ency.gkey(paskey))
+        ElseIf ComboBox1.Text = "Google Checkout" Then
+            pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
+            gem = ency.EncryptStringToBase64String(gem, ency.gkey(paskey))
+            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
+            gep = ency.EncryptStringToBase64String(gep, ency.gkey(paskey))
+        Else
+            pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
+            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
+            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
+            cn1 = ency.EncryptStringToBase64String(cn1, ency.gkey(paskey))
+            ex1 = ency.EncryptStringToBase64String(ex1, ency.gkey(paskey))
+            hn1 = ency.EncryptStringToBase64String(hn1, ency.gkey(paskey))
+            csv1 = ency.EncryptStringToBase64String(csv1, ency.gkey(paskey))
+        End If
+
+        If My.Settings.paymentaf Is Nothing Then
+            My.Settings.paymentaf = New DataTable
+            My.Settings.paymentaf.TableName = "CardPayment"
+            My.Settings.paymentaf.Columns.Add("Profile", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Card Type", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Card Number", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Card Holder Name", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Card Expiry Date", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("CSC", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Paypalemail", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Paypalpassword", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Googleemail", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Googlepass", GetType(System.String))
+            My.Settings.paymentaf.Columns.Add("Profilepass", GetType(System.String))
+            If ComboBox1.Text = "Paypal" Then
+                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", pem, pep, "", "", passm)
+            ElseIf ComboBox1.Text = "Google Checkout" Then
+                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", "", "", gem, gep, passm)
+            Else
+                My.Settings.paymentaf.Rows.Add(pname1, ct1, cn1, hn1, ex1, csv1, "", "", "", "", passm)
+            End If
+            My.Settings.Save()
+            MsgBox("The information was successfully added to the payment database, you can now use it!", MsgBoxStyle.Information)
+            Me.Close()
+        Else
+            If ComboBox1.Text = "Paypal" Then
+                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", pem, pep, "", "", passm)
+            ElseIf ComboBox1.Text = "Google Checkout" Then
+                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", "", "", gem, gep, passm)
+            Else
+                My.Settings.paymentaf.Rows.Add(pname1, ct1, cn1, hn1, ex1, csv1, "", "", "", "", passm)
+            End If
+            My.Settings.Save()
+            MsgBox("The information was successfully added to the payment database, you can now use it!", MsgBoxStyle.Information)
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub paypalpanel_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles paypalpanel.Paint
+
+    End Sub
+
+    Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        My.Settings.paymentaf = Nothing
+        My.Settings.Save()
+    End Sub
+
+    Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged
+        If CheckBox1.CheckState = CheckState.Checked Then
+            pass.UseSystemPasswordChar = True
+            pass.Enabled = True
+        End If
+    End Sub
+
+End Class

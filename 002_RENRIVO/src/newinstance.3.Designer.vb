@@ -1,0 +1,49 @@
+Partial Class newinstance
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabel3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents passremember As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents notificationout As System.Windows.Forms.Timer
+    Private WithEvents toolbarBackground As System.Windows.Forms.Panel
+    Private WithEvents loadunload As System.Windows.Forms.PictureBox
+    Private WithEvents urlBorder As System.Windows.Forms.Panel
+    Private WithEvents urlBackground As System.Windows.Forms.Panel
+    Friend WithEvents urlTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents loading As System.Windows.Forms.PictureBox
+    Friend WithEvents IWebViewBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents sourceview As System.Windows.Forms.PictureBox
+    Friend WithEvents linkhover As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents linkhovertext As System.Windows.Forms.Label
+    Friend WithEvents UsingYahooMailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsingOutlookToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UsingAOLMailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsingMailruToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsingFastmailToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panelmenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NewTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewInfinityExperienceTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewDownloadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ShowBookmarksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowHistoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowDownloadsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowNotesToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PageZoomToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPDFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SavePageAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BrowserSettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,38 @@
+Public Class pageinfo
+
+    Friend cookiesinfo As Object = Nothing
+    Dim paskey As String = "ENCRYPTION_KEY_PLACEHOLDER"
+    Dim _crypto As New TELNONEX.Crypto()
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Dim c As New showcookie
+        For Each c1 In cookiesinfo
+            ' Splits at the first "=", name before and value after. A cookie without "=" makes
+            ' IndexOf return -1, and Substring then throws.
+            c.DataGridView1.Rows.Add(c1.ToString.Substring(0, c1.ToString.IndexOf("=")), c1.ToString.Substring(c1.ToString.IndexOf("=") + 1))
+        Next
+        c.ShowDialog()
+    End Sub
+
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        Dim c As New autofillinformation
+        For i = 0 To My.Settings.af.Rows.Count - 1
+            If My.Settings.af.Rows(i)(0).ToString = Me.host.Text Then
+                Dim username As String = My.Settings.af.Rows(i)(1)
+                Dim password As String = _crypto.DecryptStringFromBase64String(My.Settings.af.Rows(i)(2).ToString, "YRCG", _crypto.gkey(paskey))
+                Dim encryptedpass As String = Nothing
+                ' Decrypted only for its length: six characters show as "******". An empty
+                ' password leaves the cell Nothing.
+                For j = 0 To password.Length - 1
+                    encryptedpass &= "*"
+                Next
+                c.DataGridView1.Rows.Add(username, encryptedpass)
+            End If
+        Next
+        c.ShowDialog()
+    End Sub
+End Class

@@ -1,0 +1,444 @@
+Imports System.Xml
+Partial Public Class summary
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents bookmarksloader As System.ComponentModel.BackgroundWorker
+    Friend WithEvents notesloader As System.ComponentModel.BackgroundWorker
+    Friend WithEvents DataGridView2 As DataGridView
+    Friend WithEvents DataGridView4 As DataGridView
+
+    Private Sub historyloader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles historyloader.DoWork
+        Try
+            If hiscache.Items.Count <> 0 Then
+                Dim spliter1, substringcount, startindex As Integer
+                Dim TitleSubstring, URLSubstring, substringstep As String
+                Dim itemcount As Integer = hiscache.Items.Count
+
+                ' Only the newest 100 entries are shown, walking back from the end of the cache.
+                ' With 250 entries, the loop covers indices 249 down to 150. With exactly 100 or
+                ' fewer, the Else branch walks every entry.
+                If hiscache.Items.Count > 100 Then
+                    For i As Integer = hiscache.Items.Count - 1 To hiscache.Items.Count - 100 Step -1
+                        ' An entry is split on "²²". For "a²²b²²c", spliter1 is 1 and the URL is
+                        ' "a". substringcount is 4 + 2 = 6, so substringstep is "c". Removing the
+                        ' first 3 characters gives "b²²c", and cutting at the last "²²" leaves the
+                        ' title "b". An entry without "²²" gives -1 here and Substring throws,
+                        ' which ends the loop through the Catch below.
+                        spliter1 = hiscache.Items(i).IndexOf("²²")
+                        substringcount = hiscache.Items(i).LastIndexOf("²²") + 2
+                        startindex = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
+                        URLSubstring = hiscache.Items(i).Substring(0, spliter1)
+                        substringstep = hiscache.Items(i).Substring(substringcount)
+                        TitleSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
+                        TitleSubstring = TitleSubstring.Remove(TitleSubstring.LastIndexOf("²²"))
+                        ' DoWork runs off the UI thread, so grid and textbox changes are queued to
+                        ' the UI thread with BeginInvoke. BeginInvoke returns without waiting for
+                        ' them to run.
+                        DataGridView1.BeginInvoke(New System.Action(AddressOf SubT))
+                        urlTextBox.BeginInvoke(New System.Action(AddressOf HPT))
+                    Next
+                Else
+                    For i As Integer = hiscache.Items.Count - 1 To 0 Step -1
+                        spliter1 = hiscache.Items(i).IndexOf("²²")
+                        substringcount = hiscache.Items(i).LastIndexOf("²²") + 2
+                        startindex = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
+                        URLSubstring = hiscache.Items(i).Substring(0, spliter1)
+                        substringstep = hiscache.Items(i).Substring(substringcount)
+                        TitleSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
+                        TitleSubstring = TitleSubstring.Remove(TitleSubstring.LastIndexOf("²²"))
+                        DataGridView1.BeginInvoke(New System.Action(AddressOf SubT))
+                        urlTextBox.BeginInvoke(New System.Action(AddressOf HPT))
+                    Next
+                End If
+            End If
+
+        Catch ex As Exception
+            ' The Catch swallows the exception, so RunWorkerCompleted still fires with no error
+            ' and the loader chain goes on to bookmarks.
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+
+
+    End Sub
+
+    ''' <summary>
+    ''' The loaders are chained history, bookmarks, downloads, notes. Each starts from the previous
+    ''' one's completion, so only one runs at a time and the grids fill in that order.
+    ''' </summary>
+    Private Sub historyloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles historyloader.RunWorkerCompleted
+
+        bookmarksloader.RunWorkerAsync()
+    End Sub
+
+    Private Sub bookmarksloader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bookmarksloader.DoWork
+        Try
+            If My.Settings.bkmcollection.Count <> 0 Then
+
+                ' Bookmark entries keep the text before the first "²²" as the URL and the text
+                ' after the last "²²" as the title. For "u²²x²²t" that is "u" and "t"; the middle
+                ' part is ignored.
+                For Each r As String In My.Settings.bkmcollection
+                    Dim spliter1, substringcount As Integer
+                    spliter1 = r.IndexOf("²²")
+                    substringcount = r.LastIndexOf("²²") + 2
+                    Dim URLSubstring As String = r.Substring(0, spliter1)
+                    Dim TitleSubstring As String = r.Substring(substringcount)
+                    DataGridView2.BeginInvoke(New System.Action(AddressOf SubTs))
+                    TextBox1.BeginInvoke(New System.Action(AddressOf HPTs))
+                Next
+
+            End If
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+
+
+    End Sub
+
+    Private Sub bookmarksloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bookmarksloader.RunWorkerCompleted
+        downloadsloader.RunWorkerAsync()
+
+    End Sub
+
+
+    Private Sub downloadsloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles downloadsloader.RunWorkerCompleted
+        notesloader.RunWorkerAsync()
+
+    End Sub
+
+    Private Sub notesloader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles notesloader.DoWork
+        Try
+            If My.Settings.notes.Count <> 0 Then
+                For Each n As String In My.Settings.notes
+
+                    Dim spliter1, substringcount As Integer
+                    ' Notes use the same split as bookmarks: cell text before the first "²²", note
+                    ' text after the last "²²".
+                    spliter1 = n.IndexOf("²²")
+                    substringcount = n.LastIndexOf("²²") + 2
+                    Dim URLSubstring As String = n.Substring(0, spliter1)
+                    Dim TitleSubstring As String = n.Substring(substringcount)
+                    DataGridView4.BeginInvoke(New System.Action(AddressOf SubTN))
+                    TextBox3.BeginInvoke(New System.Action(AddressOf HPTN))
+                Next
+            End If
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' This is the last loader in the chain, so the form only becomes usable again after every
+    ''' loader has finished.
+    ''' </summary>
+    Private Sub notesloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles notesloader.RunWorkerCompleted
+        Me.Enabled = True
+        Me.Cursor = Cursors.Arrow
+        Me.Text = "Summary"
+
+    End Sub
+
+    ''' <summary>
+    ''' Cell 1 of the row is passed to stp.start, and the summary window is hidden afterwards.
+    ''' </summary>
+    Private Sub DataGridView3_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView3.CellContentDoubleClick
+        stp.start(DataGridView3.Rows(e.RowIndex).Cells(1).Value)
+        Me.Hide()
+    End Sub
+
+
+    ''' <summary>
+    ''' SelectedRows(0) needs at least one selected row. With none selected it throws, and there is
+    ''' no Catch here.
+    ''' </summary>
+    Private Sub ToolStripMenuItem5_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem5.Click
+        stp.start(DataGridView3.SelectedRows(0).Cells(1).Value.ToString)
+    End Sub
+
+    Private Sub ToolStripMenuItem6_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem6.Click
+        Clipboard.SetText(DataGridView3.SelectedRows(0).Cells(1).Value.ToString)
+    End Sub
+
+    Private Sub VisitPageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VisitPageToolStripMenuItem.Click
+        stp.start(DataGridView1.SelectedRows(0).Cells(1).Value.ToString)
+    End Sub
+
+    Private Sub ViewSourceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewSourceToolStripMenuItem.Click
+        stp.start(DataGridView1.SelectedRows(0).Cells(1).Value.ToString, 1)
+    End Sub
+
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+        stp.start(DataGridView2.SelectedRows(0).Cells(1).Value.ToString)
+    End Sub
+
+    Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
+        stp.start(DataGridView2.SelectedRows(0).Cells(1).Value.ToString, 1)
+    End Sub
+
+    Private Sub CopyURLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyURLToolStripMenuItem.Click
+        Clipboard.SetText(DataGridView2.SelectedRows(0).Cells(1).Value.ToString)
+    End Sub
+
+    Private Sub RemoveFromHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RemoveFromHistoryToolStripMenuItem.Click
+        ' The cache key is rebuilt from cells 0, 1 and 2 joined by "²²". It must match the stored
+        ' entry exactly and in this order, or nothing is removed.
+        If hiscache.Items.Contains(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString) Then
+            Dim xmlhisdoc As New XmlDocument
+            xmlhisdoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
+            ' The key is placed inside a single-quoted XPath literal, so it must not contain an
+            ' apostrophe. Otherwise the expression cannot be parsed.
+            Dim removableitem As XmlNode = xmlhisdoc.SelectSingleNode("/URL[. = '" + DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString + "']")
+            If Not removableitem Is Nothing Then
+                removableitem.ParentNode.ParentNode.RemoveChild(removableitem.ParentNode)
+                removableitem.ParentNode.RemoveAll()
+                xmlhisdoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
+                MsgBox("The selected history item has been removed!", MsgBoxStyle.Information)
+            End If
+            ' The cache entry is removed even when no XML node matched, so the grid follows the
+            ' cache after the reload.
+            hiscache.Items.Remove(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
+            ' RunWorkerAsync throws while the worker is busy. In that case the rows are left as
+            ' they are and no reload starts.
+            If historyloader.IsBusy = False Then
+                DataGridView1.Rows.Clear()
+                historyloader.RunWorkerAsync()
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' This rewrites appdata.YHIST from My.Settings.historycollection and then empties that
+    ''' collection. The cache, the grid and the message follow after the Try.
+    ''' </summary>
+    Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearHistoryToolStripMenuItem.Click
+
+        Try
+            Dim save As New XmlWriterSettings()
+            save.Indent = True
+            Dim write As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST", save)
+
+            With write
+
+
+                .WriteStartDocument()
+                .WriteComment("DORRODEX Weblink Software Engine Rapid 9")
+                .WriteStartElement("User_History_Backup")
+                If My.Settings.historycollection.Count > 0 Then
+                    For Each ei As String In My.Settings.historycollection
+
+                        .WriteStartElement("URL")
+
+                        .WriteString(ei)
+
+                        .WriteEndElement()
+                    Next
+                    My.Settings.historycollection.Clear()
+
+                Else
+                    ' With an empty collection the file is still rewritten with just the root
+                    ' element, but the method exits here. The cache and the grid are then not
+                    ' cleared and no message appears.
+                    .WriteEndDocument()
+                    .Close()
+                    Exit Sub
+
+                End If
+
+                .WriteEndDocument()
+                .Close()
+            End With
+        Catch ex As Exception
+            ' After a write error, execution still falls through and clears the cache and the
+            ' grid.
+            MsgBox("There seems to be a file system error, cannot write user data!" + vbNewLine + "Information: " + ex.Message, MsgBoxStyle.Critical)
+        End Try
+        hiscache.Items.Clear()
+        MsgBox("History has been cleared.")
+        DataGridView1.Rows.Clear()
+
+    End Sub
+
+    Private Sub ClearBookmarksToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearBookmarksToolStripMenuItem.Click
+        My.Settings.bkmcollection.Clear()
+        My.Settings.Save()
+    End Sub
+
+    Private Sub ClearDownloadsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearDownloadsToolStripMenuItem.Click
+        downcache.Items.Clear()
+
+        Try
+            Dim save As New XmlWriterSettings()
+            save.Indent = True
+            Dim write As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN", save)
+
+            With write
+                .WriteStartDocument()
+                .WriteComment("DORRODEX Weblink Software Engine Rapid 9")
+                .WriteStartElement("User_Download_Backup")
+                If downcache.Items.Count > 0 Then
+                    For Each ei As Object In downcache.Items
+
+                        .WriteStartElement("URL")
+
+                        .WriteString(CStr(ei))
+
+                        .WriteEndElement()
+                    Next
+
+
+                Else
+                    ' With no cached downloads the writer is closed and the method exits here,
+                    ' which skips the message and the grid clear below.
+                    .WriteEndDocument()
+                    .Close()
+                    Exit Sub
+
+                End If
+
+                .WriteEndDocument()
+                .Close()
+            End With
+        Catch ex As Exception
+            MsgBox("There seems to be a file system error, cannot write user data!" + vbNewLine + "Information: " + ex.Message, MsgBoxStyle.Critical)
+        End Try
+        downcache.Items.Clear()
+        MsgBox("Downloads have been cleared.")
+        DataGridView3.Rows.Clear()
+
+    End Sub
+
+    Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
+        If downcache.Items.Contains(DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString) Then
+            Dim xmldowndoc As New XmlDocument
+            xmldowndoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
+            ' "Root/URL" matches URL children of a root element named Root. The same apostrophe
+            ' rule as for history applies to the key.
+            Dim removeitem As XmlNode = xmldowndoc.SelectSingleNode("Root/URL[. = '" + DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString + "']")
+            If Not removeitem Is Nothing Then
+                removeitem.ParentNode.RemoveChild(removeitem)
+                xmldowndoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
+                MsgBox("The selected download item has been removed!", MsgBoxStyle.Information)
+            End If
+            downcache.Items.Remove(DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString)
+            ' This uses the same busy guard as the history reload. The download rows are only
+            ' cleared when a reload can actually start.
+            If downloadsloader.IsBusy = False Then
+                DataGridView3.Rows.Clear()
+                downloadsloader.RunWorkerAsync()
+            End If
+        End If
+
+    End Sub
+
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
+        finddownloads()
+    End Sub
+
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
+
+    End Sub
+
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
+        findbkm()
+    End Sub
+
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        impbkm.ShowDialog()
+
+    End Sub
+
+    Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        expbkm.ShowDialog()
+
+    End Sub
+
+    Private Sub DataSyncToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataSyncToolStripMenuItem.Click
+        sync.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem13_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click
+        sync.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem10_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem10.Click
+        Dim exportsaver As New SaveFileDialog
+        exportsaver.InitialDirectory = "Desktop"
+        exportsaver.Filter = "Rich Text File |*.rtf|Notepad File|*.txt|Word File |*.doc"
+        exportsaver.DefaultExt = "rtf"
+        If exportsaver.ShowDialog <> 0 Then
+            ' The third argument False overwrites an existing file. The text is cell 0, a blank
+            ' line, then cell 1.
+            My.Computer.FileSystem.WriteAllText(exportsaver.FileName.ToString, DataGridView4.SelectedRows(0).Cells(0).Value & vbNewLine & vbNewLine & DataGridView4.SelectedRows(0).Cells(1).Value, False)
+            MsgBox("Export Successfull", MsgBoxStyle.Information)
+        Else
+            MsgBox("Export was cancelled by the User itself!", MsgBoxStyle.Information)
+        End If
+
+
+    End Sub
+
+    Private Sub DataGridView4_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView4.CellContentClick
+
+    End Sub
+
+    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+
+    End Sub
+
+    Private Sub DataGridView1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentDoubleClick
+
+        stp.start(DataGridView1.Rows(e.RowIndex).Cells(1).Value)
+
+    End Sub
+
+    Private Sub DataGridView2_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentClick
+
+    End Sub
+
+    Private Sub DataGridView2_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellContentDoubleClick
+
+        stp.start(DataGridView2.Rows(e.RowIndex).Cells(1).Value)
+
+    End Sub
+
+    ''' <summary>
+    ''' Each double-click creates a new addnote window, shown modeless with its text fields
+    ''' read-only.
+    ''' </summary>
+    Private Sub DataGridView4_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView4.CellContentDoubleClick
+        Dim fn As New addnote
+        fn.urlTextBox.ReadOnly = True
+        fn.RichTextBox1.ReadOnly = True
+        fn.urlTextBox.Text = DataGridView4.Rows(e.RowIndex).Cells(0).Value
+        fn.RichTextBox1.Text = DataGridView4.Rows(e.RowIndex).Cells(1).Value
+        fn.MaximizeBox = True
+        fn.Text = "Note on " & DataGridView4.Rows(e.RowIndex).Cells(0).Value
+        fn.Button1.Text = "Close"
+        fn.Button2.Hide()
+        fn.clear.Hide()
+        fn.Show()
+
+    End Sub
+
+    Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+        backupmanager.Show()
+    End Sub
+
+    Private Sub BackupManagerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackupManagerToolStripMenuItem.Click
+        backupmanager.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem4_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem4.Click
+        backupmanager.Show()
+    End Sub
+
+    Private Sub ToolStripMenuItem8_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem8.Click
+        backupmanager.Show()
+    End Sub
+
+End Class
