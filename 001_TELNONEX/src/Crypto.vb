@@ -33,7 +33,7 @@ Public Function HashStringToBase64String(ByVal value As String) As String
       Return HashStringToBase64String(value, Nothing)
 End Function
     Public Function gkey(ByVal encryptedkey As String) As String
-        If encryptedkey = "YOUR_ENCRYPTED_KEY" Then
+        If encryptedkey = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY=" Then
             Return DecryptStringFromBase64String(encryptedkey, Me._data)
         Else
             Return "Invalid Key"

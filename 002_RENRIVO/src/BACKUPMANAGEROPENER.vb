@@ -5,7 +5,7 @@ Imports System.Xml.Linq
 Imports TELNONEX
 Public Class backupmanageropener
     Private _crypto As Crypto = New Crypto()
-    Dim paskey As String = "BACKUP_KEY_PLACEHOLDER"
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
     Protected Friend passkey As String
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim openfile As New OpenFileDialog

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Xml
 Public Class backupmanagersaver
     'Setting up paskey for encryption
-    Dim paskey As String = "<encryption-passkey>"
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
     'instaciate encryption
     Dim _crypto As New Crypto()
     Protected Friend userpass As String

@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 
 Public Class creditcardinfo
-    Dim paskey As String = "Lu6U0Q3dFvdcg7sSrPWb6qwcJq2b4GNeDMIn0hGGQHPmwtx7uU+RC4rtILot+eNipBvXQltgG2N0YyR2jL23Uw==                                       crvLWwMykijGZNaPTtEsogS98Wh+bpfY164LAZBKB+0=                                                                                   04QRLn2rtgnLYDJdAEQbU3cZZj8FRYL3D7rOsM+GhjD6L1tpTr1C0KEpGWs4PoJCvBZI93owZGxRGg2ZPBy5h3DX5n1oMrILpMwxz0fpKSq0XkIjT3NFUd9roRZxtrQMMj+3HdCz36cTuVmv9q3F2cMPKKU6G/39eRP87wzAZbQgdpCUNPd1C0pW6MisYxHrpDiq53+vkBfL/KLeuTpHrecBZT/dV9BxkdH9QDLuK9cinSvqyphyqU1NFO+aGKH9J28qHg/Xp2nVZnjjBk/1Xe+pRDs+EaIT92OywKODdYheXzj/+elbsNEFVGTjTRp61yaLKERS2+24tAXMBxLzNX8Q=="
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
     Dim ency As New TELNONEX.Crypto
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.DialogResult = DialogResult.OK

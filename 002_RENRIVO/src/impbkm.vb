@@ -2,7 +2,7 @@ Imports System.IO
 
 Public Class impbkm
     Private WithEvents _crypto As TELNONEX.Crypto
-    Dim paskey As String = "YOUR_PASSPHRASE_KEY"
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
     Dim bkmtaglocation As Integer = 0
     Dim closebkmtagloc As Integer = 0
     Dim hasbkm As Boolean = False

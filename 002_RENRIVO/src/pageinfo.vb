@@ -1,7 +1,7 @@
 Public Class pageinfo
 
     Friend cookiesinfo As Object = Nothing
-    Dim paskey As String = "ENCRYPTION_KEY_PLACEHOLDER"
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
     Dim _crypto As New TELNONEX.Crypto()
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK
