@@ -482,6 +482,7 @@ Public Class backupmanageropener
                     My.Settings.searchenginestringcollection(0) = Me.readarrays.Items(searchengineurl)
                 End If
             End If
+            My.Settings.Save()
             MsgBox("Restoration Complete!" + vbNewLine + "The application will now automatically reboot!", MsgBoxStyle.Information)
             Process.Start(Application.StartupPath & "\" & "reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             Application.Exit()

@@ -80,6 +80,7 @@ Public Class backupmanagersaver
         Dim percentval As Integer = 0
 
         Try
+            writearray.Items.Clear()
             writearray.Items.Add(dastr)
             writearray.Items.Add(timestr)
             writearray.Items.Add(osname)
@@ -176,6 +177,7 @@ Public Class backupmanagersaver
         Dim percentval As Integer = 0
 
         Try
+            writearray.Items.Clear()
             writearray.Items.Add(dastr)
             writearray.Items.Add(timestr)
             writearray.Items.Add(osname)

@@ -1,6 +1,13 @@
 Public Class copypaymentinfo
     Friend itm As Integer = 0
     Friend iseditable As Boolean = False
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
+    Dim ency As New TELNONEX.Crypto
+    ' The table keeps every value encrypted, as creditcardinfo writes it and the tab decrypts it.
+    Private Function enc(ByVal s As String) As String
+        If s = "" Then Return ""
+        Return ency.EncryptStringToBase64String(s, ency.gkey(paskey))
+    End Function
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -189,27 +196,27 @@ Public Class copypaymentinfo
     Private Sub upd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles upd.Click
 
         If type.Text = "Paypal" Then
-            My.Settings.paymentaf.Rows(itm).Item(0) = pname.Text
-            My.Settings.paymentaf.Rows(itm).Item(10) = CreditCardUtility.MD5(password.Text)
-            My.Settings.paymentaf.Rows(itm).Item(6) = ppemail.Text
-            My.Settings.paymentaf.Rows(itm).Item(7) = pppassword.Text
+            My.Settings.paymentaf.Rows(itm).Item(0) = enc(pname.Text)
+            My.Settings.paymentaf.Rows(itm).Item(10) = If(password.Text = "", "", CreditCardUtility.MD5(password.Text))
+            My.Settings.paymentaf.Rows(itm).Item(6) = enc(ppemail.Text)
+            My.Settings.paymentaf.Rows(itm).Item(7) = enc(pppassword.Text)
             My.Settings.Save()
             MsgBox("The profile has been updated!", vbInformation)
         ElseIf type.Text = "Google Checkout" Then
-            My.Settings.paymentaf.Rows(itm).Item(0) = pname.Text
-            My.Settings.paymentaf.Rows(itm).Item(10) = CreditCardUtility.MD5(password.Text)
-            My.Settings.paymentaf.Rows(itm).Item(8) = gemail.Text
-            My.Settings.paymentaf.Rows(itm).Item(9) = gpass.Text
+            My.Settings.paymentaf.Rows(itm).Item(0) = enc(pname.Text)
+            My.Settings.paymentaf.Rows(itm).Item(10) = If(password.Text = "", "", CreditCardUtility.MD5(password.Text))
+            My.Settings.paymentaf.Rows(itm).Item(8) = enc(gemail.Text)
+            My.Settings.paymentaf.Rows(itm).Item(9) = enc(gpass.Text)
             My.Settings.Save()
             MsgBox("The profile has been updated!", vbInformation)
         Else
 
-            My.Settings.paymentaf.Rows(itm).Item(0) = pname.Text
-            My.Settings.paymentaf.Rows(itm).Item(10) = CreditCardUtility.MD5(password.Text)
-            My.Settings.paymentaf.Rows(itm).Item(2) = cnum.Text
-            My.Settings.paymentaf.Rows(itm).Item(3) = hname.Text
-            My.Settings.paymentaf.Rows(itm).Item(4) = mm.Text & "\" & yy.Text
-            My.Settings.paymentaf.Rows(itm).Item(5) = csv.Text
+            My.Settings.paymentaf.Rows(itm).Item(0) = enc(pname.Text)
+            My.Settings.paymentaf.Rows(itm).Item(10) = If(password.Text = "", "", CreditCardUtility.MD5(password.Text))
+            My.Settings.paymentaf.Rows(itm).Item(2) = enc(cnum.Text)
+            My.Settings.paymentaf.Rows(itm).Item(3) = enc(hname.Text)
+            My.Settings.paymentaf.Rows(itm).Item(4) = enc(mm.Text & "\" & yy.Text)
+            My.Settings.paymentaf.Rows(itm).Item(5) = enc(csv.Text)
             My.Settings.Save()
             MsgBox("The profile has been updated!", vbInformation)
         End If

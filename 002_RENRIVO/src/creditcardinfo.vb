@@ -93,7 +93,7 @@ Public Class creditcardinfo
                         Return False
                         Exit Function
                     End If
-                Case (2)
+                Case (3)
                     If CreditCardUtility.IsValidNumber(cardnumber.Text, CreditCardTypeType.MasterCard) Then
                         If holdername.Text <> "" Then
                             If mm.Text <> "" AndAlso yy.Text <> "" Then
@@ -116,7 +116,7 @@ Public Class creditcardinfo
                         Return False
                         Exit Function
                     End If
-                Case (3)
+                Case (4)
                     If paypalemail.Text <> "" Then
                         If paypalpassword.Text <> "" Then
                             If EmailAddressChecker(paypalemail.Text) Then
@@ -134,7 +134,7 @@ Public Class creditcardinfo
                         Return False
                         Exit Function
                     End If
-                Case (4)
+                Case (2)
                     If gglemail.Text <> "" Then
                         If gglpassword.Text <> "" Then
                             If EmailAddressChecker(gglemail.Text) Then
@@ -204,7 +204,7 @@ Public Class creditcardinfo
 
     Public Function EmailAddressChecker(ByVal emailAddress As String) As Boolean
         Dim pattern As String = "^[A-Z0-9._%+-]+@[A-Z0-9.-]+\.[A-Z]{2,4}$"
-        If Regex.IsMatch(emailAddress, pattern) Then
+        If Regex.IsMatch(emailAddress, pattern, RegexOptions.IgnoreCase) Then
             Return True
         Else
             Return False
@@ -212,6 +212,10 @@ Public Class creditcardinfo
     End Function
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        If Not validates() Then
+            MsgBox("Please fill in every field of the chosen type with valid information!", MsgBoxStyle.Exclamation)
+            Return
+        End If
         Dim passm As String = Nothing
         If pass.Text <> "" Then
             passm = CreditCardUtility.MD5(pass.Text)
@@ -238,7 +242,6 @@ Public Class creditcardinfo
             gep = ency.EncryptStringToBase64String(gep, ency.gkey(paskey))
         Else
             pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
             ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
             cn1 = ency.EncryptStringToBase64String(cn1, ency.gkey(paskey))
             ex1 = ency.EncryptStringToBase64String(ex1, ency.gkey(paskey))

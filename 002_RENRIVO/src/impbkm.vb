@@ -138,14 +138,14 @@ Public Class impbkm
             ' split grid values.
             If hasbkm = True Then
                 For Each item As Object In sycnedbookmarks.Items
-                    ' Settings are saved after every add.
-                    My.Settings.bkmcollection.Add(item)
+                    ' Settings are saved after every add; a bookmark already kept is skipped.
+                    If Not My.Settings.bkmcollection.Contains(item) Then My.Settings.bkmcollection.Add(item)
                     My.Settings.Save()
                 Next
 
             Else
                 For Each item As Object In ListBox1.Items
-                    My.Settings.bkmcollection.Add(item)
+                    If Not My.Settings.bkmcollection.Contains(item) Then My.Settings.bkmcollection.Add(item)
                     My.Settings.Save()
                 Next
             End If
