@@ -1,0 +1,94 @@
+Imports System.Windows.Forms
+Imports RENRIVO
+Imports TELNONEX
+
+<Collection("Forms")>
+Public Class PaymentTests
+
+    <Fact>
+    Public Sub CardNumbersAreCheckedByPrefixLengthAndLuhnDigit()
+        Dim valid As New Dictionary(Of CreditCardTypeType, String) From {
+            {CreditCardTypeType.Amex, "378282246310005"},
+            {CreditCardTypeType.Discover, "6011111111111117"},
+            {CreditCardTypeType.MasterCard, "5555 5555 5555 4444"},
+            {CreditCardTypeType.Solo, "6767000000000000"},
+            {CreditCardTypeType.Visa, "4111-1111-1111-1111"}}
+        For Each kv In valid
+            Assert.True(CreditCardUtility.IsValidNumber(kv.Value, kv.Key), kv.Key.ToString)
+        Next
+        ' a changed digit breaks the check digit
+        Assert.False(CreditCardUtility.IsValidNumber("4111111111111112", CreditCardTypeType.Visa))
+        ' a valid Visa number is not a MasterCard, and a number of the wrong length is refused
+        Assert.False(CreditCardUtility.IsValidNumber("4111111111111111", CreditCardTypeType.MasterCard))
+        Assert.False(CreditCardUtility.IsValidNumber("41111111111111111", CreditCardTypeType.Visa))
+        Assert.False(CreditCardUtility.IsValidNumber("4111x11111111111", CreditCardTypeType.Visa))
+    End Sub
+
+    Private Shared Sub AddVisa(passkey As String)
+        RENRIVO.My.Settings.paymentaf = Nothing
+        Dim f As New creditcardinfo
+        f.Show()
+        f.ComboBox1.SelectedItem = "Visa Card"
+        f.pname.Text = "Everyday card"
+        f.cardnumber.Text = "4111111111111111"
+        f.holdername.Text = "A Holder"
+        f.mm.Text = "05"
+        f.yy.Text = "27"
+        f.csv.Text = "123"
+        f.pass.Text = passkey
+        Assert.Equal(1, Dialogs.Answer({"OK"}, Sub() f.Button1.PerformClick()))
+    End Sub
+
+    <Fact>
+    Public Sub ACardAddedIsStoredEncryptedAndReadsBackInTheSelecter()
+        AddVisa("")
+        Dim row = RENRIVO.My.Settings.paymentaf.Rows(0)
+        Assert.NotEqual("4111111111111111", row(2).ToString)
+        Using c As New Crypto
+            Assert.Equal("4111111111111111", c.DecryptStringFromBase64String(row(2).ToString, "YRCG", c.gkey(CryptoTests.Paskey)))
+            Assert.Equal("05\27", c.DecryptStringFromBase64String(row(4).ToString, "YRCG", c.gkey(CryptoTests.Paskey)))
+        End Using
+
+        ' editing through copypaymentinfo keeps the table readable
+        Dim edit As New copypaymentinfo With {.iseditable = True, .itm = 0}
+        edit.upd.Show()
+        edit.Show()
+        edit.type.Text = "Visa Card"
+        edit.pname.Text = "Renamed card"
+        edit.cnum.Text = "4111111111111111" : edit.hname.Text = "A Holder" : edit.mm.Text = "06" : edit.yy.Text = "28" : edit.csv.Text = "321"
+        Dialogs.Answer({"OK"}, Sub() edit.upd.PerformClick())
+
+        Dim s As New paymentinfoselecter
+        s.Show()
+        Assert.Equal("Renamed card", s.DataGridView1.Rows(0).Cells(0).Value)
+        Assert.Equal("Visa Card", s.DataGridView1.Rows(0).Cells(1).Value)
+        ' no passkey: choosing asks nothing and returns the row
+        Assert.Equal(0, Dialogs.Answer({}, Sub() s.Button1.PerformClick()))
+        Assert.Equal(0, s.selecteditem)
+        Assert.Equal(DialogResult.OK, s.DialogResult)
+    End Sub
+
+    <Fact>
+    Public Sub AnInvalidCardNumberIsNotSaved()
+        RENRIVO.My.Settings.paymentaf = Nothing
+        Dim f As New creditcardinfo
+        f.Show()
+        f.ComboBox1.SelectedItem = "Master Card"
+        f.pname.Text = "Bad" : f.cardnumber.Text = "5555555555554445" : f.holdername.Text = "A" : f.mm.Text = "1" : f.yy.Text = "30" : f.csv.Text = "1"
+        Dialogs.Answer({"OK"}, Sub() f.Button1.PerformClick())
+        Assert.Null(RENRIVO.My.Settings.paymentaf)
+    End Sub
+
+    <Fact>
+    Public Sub APasskeyProtectedProfileRefusesAWrongPasskey()
+        AddVisa("s3cret")
+        Dim s As New paymentinfoselecter
+        s.Show()
+        Dialogs.Answer({"wrong", "OK"}, Sub() s.Button2.PerformClick())
+        Assert.Equal(-1, s.selecteditem)
+        Assert.NotEqual(DialogResult.Yes, s.DialogResult)
+        Dialogs.Answer({"s3cret"}, Sub() s.Button2.PerformClick())
+        Assert.Equal(0, s.selecteditem)
+        Assert.Equal(DialogResult.Yes, s.DialogResult)
+    End Sub
+End Class
