@@ -1,4 +1,3 @@
-Imports System.Data
 Imports RENRIVO
 
 <Collection("Forms")>

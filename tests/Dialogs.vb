@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ' Answers the modal boxes (MsgBox, MessageBox, InputBox) the forms open while a test drives
 ' them: each reply in turn is typed into the box's text field, or names the button to press.
 Friend Module Dialogs

@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class expbkm
     Private _crypto As TELNONEX.Crypto
     Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
@@ -11,7 +9,7 @@ Public Class expbkm
 
     ' One encrypted line per bookmark, as impbkm.readbkm reads a .yrcbkm package.
     Friend Sub writebkm()
-        Dim sw As StreamWriter = File.CreateText(TextBox1.Text)
+        Dim sw As IO.StreamWriter = IO.File.CreateText(TextBox1.Text)
         For Each item As String In My.Settings.bkmcollection
             _crypto = New TELNONEX.Crypto()
             sw.WriteLine(_crypto.EncryptStringToBase64String(item, _crypto.gkey(paskey)))
