@@ -6,7 +6,8 @@ Namespace My
         ' which reads back as "" or Nothing; marking each such value as set makes it save as it is.
         Private Sub MySettings_SettingsSaving(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
             For Each v As System.Configuration.SettingsPropertyValue In Me.PropertyValues
-                If v.UsingDefaultValue Then v.PropertyValue = v.PropertyValue
+                Dim value = v.PropertyValue
+                If v.UsingDefaultValue Then v.PropertyValue = value
             Next
         End Sub
 
