@@ -2,18 +2,17 @@
 ' value types that the browser's handlers read.
 Namespace Core
 
-    ''' <summary>Network error codes of a failed load (values as the browser tests them).</summary>
+    ''' <summary>Network error codes of a failed load.</summary>
     Public Enum NetError
         None = 0
         Failed = -2
+        ''' <summary>The load was stopped, turned into a download, or has a scheme the engine doesn't load.</summary>
         Aborted = -3
+        FileNotFound = -6
         ConnectionRefused = -102
         NameNotResolved = -105
         InternetDisconnected = -106
         TimedOut = -118
-        CacheMismatch = -400
-        CacheReadFailure = -401
-        FileNotFound = -404
     End Enum
 
     Public Enum LogLevel

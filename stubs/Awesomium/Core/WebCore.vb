@@ -18,6 +18,7 @@ Namespace Core
         End Sub
         Public Sub New(useDefaults As Boolean)
         End Sub
+        ''' <summary>Off: no script the browser sends runs.</summary>
         Public Property Javascript As Boolean = True
         ''' <summary>"none" (direct), "auto" (system proxy) or a proxy address.</summary>
         Public Property ProxyConfig As String = "auto"
@@ -47,35 +48,57 @@ Namespace Core
         Public ReadOnly Property Info As DownloadItem
     End Class
 
+    ''' <summary>A file being saved; its figures are updated by the worker that saves it.</summary>
     Public Class DownloadItem
-        Public Sub New(url As Uri, fileName As String, savePath As String)
+        Friend received, speed As Long
+        Friend complete, canceled As Boolean
+
+        Friend Sub New(url As Uri, fileName As String, savePath As String, totalBytes As Long)
             Me.Url = url
             Me.FileName = fileName
             Me.SavePath = savePath
+            Me.TotalBytes = totalBytes
         End Sub
         Public ReadOnly Property Url As Uri
         Public ReadOnly Property FileName As String
         ''' <summary>Full path the file is saved to; a DownloadBegin handler may change it.</summary>
         Public Property SavePath As String
-        Public Property TotalBytes As Long
-        Public Property ReceivedBytes As Long
-        ''' <summary>Bytes per second.</summary>
-        Public Property CurrentSpeed As Long
-        Public Property IsComplete As Boolean
-        Public Property IsCanceled As Boolean
+        ''' <summary>-1 when the server gave no length.</summary>
+        Public ReadOnly Property TotalBytes As Long
+        Public ReadOnly Property ReceivedBytes As Long
+            Get
+                Return received
+            End Get
+        End Property
+        ''' <summary>Bytes per second over the last half second or so.</summary>
+        Public ReadOnly Property CurrentSpeed As Long
+            Get
+                Return speed
+            End Get
+        End Property
+        Public ReadOnly Property IsComplete As Boolean
+            Get
+                Return complete
+            End Get
+        End Property
+        Public ReadOnly Property IsCanceled As Boolean
+            Get
+                Return canceled
+            End Get
+        End Property
         Public ReadOnly Property Progress As Integer
             Get
-                If TotalBytes <= 0 Then Return If(IsComplete, 100, 0)
-                Return CInt(Math.Min(100, ReceivedBytes * 100 \ TotalBytes))
+                If TotalBytes <= 0 Then Return If(complete, 100, 0)
+                Return CInt(Math.Min(100, received * 100 \ TotalBytes))
             End Get
         End Property
         Public ReadOnly Property CanCancel As Boolean
             Get
-                Return Not IsComplete AndAlso Not IsCanceled
+                Return Not complete AndAlso Not canceled
             End Get
         End Property
         Public Sub Cancel()
-            If CanCancel Then IsCanceled = True
+            If CanCancel Then canceled = True
         End Sub
     End Class
 
@@ -89,6 +112,7 @@ Namespace Core
         Public Shared Event Download As EventHandler(Of DownloadEventArgs)
         Public Shared Event DownloadBegin As EventHandler(Of DownloadBeginEventArgs)
 
+        ''' <summary>UserAgent is sent with every request; HomeURL is where GoToHome goes.</summary>
         Public Shared ReadOnly Property Configuration As WebConfig
         Public Shared ReadOnly Property IsInitialized As Boolean
         Public Shared ReadOnly Property IsRunning As Boolean
@@ -110,9 +134,50 @@ Namespace Core
 
         Public Shared ReadOnly Property Downloads As IList(Of DownloadItem)
             Get
-                Return downloadList.ToArray
+                SyncLock downloadList
+                    Return downloadList.ToArray
+                End SyncLock
             End Get
         End Property
+
+        ''' <summary>Raises Download and DownloadBegin (on the UI thread) for a new download.</summary>
+        Friend Shared Sub BeginDownload(sender As Object, item As DownloadItem)
+            RaiseEvent Download(sender, New DownloadEventArgs)
+            SyncLock downloadList
+                downloadList.Add(item)
+            End SyncLock
+            RaiseEvent DownloadBegin(sender, New DownloadBeginEventArgs(item))
+        End Sub
+
+        ''' <summary>Writes the body to the item's SavePath (worker thread); a cancel deletes what was saved.</summary>
+        Friend Shared Sub Save(item As DownloadItem, body As Stream, owner As IDisposable)
+            Dim buffer(65535) As Byte
+            Dim clock = Stopwatch.StartNew
+            Dim mark As Long
+            Try
+                Directory.CreateDirectory(Path.GetDirectoryName(item.SavePath))
+                Using owner
+                    Using file = IO.File.Create(item.SavePath)
+                        Do
+                            Dim n = body.Read(buffer, 0, buffer.Length)
+                            If n = 0 OrElse item.canceled Then Exit Do
+                            file.Write(buffer, 0, n)
+                            item.received += n
+                            If clock.ElapsedMilliseconds >= 500 Then
+                                item.speed = (item.received - mark) * 1000 \ clock.ElapsedMilliseconds
+                                mark = item.received
+                                clock.Restart()
+                            End If
+                        Loop
+                    End Using
+                End Using
+                item.complete = Not item.canceled
+            Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is WebException OrElse TypeOf ex Is UnauthorizedAccessException
+                item.canceled = True
+            End Try
+            item.speed = 0
+            If item.canceled AndAlso IO.File.Exists(item.SavePath) Then IO.File.Delete(item.SavePath)
+        End Sub
 
         Friend Shared Sub AddView(view As IWebView)
             viewList.Add(view)

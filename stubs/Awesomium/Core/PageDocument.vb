@@ -1,0 +1,174 @@
+' Stand-in for the Awesomium web engine (a renderer, not rebuilt): a loaded page, parsed with
+' HtmlAgilityPack and laid out as readable text (links, images and input fields as marked spans).
+Namespace Core
+
+    Friend Enum SpanKind
+        Link
+        Image
+        Input
+    End Enum
+
+    ''' <summary>A stretch of the page's text that stands for an element.</summary>
+    Friend Class Span
+        Public Start, Length As Integer
+        Public Kind As SpanKind
+        Public Node As HtmlAgilityPack.HtmlNode
+        ''' <summary>Link target or image source, resolved against the page.</summary>
+        Public Href As String
+        ''' <summary>Input fields: where the value starts in the text.</summary>
+        Public ValueStart As Integer
+
+        Public Function Contains(index As Integer) As Boolean
+            Return index >= Start AndAlso index < Start + Length
+        End Function
+    End Class
+
+    Friend Class PageDocument
+        Private Shared ReadOnly Blocks As New HashSet(Of String) From {"p", "div", "h1", "h2", "h3", "h4", "h5", "h6", "ul", "ol", "li", "table", "tr", "section", "article", "header", "footer", "nav", "form", "blockquote", "pre", "hr", "dl", "dt", "dd", "main", "aside", "figure", "address", "fieldset", "body"}
+        Private Shared ReadOnly Skipped As New HashSet(Of String) From {"script", "style", "head", "noscript", "template", "iframe", "object", "svg", "select", "#comment"}
+
+        Public ReadOnly Url As Uri
+        Public ReadOnly Html As String
+        Public ReadOnly Charset As String
+        Public ReadOnly Title As String = ""
+        Public ReadOnly Dom As New HtmlAgilityPack.HtmlDocument
+        Public ReadOnly Values As New Dictionary(Of HtmlAgilityPack.HtmlNode, String)
+        Public ReadOnly Response As Response
+        Public Text As String = ""
+        Public Spans As New List(Of Span)
+        Private ReadOnly plain As Boolean
+        Private baseUrl As Uri
+
+        Public Sub New(r As Response)
+            Response = r
+            Url = r.Url
+            Charset = r.Charset
+            If Charset Is Nothing Then
+                Dim head = Encoding.ASCII.GetString(r.Body, 0, Math.Min(r.Body.Length, 2048))
+                Charset = RegularExpressions.Regex.Match(head, "charset\s*=\s*[""']?([\w-]+)", RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
+            End If
+            Dim enc As Encoding = Encoding.UTF8
+            Try
+                If Charset <> "" Then enc = Encoding.GetEncoding(Charset)
+            Catch ex As ArgumentException
+            End Try
+            Charset = If(Charset = "", "UTF-8", Charset.ToUpperInvariant)
+            Html = enc.GetString(r.Body)
+            plain = r.MediaType = "text/plain"
+            If plain Then
+                Text = Html
+                Return
+            End If
+            Dom.LoadHtml(Html)
+            Dim t = Dom.DocumentNode.SelectSingleNode("//title")
+            If t IsNot Nothing Then Title = Collapse(HtmlAgilityPack.HtmlEntity.DeEntitize(t.InnerText)).Trim
+            baseUrl = Url
+            Dim b = Dom.DocumentNode.SelectSingleNode("//base[@href]")
+            If b IsNot Nothing Then baseUrl = Resolve(b.GetAttributeValue("href", ""))
+            For Each n In Dom.DocumentNode.Descendants.Where(Function(x) x.Name = "input" OrElse x.Name = "textarea")
+                Values(n) = If(n.Name = "textarea", HtmlAgilityPack.HtmlEntity.DeEntitize(n.InnerText), HtmlAgilityPack.HtmlEntity.DeEntitize(n.GetAttributeValue("value", "")))
+            Next
+            Render()
+        End Sub
+
+        Private Function Resolve(href As String) As Uri
+            Dim u As Uri = Nothing
+            Uri.TryCreate(baseUrl, href.Trim, u)
+            Return u
+        End Function
+
+        Private Shared Function Collapse(s As String) As String
+            Return RegularExpressions.Regex.Replace(s, "\s+", " ")
+        End Function
+
+        ''' <summary>An input element of the page by id, or Nothing.</summary>
+        Public Function Input(id As String) As HtmlAgilityPack.HtmlNode
+            Return Values.Keys.FirstOrDefault(Function(n) n.Id = id)
+        End Function
+
+        Public Function SpansAt(index As Integer) As IEnumerable(Of Span)
+            Return Spans.Where(Function(s) s.Contains(index))
+        End Function
+
+        ''' <summary>Lays the page out again as text (after a field's value changed).</summary>
+        Public Sub Render()
+            If plain Then Return
+            Dim sb As New StringBuilder
+            Spans = New List(Of Span)
+            Walk(Dom.DocumentNode, sb, False)
+            Text = sb.ToString.TrimEnd
+        End Sub
+
+        Private Sub Walk(node As HtmlAgilityPack.HtmlNode, sb As StringBuilder, pre As Boolean)
+            Dim name = node.Name.ToLowerInvariant
+            If Skipped.Contains(name) Then Return
+            Select Case name
+                Case "#text"
+                    Dim s = HtmlAgilityPack.HtmlEntity.DeEntitize(node.InnerText)
+                    If Not pre Then
+                        s = Collapse(s)
+                        If sb.Length = 0 OrElse sb(sb.Length - 1) = vbLf OrElse sb(sb.Length - 1) = " " Then s = s.TrimStart
+                    End If
+                    sb.Append(s)
+                    Return
+                Case "br"
+                    sb.Append(vbLf)
+                    Return
+                Case "img"
+                    Dim alt = node.GetAttributeValue("alt", "").Trim
+                    AddSpan(sb, SpanKind.Image, node, If(alt = "", "[image]", "[image: " & alt & "]"), Resolve(node.GetAttributeValue("src", ""))?.AbsoluteUri, 0)
+                    Return
+                Case "input", "textarea"
+                    Dim type = node.GetAttributeValue("type", "text").ToLowerInvariant
+                    Select Case type
+                        Case "hidden"
+                        Case "submit", "button", "reset", "image"
+                            sb.Append("[" & node.GetAttributeValue("value", type) & "] ")
+                        Case "checkbox", "radio"
+                            sb.Append(If(node.Attributes.Contains("checked"), "[x] ", "[ ] "))
+                        Case Else
+                            NewLine(sb, 1)
+                            Dim label = "[" & If(node.GetAttributeValue("name", If(node.Id, "")), type) & ": "
+                            If label = "[: " Then label = "[" & type & ": "
+                            Dim value = Values(node)
+                            If type = "password" Then value = New String(ChrW(&H2022), value.Length)
+                            AddSpan(sb, SpanKind.Input, node, label & value & "]", Nothing, label.Length)
+                            NewLine(sb, 1)
+                    End Select
+                    Return
+            End Select
+            Dim block = Blocks.Contains(name)
+            If block Then NewLine(sb, If(name = "p" OrElse name.StartsWith("h") AndAlso name.Length = 2, 2, 1))
+            If name = "li" Then sb.Append(ChrW(&H2022) & " ")
+            If name = "td" OrElse name = "th" Then sb.Append(vbTab)
+            Dim start = sb.Length
+            For Each child In node.ChildNodes
+                Walk(child, sb, pre OrElse name = "pre")
+            Next
+            If name = "a" AndAlso node.Attributes.Contains("href") AndAlso sb.Length > start Then
+                Dim href = node.GetAttributeValue("href", "").Trim
+                Dim target = If(href.StartsWith("javascript:", StringComparison.OrdinalIgnoreCase), href, Resolve(href)?.AbsoluteUri)
+                Spans.Add(New Span With {.Start = start, .Length = sb.Length - start, .Kind = SpanKind.Link, .Node = node, .Href = target})
+            End If
+            If block Then NewLine(sb, If(name = "p" OrElse name.StartsWith("h") AndAlso name.Length = 2, 2, 1))
+        End Sub
+
+        Private Sub AddSpan(sb As StringBuilder, kind As SpanKind, node As HtmlAgilityPack.HtmlNode, text As String, href As String, valueOffset As Integer)
+            Spans.Add(New Span With {.Start = sb.Length, .Length = text.Length, .Kind = kind, .Node = node, .Href = href, .ValueStart = sb.Length + valueOffset})
+            sb.Append(text)
+        End Sub
+
+        Private Shared Sub NewLine(sb As StringBuilder, count As Integer)
+            While sb.Length > 0 AndAlso sb(sb.Length - 1) = " "
+                sb.Length -= 1
+            End While
+            If sb.Length = 0 Then Return
+            Dim have = 0
+            While have < sb.Length AndAlso sb(sb.Length - 1 - have) = vbLf
+                have += 1
+            End While
+            If have < count Then sb.Append(ControlChars.Lf, count - have)
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,86 @@
+' Stand-in for the Awesomium web engine (a renderer, not rebuilt): runs the scripts the browser
+' sends to a view in Jint, against a small document: document.cookie, document.charset,
+' document.getElementById(id).value over the page's input fields, and window.find, alert, open,
+' close and print. The page's own scripts are not run.
+Namespace Core
+
+    Friend Class ScriptHost
+        Private ReadOnly engine As Jint.Engine
+
+        Public Sub New(view As Windows.Forms.WebControl)
+            engine = New Jint.Engine(Sub(o As Jint.Options) Jint.ConstraintsOptionsExtensions.TimeoutInterval(o, TimeSpan.FromSeconds(5)))
+            engine.Execute("var window = this;")
+            engine.SetValue("document", New ScriptDocument(view))
+            engine.SetValue("alert", New Action(Of Object)(Sub(m) view.ScriptAlert(Convert.ToString(m, Globalization.CultureInfo.InvariantCulture))))
+            engine.SetValue("find", New Func(Of String, Boolean, Boolean, Boolean)(AddressOf view.ScriptFind))
+            engine.SetValue("open", New Action(Of String, String, String)(AddressOf view.ScriptOpen))
+            engine.SetValue("close", New Action(AddressOf view.ScriptClose))
+            engine.SetValue("print", New Action(AddressOf view.ScriptPrint))
+        End Sub
+
+        ''' <summary>The script's completion value; Undefined when the script fails.</summary>
+        Public Function Run(script As String) As JSValue
+            Try
+                Dim v = engine.Evaluate(script)
+                If Jint.JsValueExtensions.IsUndefined(v) OrElse Jint.JsValueExtensions.IsNull(v) Then Return JSValue.Undefined
+                Return New JSValue(v.ToObject)
+            Catch ex As Exception
+                ' A failing script ends silently (script errors, a time-out, a host call that throws).
+                Return JSValue.Undefined
+            End Try
+        End Function
+    End Class
+
+    ' Names below are the script-side names (lower camel case).
+    Friend Class ScriptDocument
+        Private ReadOnly view As Windows.Forms.WebControl
+
+        Friend Sub New(view As Windows.Forms.WebControl)
+            Me.view = view
+        End Sub
+
+        Public ReadOnly Property cookie As String
+            Get
+                Return view.CookieHeader
+            End Get
+        End Property
+
+        Public ReadOnly Property charset As String
+            Get
+                Return view.Page?.Charset
+            End Get
+        End Property
+
+        Public Function getElementById(id As String) As ScriptElement
+            Dim n = view.Page?.Input(id)
+            Return If(n Is Nothing, Nothing, New ScriptElement(view, n))
+        End Function
+    End Class
+
+    ''' <summary>An input field of the page.</summary>
+    Friend Class ScriptElement
+        Private ReadOnly view As Windows.Forms.WebControl
+        Private ReadOnly node As HtmlAgilityPack.HtmlNode
+
+        Friend Sub New(view As Windows.Forms.WebControl, node As HtmlAgilityPack.HtmlNode)
+            Me.view = view
+            Me.node = node
+        End Sub
+
+        Public ReadOnly Property id As String
+            Get
+                Return node.Id
+            End Get
+        End Property
+
+        Public Property value As String
+            Get
+                Return view.Page.Values(node)
+            End Get
+            Set(v As String)
+                view.SetInputValue(node, v)
+            End Set
+        End Property
+    End Class
+
+End Namespace
