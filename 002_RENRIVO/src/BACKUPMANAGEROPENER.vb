@@ -483,7 +483,7 @@ Public Class backupmanageropener
                 End If
             End If
             MsgBox("Restoration Complete!" + vbNewLine + "The application will now automatically reboot!", MsgBoxStyle.Information)
-            Process.Start(Application.StartupPath & "\" & "reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             Application.Exit()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)

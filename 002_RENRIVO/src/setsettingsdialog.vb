@@ -32,12 +32,12 @@ Public Class setsettingsdialog
             My.Settings.webgl = Convert.ToBoolean(webgl.Text)
             My.Settings.first = False
             My.Settings.Save()
-            Process.Start("reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             Application.Exit()
         Catch ex As Exception
             ' Any failure still marks setup done and restarts.
             My.Settings.first = False
-            Process.Start("reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             Application.Exit()
         End Try
     End Sub

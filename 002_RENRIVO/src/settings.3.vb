@@ -249,13 +249,13 @@ Partial Public Class settings
                 MsgBox("User agent has been succesfully changed!" & vbCrLf & "The browser will automatically reboot!", MsgBoxStyle.Information)
                 ' End stops the process immediately after reweb.exe is launched. No further code
                 ' in this form runs, and FormClosing is not raised.
-                Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+                Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
                 End
             Else
                 My.Settings.newua = nua.Text
                 My.Settings.Save()
                 MsgBox("User agent has been succesfully changed!" & vbCrLf & "The browser will automatically reboot!", MsgBoxStyle.Information)
-                Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+                Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
                 End
             End If
         Catch ex As Exception
@@ -306,7 +306,7 @@ Partial Public Class settings
         If MessageBox.Show("Are you sure you want to clear the entire cache, this will erase all the data associated with websites?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
             Dim myProcess As Process = Nothing
             Dim myProcessStartInfo As New ProcessStartInfo()
-            myProcessStartInfo.FileName = Application.StartupPath & "\reweb.exe"
+            myProcessStartInfo.FileName = IO.Path.Combine(Application.StartupPath, "reweb.exe")
             ' The "runas" verb is honoured only when UseShellExecute is True, as set below. It
             ' asks Windows for elevation before reweb.exe starts.
             myProcessStartInfo.Verb = "runas"
@@ -327,7 +327,7 @@ Partial Public Class settings
         If MessageBox.Show("Are you sure you want to clear the entire cookies, this will erase all the data like your facebook, twitter logins, website specific cookies etc?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
             Dim myProcess As Process = Nothing
             Dim myProcessStartInfo As New ProcessStartInfo()
-            myProcessStartInfo.FileName = Application.StartupPath & "\reweb.exe"
+            myProcessStartInfo.FileName = IO.Path.Combine(Application.StartupPath, "reweb.exe")
             myProcessStartInfo.Verb = "runas"
             ' Same launch as the cache button, but with the cookie argument.
             myProcessStartInfo.Arguments = "WEBLINK.CLEAR.COOKIES=TRUE"
@@ -457,7 +457,7 @@ Partial Public Class settings
             My.Settings.proxyurl = psf.TextBox1.Text & ":" & psf.NumericUpDown1.Value.ToString
             My.Settings.Save()
             MsgBox("Proxified, The browser will now reboot to run with this proxy settings!", MsgBoxStyle.Information)
-            Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             End
         Else
             ComboBox1.SelectedIndex = cise
@@ -481,7 +481,7 @@ Partial Public Class settings
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         MsgBox("Proxified, The browser will now reboot to run with this proxy settings!", MsgBoxStyle.Information)
-        Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+        Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
         End
     End Sub
 

@@ -16,18 +16,18 @@ Namespace My
                     ' not upgrade again.
                     My.Settings.requiresettingsupdate = False
                     My.Settings.Save()
-                    Process.Start("reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+                    Process.Start(IO.Path.Combine(Info.DirectoryPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
                     ' Cancelling startup stops the main form from loading, so this process exits
                     ' and the started process takes over with the upgraded settings.
                     e.Cancel = True
                 Catch ex As Exception
                     My.Settings.requiresettingsupdate = False
-                    ' With first set, the next start shows the intro form so settings can be
-                    ' configured again.
+                    ' With first set, the next start shows the first-run settings form so settings
+                    ' can be configured again.
                     My.Settings.first = True
                     My.Settings.Save()
                     MsgBox("There was an error in syncing settings data, this has led us to reset all the settings. Please re-configure the app!", MsgBoxStyle.Information)
-                    Process.Start("reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+                    Process.Start(IO.Path.Combine(Info.DirectoryPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
                     e.Cancel = True
                 End Try
 
@@ -77,8 +77,9 @@ Namespace My
 
                 Else
 
-                    ' Until first setup is done, the intro form replaces stp as the main form.
-                    Me.MainForm = My.Forms.intro
+                    ' Until first setup is done, the first-run settings form replaces stp as the
+                    ' main form.
+                    Me.MainForm = My.Forms.setsettingsdialog
 
                 End If
 
