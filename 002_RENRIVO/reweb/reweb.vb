@@ -9,7 +9,7 @@ Module reweb
             Console.Error.WriteLine("reweb: unknown argument")
             Return 1
         End If
-        WaitForExit(Process.GetProcessesByName("RENRIVO"))
+        WaitForExit()
         If arg <> "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE" Then Clear(DataFolder(app), arg = "WEBLINK.CLEAR.COOKIES=TRUE")
         Try
             Process.Start(app)
@@ -19,9 +19,21 @@ Module reweb
         Return 0
     End Function
 
-    Sub WaitForExit(running As Process())
-        For Each p In running
-            If p.Id <> Process.GetCurrentProcess().Id Then p.WaitForExit(30000)
+    ' Under Mono the browser's process is named "mono"; its command line names RENRIVO.exe. Mono
+    ' cannot wait on a process it did not start, so this polls HasExited (at most 30 seconds).
+    Sub WaitForExit()
+        Dim until = DateTime.Now.AddSeconds(30)
+        For Each p In Process.GetProcesses()
+            Dim cmd = "/proc/" & p.Id & "/cmdline"
+            Try
+                If p.Id <> Process.GetCurrentProcess().Id AndAlso (p.ProcessName = "RENRIVO" OrElse (File.Exists(cmd) AndAlso File.ReadAllText(cmd).Contains("RENRIVO.exe"))) Then
+                    Do Until p.HasExited OrElse DateTime.Now > until
+                        Threading.Thread.Sleep(100)
+                    Loop
+                End If
+            Catch ex As Exception
+                ' The process ended while it was looked at.
+            End Try
         Next
     End Sub
 
