@@ -1,0 +1,97 @@
+Imports System.Collections.ObjectModel
+Imports System.Net
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Microsoft.VisualBasic.ApplicationServices
+
+' Start of the browser (jobs R1, R2) through My.Application's own Startup handler, and the restart
+' helper reweb.exe run as the program runs it.
+Public Class StartTests
+
+    ' Runs My.Application's Startup handler with the given command line, as a start of
+    ' RENRIVO.exe does, and returns the form the application would show as its main form.
+    Private Shared Function Startup(ParamArray args As String()) As Form
+        Dim app = RENRIVO.My.Application
+        Dim e As New StartupEventArgs(New ReadOnlyCollection(Of String)(args))
+        app.GetType().GetMethod("MyApplication_Startup", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(app, {app, e})
+        Return GetType(WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app)
+    End Function
+
+    Private Shared Sub WaitFor(done As Func(Of Boolean))
+        Dim until = DateTime.Now.AddSeconds(15)
+        Do Until done() OrElse DateTime.Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub StartWithAUrlOpensOneWindowWithOneTabOnThatPage()
+        Dim listener As New HttpListener
+        Dim port = New Random().Next(20000, 60000)
+        listener.Prefixes.Add("http://localhost:" & port & "/")
+        listener.Start()
+        listener.BeginGetContext(Sub(ar)
+                                     Dim ctx = listener.EndGetContext(ar)
+                                     Dim page = Text.Encoding.UTF8.GetBytes("<html><head><title>Start page</title></head><body>hello</body></html>")
+                                     ctx.Response.ContentType = "text/html"
+                                     ctx.Response.OutputStream.Write(page, 0, page.Length)
+                                     ctx.Response.Close()
+                                 End Sub, Nothing)
+        Try
+            RENRIVO.My.Settings.first = False
+            RENRIVO.My.Settings.requiresettingsupdate = False
+            RENRIVO.My.Settings.tabbing = True
+            Dim url = "http://localhost:" & port & "/start"
+            Startup(url)
+            Dim win = RENRIVO.My.Forms.mainform
+            Assert.True(win.Visible)
+            Dim tab = Assert.Single(win.Tabs)
+            Assert.Same(tab, win.SelectedTab)
+            Dim ni = Assert.IsType(Of RENRIVO.newinstance)(tab.Content)
+            Assert.Equal(New Uri(url), ni.WebControl1.Source)
+            WaitFor(Function() ni.WebControl1.Title = "Start page")
+            Assert.Equal("Start page", ni.WebControl1.Title)
+            win.Close()
+        Finally
+            listener.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunShowsTheSettingsDialog()
+        RENRIVO.My.Settings.requiresettingsupdate = False
+        RENRIVO.My.Settings.first = True
+        Try
+            Assert.Same(RENRIVO.My.Forms.setsettingsdialog, Startup())
+        Finally
+            RENRIVO.My.Settings.first = False
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RewebClearingCookiesKeepsTheRestOfTheDataFolder()
+        ' reweb.exe in a folder of its own whose "RENRIVO.exe" is a copy of reweb.exe: the data
+        ' folder is then that copy's (under XDG_CONFIG_HOME), and the restart it does ends at once.
+        Dim folder = Path.Combine(Path.GetTempPath(), "reweb" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim reweb = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "002_RENRIVO", "src", "bin", "Debug", "net48", "reweb.exe")
+        File.Copy(reweb, Path.Combine(folder, "reweb.exe"))
+        File.Copy(reweb, Path.Combine(folder, "RENRIVO.exe"))
+        Dim data = Path.Combine(folder, "config", "reweb", "reweb", "Browserdata")
+        Directory.CreateDirectory(Path.Combine(data, "Cache"))
+        File.WriteAllText(Path.Combine(data, "Cookies"), "jar")
+        File.WriteAllText(Path.Combine(data, "Cache", "page"), "cached")
+        File.WriteAllText(Path.Combine(data, "appdata.YHIST"), "<User_History_Backup/>")
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(folder, "reweb.exe") & """ WEBLINK.CLEAR.COOKIES=TRUE") With {.UseShellExecute = False}
+        psi.EnvironmentVariables("XDG_CONFIG_HOME") = Path.Combine(folder, "config")
+        Using p = Process.Start(psi)
+            Assert.True(p.WaitForExit(60000))
+            Assert.Equal(0, p.ExitCode)
+        End Using
+        Assert.False(File.Exists(Path.Combine(data, "Cookies")))
+        Assert.True(File.Exists(Path.Combine(data, "Cache", "page")))
+        Assert.True(File.Exists(Path.Combine(data, "appdata.YHIST")))
+        Directory.Delete(folder, True)
+    End Sub
+End Class
