@@ -29,7 +29,7 @@ Public Class downloadmanager
                 e.Cancel = True
             End If
         End If
-        NotifyIcon1.Dispose()
+        If Not e.Cancel Then NotifyIcon1.Dispose()
     End Sub
 
     Private Sub downloadmanager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -222,7 +222,7 @@ Partial Public Class newdownload
         My.Settings.Save()
 
         ' This path is what complete() uses for the icon and what the Open button starts.
-        filepath = openFolderDialog.SelectedPath & "\" & downloader.CurrentFile.Name
+        filepath = Path.Combine(openFolderDialog.SelectedPath, downloader.CurrentFile.Name)
 
         filename.Text = downloader.CurrentFile.Name
         status.Text = "getting download information..."

@@ -540,9 +540,9 @@ Public Class stp
     End Sub
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            downloadedversion = webstringer.DownloadString("http://updates.example/weblink/updater/updateversion.txt")
-            downl = webstringer.DownloadString("http://updates.example/weblink/updater/updateurl.txt")
-            downdesc = webstringer.DownloadString("http://updates.example/weblink/updater/updateinfo.txt")
+            downloadedversion = webstringer.DownloadString(My.Settings.updateserver & "updateversion.txt")
+            downl = webstringer.DownloadString(My.Settings.updateserver & "updateurl.txt")
+            downdesc = webstringer.DownloadString(My.Settings.updateserver & "updateinfo.txt")
         Catch ex As Exception
             downloadedversion = ""
         End Try
@@ -597,9 +597,9 @@ Public Class stp
     End Sub
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Try
-            downloadedversion = webstringer.DownloadString("http://updates.example/weblink/updater/updateversion.txt")
-            downl = webstringer.DownloadString("http://updates.example/weblink/updater/updateurl.txt")
-            downdesc = webstringer.DownloadString("http://updates.example/weblink/updater/updateinfo.txt")
+            downloadedversion = webstringer.DownloadString(My.Settings.updateserver & "updateversion.txt")
+            downl = webstringer.DownloadString(My.Settings.updateserver & "updateurl.txt")
+            downdesc = webstringer.DownloadString(My.Settings.updateserver & "updateinfo.txt")
         Catch ex As Exception
             downloadedversion = "N/A"
         End Try
