@@ -107,6 +107,23 @@ Partial Public Class summary
     End Sub
     Private Sub findnotes()
         Me.DataGridView4.Rows.Clear()
+        If Me.TextBox3.Text = "" Then
+            If Me.notesloader.IsBusy <> True Then notesloader.RunWorkerAsync()
+        Else
+            ' Notes are "title²²text"; the title is matched.
+            For Each n As String In My.Settings.notes
+                If n.Substring(0, n.IndexOf("²²")).Contains(Me.TextBox3.Text) Then
+                    Me.DataGridView4.Rows.Add(n.Substring(0, n.IndexOf("²²")), n.Substring(n.LastIndexOf("²²") + 2))
+                End If
+            Next
+        End If
+    End Sub
 
+    Private Sub PictureBox3_Click(sender As Object, e As EventArgs) Handles PictureBox3.Click
+        findnotes()
+    End Sub
+
+    Private Sub TextBox3_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox3.KeyDown
+        If e.KeyCode = Keys.Enter Then findnotes()
     End Sub
 End Class

@@ -102,7 +102,7 @@ Partial Public Class settings
         cachesize.Text = GetFolderSize(stp.WebSessionProvider1.DataPath, True) & " MB"
     End Sub
 
-    Private Function isvalidurl(ByVal url As String)
+    Friend Shared Function isvalidurl(ByVal url As String)
         If url.StartsWith("http://") = False Or url.StartsWith("https://") = True Or url.StartsWith("ftp://") = True Or url.StartsWith("ftps://") = True Or url.StartsWith("file://") = True Or url.StartsWith("telnet://") = True Or url.StartsWith("update::weblink") = True Then
             Dim sExpression As String
             Dim oRegEx As Text.RegularExpressions.Regex
@@ -130,7 +130,7 @@ Partial Public Class settings
         End If
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If homepage.Text.StartsWith("http://") = True Then
             homepage.Text = homepage.Text.Remove(0, 7)
         ElseIf homepage.Text.StartsWith("https://") = True Then
@@ -146,7 +146,7 @@ Partial Public Class settings
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' In Visual Basic a String compared to Nothing also equals "", so an empty current value
         ' counts as missing.
         If current <> Nothing Then
@@ -162,34 +162,34 @@ Partial Public Class settings
     ''' Only the button that becomes checked writes the value. Both handlers of the pair fire on
     ''' every switch, so writing on uncheck as well would store the opposite value.
     ''' </summary>
-    Private Sub RadioButton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton12.CheckedChanged
         If RadioButton12.Checked = True Then
             My.Settings.popupblocker = True
             My.Settings.Save()
         End If
     End Sub
 
-    Private Sub RadioButton11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton11.CheckedChanged
         If RadioButton11.Checked = True Then
             My.Settings.popupblocker = False
             My.Settings.Save()
         End If
     End Sub
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked = True Then
             My.Settings.tabbing = True
             My.Settings.Save()
         End If
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = True Then
             My.Settings.tabbing = False
             My.Settings.Save()
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim nse As String = InputBox("Search Engine Name", "New Search Engine", "N/A")
         ' "N/A" is the prefilled default, and InputBox returns "" on Cancel. Either value stops
         ' the entry.
@@ -206,7 +206,7 @@ Partial Public Class settings
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
             ' IndexOf returns -1 when the name is not in the list, and indexing with -1 throws
             ' into the Catch block. With duplicate names, IndexOf returns the first one, so a
@@ -221,11 +221,11 @@ Partial Public Class settings
         End Try
     End Sub
 
-    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label3.Click
         MsgBox(My.Settings.searchprovidordb.IndexOf(searchengine.Text))
     End Sub
 
-    Private Sub RadioButton20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton20.CheckedChanged
         If RadioButton20.Checked = True Then
             cua.Enabled = True
             nua.Enabled = True
@@ -241,7 +241,7 @@ Partial Public Class settings
     ''' <summary>
     ''' An empty box stores the fixed template string exactly as written.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Try
             If nua.Text.Length = 0 Then
                 My.Settings.newua = "Mozilla/5.0 (Windows NT #) AppleWebKit/537.15 (KHTML, like Gecko) Chrome/18.0 RenriVo/$ Safari/537.15"
@@ -249,13 +249,13 @@ Partial Public Class settings
                 MsgBox("User agent has been succesfully changed!" & vbCrLf & "The browser will automatically reboot!", MsgBoxStyle.Information)
                 ' End stops the process immediately after reweb.exe is launched. No further code
                 ' in this form runs, and FormClosing is not raised.
-                Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+                Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
                 End
             Else
                 My.Settings.newua = nua.Text
                 My.Settings.Save()
                 MsgBox("User agent has been succesfully changed!" & vbCrLf & "The browser will automatically reboot!", MsgBoxStyle.Information)
-                Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+                Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
                 End
             End If
         Catch ex As Exception
@@ -267,7 +267,7 @@ Partial Public Class settings
 
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         backupmanager.ShowDialog()
     End Sub
     ''' <summary>
@@ -306,7 +306,7 @@ Partial Public Class settings
         If MessageBox.Show("Are you sure you want to clear the entire cache, this will erase all the data associated with websites?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
             Dim myProcess As Process = Nothing
             Dim myProcessStartInfo As New ProcessStartInfo()
-            myProcessStartInfo.FileName = Application.StartupPath & "\reweb.exe"
+            myProcessStartInfo.FileName = IO.Path.Combine(Application.StartupPath, "reweb.exe")
             ' The "runas" verb is honoured only when UseShellExecute is True, as set below. It
             ' asks Windows for elevation before reweb.exe starts.
             myProcessStartInfo.Verb = "runas"
@@ -327,7 +327,7 @@ Partial Public Class settings
         If MessageBox.Show("Are you sure you want to clear the entire cookies, this will erase all the data like your facebook, twitter logins, website specific cookies etc?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
             Dim myProcess As Process = Nothing
             Dim myProcessStartInfo As New ProcessStartInfo()
-            myProcessStartInfo.FileName = Application.StartupPath & "\reweb.exe"
+            myProcessStartInfo.FileName = IO.Path.Combine(Application.StartupPath, "reweb.exe")
             myProcessStartInfo.Verb = "runas"
             ' Same launch as the cache button, but with the cookie argument.
             myProcessStartInfo.Arguments = "WEBLINK.CLEAR.COOKIES=TRUE"
@@ -457,7 +457,7 @@ Partial Public Class settings
             My.Settings.proxyurl = psf.TextBox1.Text & ":" & psf.NumericUpDown1.Value.ToString
             My.Settings.Save()
             MsgBox("Proxified, The browser will now reboot to run with this proxy settings!", MsgBoxStyle.Information)
-            Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             End
         Else
             ComboBox1.SelectedIndex = cise
@@ -481,7 +481,7 @@ Partial Public Class settings
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         MsgBox("Proxified, The browser will now reboot to run with this proxy settings!", MsgBoxStyle.Information)
-        Process.Start(Application.StartupPath & "\reweb.exe", "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
+        Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
         End
     End Sub
 
@@ -489,7 +489,7 @@ Partial Public Class settings
     ''' This handler does not call Save, so the value is written to disk only when another handler
     ''' calls Save.
     ''' </summary>
-    Private Sub RadioButton28_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton28_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton28.CheckedChanged
         If RadioButton28.Checked = True Then
             My.Settings.plugins = True
         Else
@@ -505,7 +505,7 @@ Partial Public Class settings
         End If
     End Sub
 
-    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton8.CheckedChanged
         If RadioButton8.Checked = True Then
             My.Settings.youtubedownloadee = True
         Else
@@ -516,17 +516,17 @@ Partial Public Class settings
     ''' <summary>
     ''' Only the checked button of the pair writes afenabled, as in the pop-up and tabbing pairs.
     ''' </summary>
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
         If RadioButton4.Checked = True Then
             My.Settings.afenabled = True
         End If
     End Sub
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         If RadioButton3.Checked = True Then
             My.Settings.afenabled = False
         End If
     End Sub
-    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label5.Click
         MsgBox(My.Settings.afenabled)
     End Sub
 

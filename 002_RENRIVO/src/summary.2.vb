@@ -44,16 +44,16 @@ Partial Public Class summary
             ' reverse catalog order.
             For hcount = downcache.Items.Count - 1 To 0 Step -1
 
-                ' Each entry is expected as URL²²TITLE²²NOTE²². An entry without ²² gives -1 here
-                ' and the Substring below throws.
+                ' Each entry is FILE²²URL²²DATE, as stp.writedownload stores it. An entry without
+                ' ²² gives -1 here and the Substring below throws.
                 Dim startpos As Integer = downcache.Items(hcount).IndexOf("²²")
                 Dim endpos As Integer = downcache.Items(hcount).LastIndexOf("²²") + 2
-                ' Searching from one character past the end of the first delimiter assumes TITLE
-                ' is at least one character long. For "a²²b²²c²²" this gives 4 + 2 = 6, the start
-                ' of NOTE.
+                ' Searching from one character past the end of the first delimiter assumes URL
+                ' is at least one character long. For "a²²b²²c" this gives 4 + 2 = 6, the start
+                ' of DATE.
                 Dim startpos2 As Integer = downcache.Items(hcount).IndexOf("²²", downcache.Items(hcount).IndexOf("²²") + 3) + 2
 
-                'Main(URL ²² TITLE ²² NOTE)
+                'Main(FILE ²² URL ²² DATE)
 
                 'Only add to even if text box is blank. otherwise only things that match will display
                 'If you hit enter in text box and the data goes away... something is broke.
@@ -61,21 +61,19 @@ Partial Public Class summary
 
                 Dim MURL As String = downcache.Items(hcount).Substring(0, startpos)
 
-                Dim MTITLE As String = downcache.Items(hcount).Substring(startpos, endpos - startpos)
+                Dim MTITLE As String = downcache.Items(hcount).Substring(startpos + 2, endpos - startpos - 4)
 
 
-                ' For "a²²b²²c²²", removing the first 6 characters leaves "c²²", and cutting at
-                ' its last ²² leaves the note "c".
-                Dim MNOTE As String = downcache.Items(hcount).Remove(0, startpos2)
-                Dim MNOTEDX = MNOTE.Remove(MNOTE.LastIndexOf("²²"))
+                ' For "a²²b²²c", removing the first 6 characters leaves the date "c".
+                Dim MNOTEDX As String = downcache.Items(hcount).Remove(0, startpos2)
 
 
 
 
-                ' Only the URL is matched, and Contains is case-sensitive. BeginInvoke queues the
+                ' Only the file name is matched, and Contains is case-sensitive. BeginInvoke queues the
                 ' row, so rows appear after this method returns.
                 If MURL.Contains(TextBox2.Text) Then DataGridView3.BeginInvoke(New Action(Sub()
-                                                                                              DataGridView3.Rows.Add(MNOTEDX, MTITLE, MURL)
+                                                                                              DataGridView3.Rows.Add(MURL, MTITLE, MNOTEDX)
 
                                                                                           End Sub))
 
@@ -243,21 +241,20 @@ Partial Public Class summary
                     Dim endpos As Integer = downcache.Items(hcount).LastIndexOf("²²") + 2
                     Dim startpos2 As Integer = downcache.Items(hcount).IndexOf("²²", downcache.Items(hcount).IndexOf("²²") + 3) + 2
 
-                    'Main(URL ²² TITLE ²² NOTE)
+                    'Main(FILE ²² URL ²² DATE)
 
                     Dim MURL As String = downcache.Items(hcount).Substring(0, startpos)
 
-                    Dim MTITLE As String = downcache.Items(hcount).Substring(startpos, endpos - startpos)
+                    Dim MTITLE As String = downcache.Items(hcount).Substring(startpos + 2, endpos - startpos - 4)
 
 
-                    Dim MNOTE As String = downcache.Items(hcount).Remove(0, startpos2)
-                    Dim MNOTEDX = MNOTE.Remove(MNOTE.LastIndexOf("²²"))
+                    Dim MNOTEDX As String = downcache.Items(hcount).Remove(0, startpos2)
 
 
                     ' Loads every entry unfiltered. A blank search relies on this to show the full
                     ' list.
                     DataGridView3.BeginInvoke(New Action(Sub()
-                                                             DataGridView3.Rows.Add(MNOTEDX, MTITLE, MURL)
+                                                             DataGridView3.Rows.Add(MURL, MTITLE, MNOTEDX)
 
                                                          End Sub))
 

@@ -8,11 +8,37 @@ Partial Public Class summary
     Friend WithEvents DataGridView2 As DataGridView
     Friend WithEvents DataGridView4 As DataGridView
 
+    ' The entry the loaders are at; SubT/HPT, SubTs/HPTs and SubTN/HPTN put it into the lists.
+    Private URLSubstring, TitleSubstring, substringstep As String
+
+    Private Sub SubT()
+        DataGridView1.Rows.Add(URLSubstring, TitleSubstring, substringstep)
+    End Sub
+
+    Private Sub HPT()
+        urlTextBox.AutoCompleteCustomSource.Add(URLSubstring)
+    End Sub
+
+    Private Sub SubTs()
+        DataGridView2.Rows.Add(URLSubstring, TitleSubstring)
+    End Sub
+
+    Private Sub HPTs()
+        TextBox1.AutoCompleteCustomSource.Add(URLSubstring)
+    End Sub
+
+    Private Sub SubTN()
+        DataGridView4.Rows.Add(URLSubstring, TitleSubstring)
+    End Sub
+
+    Private Sub HPTN()
+        TextBox3.AutoCompleteCustomSource.Add(URLSubstring)
+    End Sub
+
     Private Sub historyloader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles historyloader.DoWork
         Try
             If hiscache.Items.Count <> 0 Then
                 Dim spliter1, substringcount, startindex As Integer
-                Dim TitleSubstring, URLSubstring, substringstep As String
                 Dim itemcount As Integer = hiscache.Items.Count
 
                 ' Only the newest 100 entries are shown, walking back from the end of the cache.
@@ -32,11 +58,11 @@ Partial Public Class summary
                         substringstep = hiscache.Items(i).Substring(substringcount)
                         TitleSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
                         TitleSubstring = TitleSubstring.Remove(TitleSubstring.LastIndexOf("²²"))
-                        ' DoWork runs off the UI thread, so grid and textbox changes are queued to
-                        ' the UI thread with BeginInvoke. BeginInvoke returns without waiting for
-                        ' them to run.
-                        DataGridView1.BeginInvoke(New System.Action(AddressOf SubT))
-                        urlTextBox.BeginInvoke(New System.Action(AddressOf HPT))
+                        ' DoWork runs off the UI thread, so grid and textbox changes run on the UI
+                        ' thread with Invoke. Invoke waits for them, so SubT and HPT read this
+                        ' entry's fields before the next entry overwrites them.
+                        DataGridView1.Invoke(New System.Action(AddressOf SubT))
+                        urlTextBox.Invoke(New System.Action(AddressOf HPT))
                     Next
                 Else
                     For i As Integer = hiscache.Items.Count - 1 To 0 Step -1
@@ -47,8 +73,8 @@ Partial Public Class summary
                         substringstep = hiscache.Items(i).Substring(substringcount)
                         TitleSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
                         TitleSubstring = TitleSubstring.Remove(TitleSubstring.LastIndexOf("²²"))
-                        DataGridView1.BeginInvoke(New System.Action(AddressOf SubT))
-                        urlTextBox.BeginInvoke(New System.Action(AddressOf HPT))
+                        DataGridView1.Invoke(New System.Action(AddressOf SubT))
+                        urlTextBox.Invoke(New System.Action(AddressOf HPT))
                     Next
                 End If
             End If
@@ -75,17 +101,17 @@ Partial Public Class summary
         Try
             If My.Settings.bkmcollection.Count <> 0 Then
 
-                ' Bookmark entries keep the text before the first "²²" as the URL and the text
-                ' after the last "²²" as the title. For "u²²x²²t" that is "u" and "t"; the middle
-                ' part is ignored.
+                ' Bookmark entries are "title²²address", as the tab's bookmark menu reads them:
+                ' the text before the first "²²" goes to cell 0 and the text after the last "²²"
+                ' to cell 1, the address that visiting opens.
                 For Each r As String In My.Settings.bkmcollection
                     Dim spliter1, substringcount As Integer
                     spliter1 = r.IndexOf("²²")
                     substringcount = r.LastIndexOf("²²") + 2
-                    Dim URLSubstring As String = r.Substring(0, spliter1)
-                    Dim TitleSubstring As String = r.Substring(substringcount)
-                    DataGridView2.BeginInvoke(New System.Action(AddressOf SubTs))
-                    TextBox1.BeginInvoke(New System.Action(AddressOf HPTs))
+                    URLSubstring = r.Substring(0, spliter1)
+                    TitleSubstring = r.Substring(substringcount)
+                    DataGridView2.Invoke(New System.Action(AddressOf SubTs))
+                    TextBox1.Invoke(New System.Action(AddressOf HPTs))
                 Next
 
             End If
@@ -118,10 +144,10 @@ Partial Public Class summary
                     ' text after the last "²²".
                     spliter1 = n.IndexOf("²²")
                     substringcount = n.LastIndexOf("²²") + 2
-                    Dim URLSubstring As String = n.Substring(0, spliter1)
-                    Dim TitleSubstring As String = n.Substring(substringcount)
-                    DataGridView4.BeginInvoke(New System.Action(AddressOf SubTN))
-                    TextBox3.BeginInvoke(New System.Action(AddressOf HPTN))
+                    URLSubstring = n.Substring(0, spliter1)
+                    TitleSubstring = n.Substring(substringcount)
+                    DataGridView4.Invoke(New System.Action(AddressOf SubTN))
+                    TextBox3.Invoke(New System.Action(AddressOf HPTN))
                 Next
             End If
 
@@ -179,6 +205,15 @@ Partial Public Class summary
         stp.start(DataGridView2.SelectedRows(0).Cells(1).Value.ToString, 1)
     End Sub
 
+    Private Sub ToolStripMenuItem3_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem3.Click
+        Dim bkm As String = DataGridView2.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView2.SelectedRows(0).Cells(1).Value.ToString
+        If My.Settings.bkmcollection.Contains(bkm) Then
+            My.Settings.bkmcollection.Remove(bkm)
+            My.Settings.Save()
+            DataGridView2.Rows.Remove(DataGridView2.SelectedRows(0))
+        End If
+    End Sub
+
     Private Sub CopyURLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyURLToolStripMenuItem.Click
         Clipboard.SetText(DataGridView2.SelectedRows(0).Cells(1).Value.ToString)
     End Sub
@@ -191,10 +226,9 @@ Partial Public Class summary
             xmlhisdoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
             ' The key is placed inside a single-quoted XPath literal, so it must not contain an
             ' apostrophe. Otherwise the expression cannot be parsed.
-            Dim removableitem As XmlNode = xmlhisdoc.SelectSingleNode("/URL[. = '" + DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString + "']")
+            Dim removableitem As XmlNode = xmlhisdoc.SelectSingleNode("//URL[. = '" + DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString + "']")
             If Not removableitem Is Nothing Then
-                removableitem.ParentNode.ParentNode.RemoveChild(removableitem.ParentNode)
-                removableitem.ParentNode.RemoveAll()
+                removableitem.ParentNode.RemoveChild(removableitem)
                 xmlhisdoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
                 MsgBox("The selected history item has been removed!", MsgBoxStyle.Information)
             End If
@@ -239,14 +273,6 @@ Partial Public Class summary
                     Next
                     My.Settings.historycollection.Clear()
 
-                Else
-                    ' With an empty collection the file is still rewritten with just the root
-                    ' element, but the method exits here. The cache and the grid are then not
-                    ' cleared and no message appears.
-                    .WriteEndDocument()
-                    .Close()
-                    Exit Sub
-
                 End If
 
                 .WriteEndDocument()
@@ -266,6 +292,7 @@ Partial Public Class summary
     Private Sub ClearBookmarksToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearBookmarksToolStripMenuItem.Click
         My.Settings.bkmcollection.Clear()
         My.Settings.Save()
+        DataGridView2.Rows.Clear()
     End Sub
 
     Private Sub ClearDownloadsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearDownloadsToolStripMenuItem.Click
@@ -291,13 +318,6 @@ Partial Public Class summary
                     Next
 
 
-                Else
-                    ' With no cached downloads the writer is closed and the method exits here,
-                    ' which skips the message and the grid clear below.
-                    .WriteEndDocument()
-                    .Close()
-                    Exit Sub
-
                 End If
 
                 .WriteEndDocument()
@@ -316,9 +336,9 @@ Partial Public Class summary
         If downcache.Items.Contains(DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString) Then
             Dim xmldowndoc As New XmlDocument
             xmldowndoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
-            ' "Root/URL" matches URL children of a root element named Root. The same apostrophe
+            ' "//URL" matches the URL elements under the catalog's root. The same apostrophe
             ' rule as for history applies to the key.
-            Dim removeitem As XmlNode = xmldowndoc.SelectSingleNode("Root/URL[. = '" + DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString + "']")
+            Dim removeitem As XmlNode = xmldowndoc.SelectSingleNode("//URL[. = '" + DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString + "']")
             If Not removeitem Is Nothing Then
                 removeitem.ParentNode.RemoveChild(removeitem)
                 xmldowndoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
