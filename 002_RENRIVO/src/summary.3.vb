@@ -246,8 +246,8 @@ Partial Public Class summary
     End Sub
 
     ''' <summary>
-    ''' This rewrites appdata.YHIST from My.Settings.historycollection and then empties that
-    ''' collection. The cache, the grid and the message follow after the Try.
+    ''' This rewrites appdata.YHIST with no entries and empties My.Settings.historycollection.
+    ''' The cache, the grid and the message follow after the Try.
     ''' </summary>
     Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearHistoryToolStripMenuItem.Click
 
@@ -263,14 +263,6 @@ Partial Public Class summary
                 .WriteComment("DORRODEX Weblink Software Engine Rapid 9")
                 .WriteStartElement("User_History_Backup")
                 If My.Settings.historycollection.Count > 0 Then
-                    For Each ei As String In My.Settings.historycollection
-
-                        .WriteStartElement("URL")
-
-                        .WriteString(ei)
-
-                        .WriteEndElement()
-                    Next
                     My.Settings.historycollection.Clear()
 
                 End If

@@ -1,0 +1,49 @@
+<Collection("windows")>
+Public Class SettingsWindowTests
+    Private Shared ReadOnly Property Settings As RENRIVO.My.MySettings
+        Get
+            Return RENRIVO.My.MySettings.Default
+        End Get
+    End Property
+
+    <Fact>
+    Public Sub ChoosingASearchEngineChangesTheSearchString()
+        Dim name = "Engine " & Guid.NewGuid().ToString("N")
+        Settings.searchprovidordb.Add(name)
+        Settings.searchenginestringcollection.Add("http://127.0.0.1:1/search?q=")
+        Try
+            WindowThread.FreshDataFolder()
+            Dim f = WindowThread.Run(Function()
+                                         Dim w As New RENRIVO.settings
+                                         w.Show()
+                                         Return w
+                                     End Function)
+            WindowThread.Run(Sub()
+                                 f.searchengine.SelectedItem = name
+                                 f.Button4.PerformClick()
+                             End Sub)
+            Assert.Equal("http://127.0.0.1:1/search?q=", Settings.currentsearchstring)
+            Assert.Equal(name, Settings.currentsearchengine)
+
+            ' A name that is not in the list leaves no search string.
+            WindowThread.Run(Sub()
+                                 f.searchengine.Items.Add("Unknown")
+                                 f.searchengine.SelectedItem = "Unknown"
+                                 f.Button4.PerformClick()
+                                 f.Close()
+                             End Sub)
+            Assert.Equal("", Settings.currentsearchstring)
+        Finally
+            Settings.searchenginestringcollection.RemoveAt(Settings.searchprovidordb.IndexOf(name))
+            Settings.searchprovidordb.Remove(name)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HomepageCheckTakesKnownDomainsOnly()
+        Assert.True(RENRIVO.settings.isvalidurl("example.com"))
+        Assert.True(RENRIVO.settings.isvalidurl("http://example.com/page"))
+        Assert.False(RENRIVO.settings.isvalidurl("example.invalid"))
+        Assert.False(RENRIVO.settings.isvalidurl("exa mple.com"))
+    End Sub
+End Class

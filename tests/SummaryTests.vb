@@ -1,0 +1,169 @@
+''' <summary>
+''' One STA thread with a message loop for the window tests: the program's default forms (stp,
+''' mainform) are kept per thread, background loaders post back to it, and message boxes the
+''' code shows are closed on it.
+''' </summary>
+Friend NotInheritable Class WindowThread
+    Private Shared ReadOnly gate As New Object
+    Private Shared host As System.Windows.Forms.Control
+
+    Friend Shared Function Run(Of T)(f As Func(Of T)) As T
+        SyncLock gate
+            If host Is Nothing Then
+                Dim ready As New Threading.ManualResetEvent(False)
+                Dim th As New Threading.Thread(
+                    Sub()
+                        host = New System.Windows.Forms.Control()
+                        host.CreateControl()
+                        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+                        AddHandler closer.Tick, Sub()
+                                                    For Each f2 As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToArray()
+                                                        If f2.GetType().Name = "MessageBoxForm" Then f2.Close()
+                                                    Next
+                                                End Sub
+                        closer.Start()
+                        ready.Set()
+                        System.Windows.Forms.Application.Run()
+                    End Sub)
+                th.IsBackground = True
+                th.SetApartmentState(Threading.ApartmentState.STA)
+                th.Start()
+                ready.WaitOne()
+            End If
+        End SyncLock
+        Return CType(host.Invoke(f), T)
+    End Function
+
+    Friend Shared Sub Run(a As Action)
+        Run(Function()
+                a()
+                Return True
+            End Function)
+    End Sub
+
+    Friend Shared Function WaitFor(cond As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim until = Now.AddSeconds(seconds)
+        Do
+            If Run(cond) Then Return True
+            Threading.Thread.Sleep(50)
+        Loop While Now < until
+        Return False
+    End Function
+
+    ''' <summary>The browser's data folder moved to a fresh folder holding the empty catalogs stp makes.</summary>
+    Friend Shared Function FreshDataFolder() As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "weblink-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<User_History_Backup>" & vbLf & "</User_History_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<User_Download_Backup>" & vbLf & "</User_Download_Backup>")
+        Run(Sub() RENRIVO.My.MyProject.Forms.stp.WebSessionProvider1.DataPath = dir)
+        Return dir
+    End Function
+End Class
+
+<Collection("windows")>
+Public Class SummaryTests
+    Private Shared ReadOnly Property Settings As RENRIVO.My.MySettings
+        Get
+            Return RENRIVO.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>Serves a page titled after its path on this machine.</summary>
+    Private Shared Function Serve() As String
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim listener As New Net.HttpListener()
+        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Start()
+        Dim th As New Threading.Thread(
+            Sub()
+                While listener.IsListening
+                    Dim ctx = listener.GetContext()
+                    Dim body = Text.Encoding.UTF8.GetBytes("<html><head><title>Page " & ctx.Request.Url.AbsolutePath.Trim("/"c) & "</title></head><body>text</body></html>")
+                    ctx.Response.ContentType = "text/html"
+                    ctx.Response.OutputStream.Write(body, 0, body.Length)
+                    ctx.Response.Close()
+                End While
+            End Sub)
+        th.IsBackground = True
+        th.Start()
+        Return "http://127.0.0.1:" & port & "/"
+    End Function
+
+    Private Shared Function OpenSummary() As RENRIVO.summary
+        Dim s = WindowThread.Run(Function()
+                                     Dim f As New RENRIVO.summary
+                                     f.Show()
+                                     Return f
+                                 End Function)
+        Assert.True(WindowThread.WaitFor(Function() s.Text <> "Summary - Loading please wait..."))
+        Return s
+    End Function
+
+    Private Shared Function Column(grid As System.Windows.Forms.DataGridView, i As Integer) As List(Of String)
+        Return WindowThread.Run(Function() grid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells(i).Value)).ToList())
+    End Function
+
+    <Fact>
+    Public Sub VisitedPagesAreListedInHistory()
+        WindowThread.FreshDataFolder()
+        Dim site = Serve()
+        Dim tab = WindowThread.Run(Function()
+                                       RENRIVO.My.MyProject.Forms.stp.start(site & "one")
+                                       Return CType(RENRIVO.My.MyProject.Forms.mainform.SelectedTab.Content, RENRIVO.newinstance)
+                                   End Function)
+        Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Page one")))
+        WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "two"))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Page two")))
+
+        Dim s = OpenSummary()
+        Dim addresses = Column(s.DataGridView1, 1)
+        Assert.Contains(site & "one", addresses)
+        Assert.Contains(site & "two", addresses)
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
+    Public Sub BookmarkFromATabIsListedAndRemoved()
+        WindowThread.FreshDataFolder()
+        Dim site = Serve()
+        Dim tab = WindowThread.Run(Function()
+                                       RENRIVO.My.MyProject.Forms.stp.start(site & "mark")
+                                       Return CType(RENRIVO.My.MyProject.Forms.mainform.SelectedTab.Content, RENRIVO.newinstance)
+                                   End Function)
+        Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Page mark")))
+        WindowThread.Run(Sub() tab.ToolStripMenuItem5.PerformClick())
+        Dim before = Settings.bkmcollection.Count
+
+        Dim s = OpenSummary()
+        Dim row = Column(s.DataGridView2, 1).IndexOf(site & "mark")
+        Assert.True(row >= 0)
+        WindowThread.Run(Sub()
+                             s.DataGridView2.Rows(row).Selected = True
+                             s.ToolStripMenuItem3.PerformClick()
+                         End Sub)
+        Assert.Equal(before - 1, Settings.bkmcollection.Count)
+        Assert.DoesNotContain(Settings.bkmcollection.Cast(Of String), Function(b) b.EndsWith(site & "mark"))
+        Assert.DoesNotContain(site & "mark", Column(s.DataGridView2, 1))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
+    Public Sub ClearHistoryEmptiesTheSavedHistory()
+        Dim dir = WindowThread.FreshDataFolder()
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<User_History_Backup>" & vbLf & "  <URL>Old²²http://old.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")
+        Settings.historycollection.Add("Kept²²http://kept.example/²²1/1/2024")
+
+        Dim s = OpenSummary()
+        Assert.Contains("http://old.example/", Column(s.DataGridView1, 1))
+        WindowThread.Run(Sub() s.ClearHistoryToolStripMenuItem.PerformClick())
+
+        Assert.Equal(0, Settings.historycollection.Count)
+        Assert.Empty(Column(s.DataGridView1, 1))
+        Assert.DoesNotContain("<URL>", File.ReadAllText(Path.Combine(dir, "appdata.YHIST")))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+End Class
