@@ -1,6 +1,6 @@
 Imports RENRIVO
 
-<Collection("Forms")>
+<Collection("windows")>
 Public Class BackupTests
     Private ReadOnly s As RENRIVO.My.MySettings = RENRIVO.My.Settings
     Private Const Bookmark As String = "http://localhost/a²²Page A"

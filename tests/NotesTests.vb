@@ -1,6 +1,6 @@
 Imports RENRIVO
 
-<Collection("Forms")>
+<Collection("windows")>
 Public Class NotesTests
 
     <Fact>

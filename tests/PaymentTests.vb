@@ -1,7 +1,7 @@
 Imports RENRIVO
 Imports TELNONEX
 
-<Collection("Forms")>
+<Collection("windows")>
 Public Class PaymentTests
 
     <Fact>
