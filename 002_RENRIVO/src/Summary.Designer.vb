@@ -44,9 +44,9 @@ Partial Public Class summary
         grid.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         grid.BackgroundColor = System.Drawing.Color.White
         grid.ContextMenuStrip = menu
-        grid.Location = New System.Drawing.Point(8, 40)
-        grid.Size = New System.Drawing.Size(768, 362)
-        grid.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
+        grid.Dock = System.Windows.Forms.DockStyle.Fill
+        ' The page's top padding keeps the search row above the grid.
+        grid.Parent.Padding = New System.Windows.Forms.Padding(8, 40, 8, 8)
     End Sub
 
     ' A search box with its placeholder text and the picture that runs the search beside it.
@@ -166,11 +166,11 @@ Partial Public Class summary
         setupsearch(Me.urlTextBox, Me.options, " Search History")
         Me.urlTextBox.Name = "urlTextBox"
         Me.options.Name = "options"
-        setupgrid(Me.DataGridView1, Me.hismenu, "Title", "Address", "Visited")
-        Me.DataGridView1.Name = "DataGridView1"
         Me.TabPage1.Controls.Add(Me.urlTextBox)
         Me.TabPage1.Controls.Add(Me.options)
         Me.TabPage1.Controls.Add(Me.DataGridView1)
+        setupgrid(Me.DataGridView1, Me.hismenu, "Title", "Address", "Visited")
+        Me.DataGridView1.Name = "DataGridView1"
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Text = "History"
         Me.TabPage1.UseVisualStyleBackColor = True
@@ -180,8 +180,6 @@ Partial Public Class summary
         setupsearch(Me.TextBox1, Me.PictureBox1, " Search Bookmarks")
         Me.TextBox1.Name = "TextBox1"
         Me.PictureBox1.Name = "PictureBox1"
-        setupgrid(Me.DataGridView2, Me.bkmmenu, "Title", "Address")
-        Me.DataGridView2.Name = "DataGridView2"
         Me.LinkLabel1.AutoSize = True
         Me.LinkLabel1.Location = New System.Drawing.Point(350, 13)
         Me.LinkLabel1.Name = "LinkLabel1"
@@ -200,6 +198,8 @@ Partial Public Class summary
         Me.TabPage2.Controls.Add(Me.LinkLabel2)
         Me.TabPage2.Controls.Add(Me.LinkLabel3)
         Me.TabPage2.Controls.Add(Me.DataGridView2)
+        setupgrid(Me.DataGridView2, Me.bkmmenu, "Title", "Address")
+        Me.DataGridView2.Name = "DataGridView2"
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Text = "Bookmarks"
         Me.TabPage2.UseVisualStyleBackColor = True
@@ -209,8 +209,6 @@ Partial Public Class summary
         setupsearch(Me.TextBox2, Me.PictureBox2, " Search Downloads")
         Me.TextBox2.Name = "TextBox2"
         Me.PictureBox2.Name = "PictureBox2"
-        setupgrid(Me.DataGridView3, Me.downmenu, "File", "Address", "Downloaded")
-        Me.DataGridView3.Name = "DataGridView3"
         Me.ProgressBar1.Location = New System.Drawing.Point(350, 10)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(200, 22)
@@ -222,6 +220,8 @@ Partial Public Class summary
         Me.TabPage3.Controls.Add(Me.ProgressBar1)
         Me.TabPage3.Controls.Add(Me.Label2)
         Me.TabPage3.Controls.Add(Me.DataGridView3)
+        setupgrid(Me.DataGridView3, Me.downmenu, "File", "Address", "Downloaded")
+        Me.DataGridView3.Name = "DataGridView3"
         Me.TabPage3.Name = "TabPage3"
         Me.TabPage3.Text = "Downloads"
         Me.TabPage3.UseVisualStyleBackColor = True
@@ -231,11 +231,11 @@ Partial Public Class summary
         setupsearch(Me.TextBox3, Me.PictureBox3, " Search Notes")
         Me.TextBox3.Name = "TextBox3"
         Me.PictureBox3.Name = "PictureBox3"
-        setupgrid(Me.DataGridView4, Me.notesmenu, "Title", "Note")
-        Me.DataGridView4.Name = "DataGridView4"
         Me.TabPage4.Controls.Add(Me.TextBox3)
         Me.TabPage4.Controls.Add(Me.PictureBox3)
         Me.TabPage4.Controls.Add(Me.DataGridView4)
+        setupgrid(Me.DataGridView4, Me.notesmenu, "Title", "Note")
+        Me.DataGridView4.Name = "DataGridView4"
         Me.TabPage4.Name = "TabPage4"
         Me.TabPage4.Text = "Notes"
         Me.TabPage4.UseVisualStyleBackColor = True
