@@ -1,4 +1,5 @@
 Imports TELNONEX
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class CryptoTests
    ' The key every form of the browser holds as its paskey.

@@ -36,7 +36,7 @@ Partial Public Class newinstance
                 selectedemailaddress = e.Info.SelectionText.ToString
                 MailtToemailToolStripMenuItem.Text = MailtToemailToolStripMenuItem.Text.Replace("$email", selectedemailaddress)
                 emailinkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
-            ElseIf isvalidurl(e.Info.SelectionText.ToLower.ToString) Then
+            ElseIf settings.isvalidurl(e.Info.SelectionText.ToLower.ToString) Then
                 selectedurlcoontext = e.Info.SelectionText.ToLower
                 contentmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             Else

@@ -147,7 +147,7 @@ Partial Public Class newinstance
     ''' to open corresponding key
     ''' </summary>
     ''' <remarks></remarks>
-    Dim paskey As String
+    Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
     ''' <summary>
     ''' This stays Nothing until assigned, because the declaration creates no instance.
     ''' </summary>
@@ -212,5 +212,240 @@ Partial Public Class newinstance
     ''' already locked. It fails when the process is not on the interactive desktop.
     ''' </summary>
     Private Declare Function LockWorkStation Lib "user32.dll" () As Long
+
+    Public Sub New()
+        Me.New(False, False)
+    End Sub
+
+    ''' <summary>
+    ''' isChild: opened by a page (popup, private tab); isapp: an app window without the toolbar.
+    ''' </summary>
+    Public Sub New(ByVal isChild As Boolean, ByVal isapp As Boolean)
+        InitializeComponent()
+        _IsChild = isChild
+        _isapp = isapp
+        _crypto = New Crypto
+        defzoom = 100
+        toolbarBackground.Visible = Not isapp
+        IWebViewBindingSource.DataSource = WebControl1
+        urlTextBox.AutoCompleteCustomSource.AddRange(My.Settings.visitedurls.Cast(Of String).ToArray)
+        urlTextBox.AutoCompleteSource = AutoCompleteSource.CustomSource
+    End Sub
+
+    ReadOnly Property IsChild() As Boolean
+        Get
+            Return _IsChild
+        End Get
+    End Property
+
+    ReadOnly Property Isapp() As Boolean
+        Get
+            Return _isapp
+        End Get
+    End Property
+
+    Private Sub getimageattributes(x As Integer, y As Integer)
+        imagex = x
+        imagey = y
+    End Sub
+
+    ''' <summary>
+    ''' Bookmarks are kept as "title²²address" in bkmcollection; the star follows the state.
+    ''' </summary>
+    Private Function findbkm() As String
+        For Each b As String In My.Settings.bkmcollection
+            If b.Substring(b.LastIndexOf("²²") + 2) = WebControl1.Source.ToString Then Return b
+        Next
+        Return Nothing
+    End Function
+
+    Private Sub bkmunbkm()
+        Dim b As String = findbkm()
+        If b Is Nothing Then
+            My.Settings.bkmcollection.Add(WebControl1.Title & "²²" & WebControl1.Source.ToString)
+        Else
+            My.Settings.bkmcollection.Remove(b)
+        End If
+        My.Settings.Save()
+        bkm.Image = If(findbkm() Is Nothing, My.Resources.bkm_unactive, My.Resources.bkm_active)
+    End Sub
+
+    ''' <summary>
+    ''' What the address bar goes to: an address as typed, a host, a bare word with the default
+    ''' domain ending, else a search with the current engine.
+    ''' </summary>
+    Friend Shared Function addressof_input(ByVal text As String) As String
+        text = text.Trim
+        If text.Contains("://") OrElse text.StartsWith("data:") OrElse text.StartsWith("about:") OrElse text.StartsWith("mailto:") Then Return text
+        If text <> "" AndAlso Not text.Contains(" ") Then
+            If text.Contains(".") OrElse text.Contains(":") Then Return "http://" & text
+            Return "http://" & text & My.Settings.defdomainend
+        End If
+        Return My.Settings.currentsearchstring & Uri.EscapeDataString(text)
+    End Function
+
+    Private Sub urlTextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles urlTextBox.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            Try
+                WebControl1.Source = New Uri(addressof_input(urlTextBox.Text))
+            Catch ex As UriFormatException
+                WebControl1.Source = New Uri(My.Settings.currentsearchstring & Uri.EscapeDataString(urlTextBox.Text))
+            End Try
+        End If
+    End Sub
+
+    Private Sub urlTextBox_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles urlTextBox.PreviewKeyDown
+        If e.KeyCode = Keys.Enter Then e.IsInputKey = True
+    End Sub
+
+    Private Sub urlTextBox_TextChanged(sender As Object, e As EventArgs) Handles urlTextBox.TextChanged
+        ToolTip1.SetToolTip(urlTextBox, urlTextBox.Text)
+    End Sub
+
+    Private Sub urlTextBox_DragDrop(sender As Object, e As DragEventArgs) Handles urlTextBox.DragDrop, toolbarBackground.DragDrop
+        Dim t As String = e.Data.GetData(DataFormats.Text)
+        If t <> Nothing Then
+            urlTextBox.Text = t
+            WebControl1.Source = New Uri(addressof_input(t))
+        End If
+    End Sub
+
+    Private Sub urlTextBox_DragEnter(sender As Object, e As DragEventArgs) Handles urlTextBox.DragEnter, toolbarBackground.DragEnter
+        If e.Data.GetDataPresent(DataFormats.Text) Then e.Effect = DragDropEffects.Copy
+    End Sub
+
+    Private Sub backButton_Click(sender As Object, e As EventArgs) Handles backButton.Click
+        WebControl1.GoBack()
+    End Sub
+
+    Private Sub forwardButton_Click(sender As Object, e As EventArgs) Handles forwardButton.Click
+        WebControl1.GoForward()
+    End Sub
+
+    Private Sub options_Click(sender As Object, e As EventArgs) Handles options.Click
+        panelmenu.Show(options, New Point(0, options.Height))
+    End Sub
+
+    Private Sub bkm_Click(sender As Object, e As EventArgs) Handles bkm.Click
+        bkmunbkm()
+    End Sub
+
+    Private Sub loadunload_Click(sender As Object, e As EventArgs) Handles loadunload.Click
+        If WebControl1.IsLoading Then
+            WebControl1.Stop()
+        Else
+            reload()
+        End If
+    End Sub
+
+    Private Sub loadunload_MouseEnter(sender As Object, e As EventArgs) Handles loadunload.MouseEnter
+        loadunload.BackgroundImage = My.Resources.ButtonHoverBackground
+    End Sub
+
+    Private Sub loadunload_MouseLeave(sender As Object, e As EventArgs) Handles loadunload.MouseLeave
+        loadunload.BackgroundImage = Nothing
+    End Sub
+
+    Private Sub WebControl1_LoadingFrame(sender As Object, e As LoadingFrameEventArgs) Handles WebControl1.LoadingFrame
+        If e.IsMainFrame Then
+            loading.Show()
+            loadunload.Image = My.Resources.stop_loading
+            ToolTip1.SetToolTip(loadunload, "Stop")
+            linkhovertext.Text = e.Url.ToString
+            linkhover.Show()
+        End If
+    End Sub
+
+    Private Sub WebControl1_AddressChanged(sender As Object, e As UrlEventArgs) Handles WebControl1.AddressChanged
+        urlTextBox.Text = e.Url.ToString
+        secure.Image = If(e.Url.Scheme = "https", If(WebControl1.HasCertificateError, My.Resources.unsecure, My.Resources.page_secure), My.Resources.page_normal)
+    End Sub
+
+    Private Sub WebControl1_TitleChanged(sender As Object, e As TitleChangedEventArgs) Handles WebControl1.TitleChanged
+        Me.Text = e.Title
+    End Sub
+
+    ''' <summary>
+    ''' A finished page: toolbar state, the visit recorded (not in private tabs or source view),
+    ''' autofill offered and filled, compression started.
+    ''' </summary>
+    Private Sub WebControl1_LoadingFrameComplete(sender As Object, e As FrameEventArgs) Handles WebControl1.LoadingFrameComplete
+        If Not e.IsMainFrame Then Exit Sub
+        loading.Hide()
+        linkhover.Hide()
+        loadunload.Image = My.Resources.reload
+        ToolTip1.SetToolTip(loadunload, "Reload Page")
+        backButton.Image = If(WebControl1.CanGoBack, My.Resources.BackActive, My.Resources.back_unactive)
+        forwardButton.Image = If(WebControl1.CanGoForward, My.Resources.ForwardActive, My.Resources.forward_unactive)
+        bkm.Image = If(findbkm() Is Nothing, My.Resources.bkm_unactive, My.Resources.bkm_active)
+        Dim url As String = WebControl1.Source.ToString
+        If url.StartsWith("http") AndAlso Not isprivate AndAlso Not WebControl1.IsSourceView AndAlso url <> previousurl Then
+            My.Settings.historycollection.Add(WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)
+            If Not My.Settings.visitedurls.Contains(url) Then
+                My.Settings.visitedurls.Add(url)
+                urlTextBox.AutoCompleteCustomSource.Add(url)
+            End If
+            My.Settings.Save()
+        End If
+        previousurl = url
+        autofillurl = WebControl1.Source
+        If My.Settings.afenabled AndAlso WebControl1.IsJavascriptEnabled AndAlso url.StartsWith("http") Then
+            WebControl1.ExecuteJavascript(JS_AUTOFILL)
+            For Each row As DataRow In My.Settings.af.Rows
+                If row(0).ToString = autofillurl.Host Then
+                    Dim p As String = _crypto.DecryptStringFromBase64String(row(2).ToString, "YRCG", _crypto.gkey(paskey))
+                    WebControl1.ExecuteJavascript("document.getElementById('" & row(3).ToString & "').value='" & Replace(Replace(row(1).ToString, "\", "\\"), "'", "\'") & "';document.getElementById('" & row(4).ToString & "').value='" & Replace(Replace(p, "\", "\\"), "'", "\'") & "';")
+                End If
+            Next
+        End If
+        If My.Settings.compressmode <> 0 Then compressoractivate.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' A target=_blank link opens in a new tab; a script popup opens in a popup window unless
+    ''' the popup blocker is on.
+    ''' </summary>
+    Private Sub WebControl1_ShowCreatedWebView(sender As Object, e As ShowCreatedWebViewEventArgs) Handles WebControl1.ShowCreatedWebView
+        If e.IsPopup AndAlso Not e.IsUserSpecsOnly Then
+            If My.Settings.popupblocker Then
+                NotificationManager.Show(WebControl1, "A popup was blocked: " & e.TargetURL.ToString, Color.DarkOrange, 4000)
+            Else
+                Dim pw As New popup(True)
+                pw.WebSessionProvider1 = MainWebSessionProvider
+                pw.WebControl1.Source = e.TargetURL
+                pw.Show()
+            End If
+        Else
+            stp.start(e.TargetURL.ToString)
+        End If
+    End Sub
+
+    Private Sub closenotificationbox_Click(sender As Object, e As EventArgs) Handles closenotificationbox.Click, LinkLabel1.Click, notificationout.Tick
+        notificationout.Stop()
+        notificationbox.Hide()
+    End Sub
+
+    Private Sub closenotificationbox_MouseEnter(sender As Object, e As EventArgs) Handles closenotificationbox.MouseEnter
+        closenotificationbox.Image = My.Resources.ChromeCloseHover
+    End Sub
+
+    Private Sub closenotificationbox_MouseLeave(sender As Object, e As EventArgs) Handles closenotificationbox.MouseLeave
+        closenotificationbox.Image = My.Resources.ChromeClose
+    End Sub
+
+    ''' <summary>
+    ''' The link-hover bubble steps aside to the other corner when the mouse reaches it.
+    ''' </summary>
+    Private Sub linkhover_MouseEnter(sender As Object, e As EventArgs) Handles linkhover.MouseEnter, linkhovertext.MouseEnter, linkhovertext.Click
+        linkhover.Left = If(linkhover.Left = 0, ClientSize.Width - linkhover.Width, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Reports a login form's fields and values through an alert when the form is submitted.
+    ''' </summary>
+    Private Const JS_AUTOFILL As String = "(function(){var f=document.getElementsByTagName('input'),e=null,p=null;" & _
+        "for(var i=0;i<f.length;i++){var t=(f[i].type||'').toLowerCase();if(t=='password'&&!p)p=f[i];else if((t=='email'||t=='text')&&!e)e=f[i];}" & _
+        "if(e&&p)document.onsubmit=function(){alert('YRCG-AUTOFILL-NFO-STARTID-INFOAHEAD('+e.id+'²²'+p.id+')['+e.value+'²²'+p.value+']');};})();"
 
 End Class
