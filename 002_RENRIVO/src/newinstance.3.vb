@@ -664,7 +664,7 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub ToolStripMenuItem12_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem12_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem12.Click
 
         ' The app dialog starts out filled with the page title, the desktop folder and the page's
         ' absolute address.

@@ -27,9 +27,8 @@ Public Class saveasapp
     Private Function CreateShortCut(url As String, ByVal shortcutName As String, ByVal creationDir As String, ByVal targetFullpath As String, ByVal workingDir As String, ByVal iconFile As String, ByVal iconNumber As Integer) As Boolean
         Try
             Dim searchvars As String = Nothing
-            ' SelectedIndex 0 is the non-editable entry. Any other value, including -1 when
-            ' nothing is chosen, adds edit=true.
-            If ComboBox1.SelectedIndex = 0 Then
+            ' SelectedIndex 0 is the non-editable entry, also the default when nothing is chosen.
+            If ComboBox1.SelectedIndex <= 0 Then
                 searchvars = "RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var="
             Else
                 searchvars = "RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var="
@@ -47,7 +46,7 @@ Public Class saveasapp
 
             End If
             Dim objShell As Object = CreateObject("WScript.Shell")
-            Dim lnk As IWshRuntimeLibrary.IWshShortcut = objShell.CreateShortcut(creationDir & "\" & shortcutName & ".lnk")
+            Dim lnk As IWshRuntimeLibrary.IWshShortcut = objShell.CreateShortcut(IO.Path.Combine(creationDir, shortcutName & ".lnk"))
             lnk.TargetPath = targetFullpath
             lnk.WindowStyle = 1
             ' The address goes last, after the var= key of the fixed prefix.
@@ -151,7 +150,7 @@ Public Class saveasapp
                 If CheckBox1.CheckState = CheckState.Checked Then
                     ' This path must match the one CreateShortCut builds from the same folder and
                     ' name.
-                    PinUnpinTaskBar(savepath.Text & "\" & appname.Text & ".lnk", True)
+                    PinUnpinTaskBar(IO.Path.Combine(savepath.Text, appname.Text & ".lnk"), True)
                     stringg = "The Application has been succesfully saved & pinned to the taskbar!"
                 End If
             End If
