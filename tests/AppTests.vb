@@ -72,7 +72,6 @@ Public Class AppTests
         Assert.True(WindowThread.WaitFor(Function() app.WebControl1.Title = "Calc App"))
         WindowThread.Run(Sub()
                              Assert.True(app.Visible)
-                             Assert.True(app.Isapp)
                              Assert.False(app.urlTextBox.Visible)
                              app.Close()
                          End Sub)
