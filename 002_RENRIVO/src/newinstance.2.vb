@@ -223,10 +223,9 @@ Partial Public Class newinstance
                 pageinfo.issuedto.ForeColor = System.Drawing.Color.DimGray
             End If
 
-            ' With JavaScript disabled, a stays Nothing and the count below throws, so the error
-            ' box is shown in place of the dialog.
+            ' With JavaScript disabled, a stays empty and no cookies are counted.
             Dim scrptin = "document.cookie"
-            Dim a As String = Nothing
+            Dim a As String = ""
             If WebControl1.IsJavascriptEnabled = True Then
                 a = WebControl1.ExecuteJavascriptWithResult(scrptin)
             End If

@@ -379,6 +379,8 @@ Partial Public Class newinstance
         backButton.Image = If(WebControl1.CanGoBack, My.Resources.BackActive, My.Resources.back_unactive)
         forwardButton.Image = If(WebControl1.CanGoForward, My.Resources.ForwardActive, My.Resources.forward_unactive)
         bkm.Image = If(findbkm() Is Nothing, My.Resources.bkm_unactive, My.Resources.bkm_active)
+        If WebControl1.HasCertificateError Then securityerror.siteurl.Text = WebControl1.Source.ToString
+        If WebControl1.HasCertificateError AndAlso securityerror.ShowDialog() <> DialogResult.Yes Then WebControl1.GoBack() : Exit Sub
         Dim url As String = WebControl1.Source.ToString
         If url.StartsWith("http") AndAlso Not isprivate AndAlso Not WebControl1.IsSourceView AndAlso url <> previousurl Then
             My.Settings.historycollection.Add(WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)

@@ -122,11 +122,12 @@ Namespace Core
 
         ''' <param name="startDownload">Called on the worker for a response that isn't a page, with the item to save it as;
         ''' False drops it. Without it such a response is read like a page (an image to copy).</param>
-        Public Function Fetch(url As Uri, store As SessionStore, prefs As WebPreferences, useCache As Boolean, startDownload As Func(Of DownloadItem, Boolean)) As Response
+        ''' <param name="post">A form's url-encoded body to send with method POST, else Nothing.</param>
+        Public Function Fetch(url As Uri, store As SessionStore, prefs As WebPreferences, useCache As Boolean, startDownload As Func(Of DownloadItem, Boolean), Optional post As String = Nothing) As Response
             Select Case url.Scheme
                 Case "http", "https"
                     Dim cached = If(useCache, store.ReadCache(url), Nothing)
-                    Return If(cached, FetchHttp(url, store, prefs, startDownload))
+                    Return If(cached, FetchHttp(url, store, prefs, startDownload, post))
                 Case "file"
                     Dim file = url.LocalPath
                     If Not IO.File.Exists(file) Then Return Response.Fail(url, NetError.FileNotFound)
@@ -164,7 +165,7 @@ Namespace Core
             Next
         End Sub
 
-        Private Function FetchHttp(url As Uri, store As SessionStore, prefs As WebPreferences, startDownload As Func(Of DownloadItem, Boolean)) As Response
+        Private Function FetchHttp(url As Uri, store As SessionStore, prefs As WebPreferences, startDownload As Func(Of DownloadItem, Boolean), post As String) As Response
             Dim r As New Response With {.Url = url}
             request = CType(WebRequest.Create(url), HttpWebRequest)
             With request
@@ -192,6 +193,14 @@ Namespace Core
             End With
             Dim resp As HttpWebResponse
             Try
+                If post IsNot Nothing Then
+                    request.Method = "POST"
+                    request.ContentType = "application/x-www-form-urlencoded"
+                    Dim data = Encoding.ASCII.GetBytes(post)
+                    Using s = request.GetRequestStream
+                        s.Write(data, 0, data.Length)
+                    End Using
+                End If
                 resp = CType(request.GetResponse, HttpWebResponse)
             Catch ex As WebException When ex.Response IsNot Nothing
                 resp = CType(ex.Response, HttpWebResponse)

@@ -1,11 +1,13 @@
 ' Stand-in for the Awesomium web engine (a renderer, not rebuilt): a loaded page, parsed with
-' HtmlAgilityPack and laid out as readable text (links, images and input fields as marked spans).
+' HtmlAgilityPack and laid out as readable text (links, images, input fields and submit buttons as
+' marked spans); a form's fields give the address and body of its submission.
 Namespace Core
 
     Friend Enum SpanKind
         Link
         Image
         Input
+        Submit
     End Enum
 
     ''' <summary>A stretch of the page's text that stands for an element.</summary>
@@ -86,6 +88,23 @@ Namespace Core
             Return Values.Keys.FirstOrDefault(Function(n) n.Id = id)
         End Function
 
+        ''' <summary>The address a form is sent to and, for method post, its body (else Nothing):
+        ''' its named fields (checked boxes only) url-encoded.</summary>
+        Public Function Submission(form As HtmlAgilityPack.HtmlNode, ByRef body As String) As Uri
+            Dim fields = Values.Keys.Where(Function(n) n.Ancestors("form").FirstOrDefault Is form AndAlso n.GetAttributeValue("name", "") <> "" AndAlso Not n.Attributes.Contains("disabled"))
+            fields = fields.Where(Function(n) Not {"submit", "image", "button", "reset", "file"}.Contains(n.GetAttributeValue("type", "").ToLowerInvariant))
+            fields = fields.Where(Function(n) Not {"checkbox", "radio"}.Contains(n.GetAttributeValue("type", "").ToLowerInvariant) OrElse n.Attributes.Contains("checked"))
+            Dim query = String.Join("&", fields.Select(Function(n) Uri.EscapeDataString(n.GetAttributeValue("name", "")) & "=" & Uri.EscapeDataString(Values(n))))
+            Dim action = Resolve(form.GetAttributeValue("action", ""))
+            If action Is Nothing Then action = Url
+            body = Nothing
+            If form.GetAttributeValue("method", "get").ToLowerInvariant = "post" Then
+                body = query
+                Return action
+            End If
+            Return New Uri(action.GetLeftPart(UriPartial.Path) & "?" & query)
+        End Function
+
         Public Function SpansAt(index As Integer) As IEnumerable(Of Span)
             Return Spans.Where(Function(s) s.Contains(index))
         End Function
@@ -122,7 +141,10 @@ Namespace Core
                     Dim type = node.GetAttributeValue("type", "text").ToLowerInvariant
                     Select Case type
                         Case "hidden"
-                        Case "submit", "button", "reset", "image"
+                        Case "submit", "image"
+                            AddSpan(sb, SpanKind.Submit, node, "[" & node.GetAttributeValue("value", type) & "]", Nothing, 0)
+                            sb.Append(" ")
+                        Case "button", "reset"
                             sb.Append("[" & node.GetAttributeValue("value", type) & "] ")
                         Case "checkbox", "radio"
                             sb.Append(If(node.Attributes.Contains("checked"), "[x] ", "[ ] "))
@@ -145,6 +167,9 @@ Namespace Core
             For Each child In node.ChildNodes
                 Walk(child, sb, pre OrElse name = "pre")
             Next
+            If name = "button" AndAlso node.GetAttributeValue("type", "submit").ToLowerInvariant = "submit" AndAlso sb.Length > start Then
+                Spans.Add(New Span With {.Start = start, .Length = sb.Length - start, .Kind = SpanKind.Submit, .Node = node})
+            End If
             If name = "a" AndAlso node.Attributes.Contains("href") AndAlso sb.Length > start Then
                 Dim href = node.GetAttributeValue("href", "").Trim
                 Dim target = If(href.StartsWith("javascript:", StringComparison.OrdinalIgnoreCase), href, Resolve(href)?.AbsoluteUri)

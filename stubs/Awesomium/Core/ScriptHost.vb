@@ -1,7 +1,8 @@
 ' Stand-in for the Awesomium web engine (a renderer, not rebuilt): runs the scripts the browser
 ' sends to a view in Jint, against a small document: document.cookie, document.charset,
-' document.getElementById(id).value over the page's input fields, and window.find, alert, open,
-' close and print. The page's own scripts are not run.
+' document.getElementById(id) and document.getElementsByTagName('input') over the page's input
+' fields (type, id, value), document.onsubmit (run when the user submits a form), and window.find,
+' alert, open, close and print. The page's own scripts are not run.
 Namespace Core
 
     Friend Class ScriptHost
@@ -51,6 +52,14 @@ Namespace Core
             End Get
         End Property
 
+        ''' <summary>Set by a script; the view calls it when a form is submitted.</summary>
+        Public Property onsubmit As Jint.Native.JsValue
+
+        Public Function getElementsByTagName(name As String) As ScriptElement()
+            If view.Page Is Nothing Then Return {}
+            Return view.Page.Values.Keys.Where(Function(n) n.Name = If(name, "").ToLowerInvariant).Select(Function(n) New ScriptElement(view, n)).ToArray
+        End Function
+
         Public Function getElementById(id As String) As ScriptElement
             Dim n = view.Page?.Input(id)
             Return If(n Is Nothing, Nothing, New ScriptElement(view, n))
@@ -70,6 +79,12 @@ Namespace Core
         Public ReadOnly Property id As String
             Get
                 Return node.Id
+            End Get
+        End Property
+
+        Public ReadOnly Property type As String
+            Get
+                Return If(node.Name = "textarea", "textarea", node.GetAttributeValue("type", "text").ToLowerInvariant)
             End Get
         End Property
 

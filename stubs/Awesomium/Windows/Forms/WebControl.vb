@@ -1,6 +1,7 @@
 ' Stand-in for the Awesomium web engine (a renderer, not rebuilt): the view control. It loads
 ' pages on a worker thread, raises the engine's events on the UI thread and shows a page as its
-' readable text in a read-only, selectable text box (links blue: a click follows them).
+' readable text in a read-only, selectable text box (links blue: a click follows them). Input
+' fields take typed keys; Enter in a field or a click on a submit button submits its form.
 Namespace Windows.Forms
 
     Public Class WebSelection
@@ -86,7 +87,7 @@ Namespace Windows.Forms
                 Return _Source
             End Get
             Set(value As Uri)
-                If value IsNot Nothing Then Load(value, -1, False, Nothing)
+                If value IsNot Nothing Then Load(value, -1, False, Nothing, Nothing)
             End Set
         End Property
         Private _Source As Uri
@@ -148,7 +149,8 @@ Namespace Windows.Forms
         End Property
 
         ''' <summary>Starts a load. entry: the history entry it goes to, or -1 for a new one.</summary>
-        Private Sub Load(url As Uri, entry As Integer, useCache As Boolean, html As String)
+        ''' post: the body of a form sent with method post, else Nothing.
+        Private Sub Load(url As Uri, entry As Integer, useCache As Boolean, html As String, post As String)
             loading?.Abort()
             Dim f As New Fetcher
             loading = f
@@ -161,17 +163,22 @@ Namespace Windows.Forms
                 ui.Post(Sub(s) Finish(f, r, entry, html), Nothing)
                 Return
             End If
-            Dim store = SessionStore.For(DataPath)
-            Dim prefs = Preferences
-            Task.Run(Sub()
-                         Dim r As Response
-                         Try
-                             r = f.Fetch(url, store, prefs, useCache, AddressOf StartDownload)
-                         Catch ex As Exception
-                             r = Response.Fail(url, NetError.Failed)
-                         End Try
-                         ui.Post(Sub(s) Finish(f, r, entry, Nothing), Nothing)
-                     End Sub)
+            ' The fetch starts once the caller's code has run: a view whose Source is set before its
+            ' session's DataPath and Preferences loads with them, as the engine creates its view later.
+            ui.Post(Sub(s0)
+                        If f IsNot loading Then Return
+                        Dim store = SessionStore.For(DataPath)
+                        Dim prefs = Preferences
+                        Task.Run(Sub()
+                                     Dim r As Response
+                                     Try
+                                         r = f.Fetch(url, store, prefs, useCache, AddressOf StartDownload, post)
+                                     Catch ex As Exception
+                                         r = Response.Fail(url, NetError.Failed)
+                                     End Try
+                                     ui.Post(Sub(s) Finish(f, r, entry, Nothing), Nothing)
+                                 End Sub)
+                    End Sub, Nothing)
         End Sub
 
         Private Function StartDownload(item As DownloadItem) As Boolean
@@ -228,16 +235,16 @@ Namespace Windows.Forms
         ''' <summary>Shows html as a page (a data: address).</summary>
         Public Function LoadHTML(html As String) As Boolean
             Dim data = "data:text/html;charset=utf-8;base64," & Convert.ToBase64String(Encoding.UTF8.GetBytes(html))
-            Load(New Uri(If(data.Length < 65000, data, "about:blank")), -1, False, html)
+            Load(New Uri(If(data.Length < 65000, data, "about:blank")), -1, False, html, Nothing)
             Return True
         End Function
 
         ''' <summary>Loads the page again from the network (never from the cache).</summary>
         Public Sub Reload(ignoreCache As Boolean)
             If historyIndex >= 0 Then
-                Load(history(historyIndex).Key, historyIndex, False, history(historyIndex).Value)
+                Load(history(historyIndex).Key, historyIndex, False, history(historyIndex).Value, Nothing)
             ElseIf _Source IsNot Nothing Then
-                Load(_Source, -1, False, Nothing)
+                Load(_Source, -1, False, Nothing, Nothing)
             End If
         End Sub
 
@@ -258,11 +265,11 @@ Namespace Windows.Forms
 
         ''' <summary>Back and forward take the page from the cache when it is there.</summary>
         Public Sub GoBack()
-            If CanGoBack Then Load(history(historyIndex - 1).Key, historyIndex - 1, True, history(historyIndex - 1).Value)
+            If CanGoBack Then Load(history(historyIndex - 1).Key, historyIndex - 1, True, history(historyIndex - 1).Value, Nothing)
         End Sub
 
         Public Sub GoForward()
-            If CanGoForward Then Load(history(historyIndex + 1).Key, historyIndex + 1, True, history(historyIndex + 1).Value)
+            If CanGoForward Then Load(history(historyIndex + 1).Key, historyIndex + 1, True, history(historyIndex + 1).Value, Nothing)
         End Sub
 
         Public Sub ZoomIn()
@@ -444,7 +451,12 @@ Namespace Windows.Forms
             Dim link = spans.FirstOrDefault(Function(s) s.Kind = SpanKind.Link AndAlso s.Href IsNot Nothing)
             Dim img = spans.FirstOrDefault(Function(s) s.Kind = SpanKind.Image)
             Dim field = spans.FirstOrDefault(Function(s) s.Kind = SpanKind.Input)
-            If e.Button = MouseButtons.Left AndAlso view.SelectionLength = 0 AndAlso link IsNot Nothing Then
+            Dim submitButton = spans.FirstOrDefault(Function(s) s.Kind = SpanKind.Submit)
+            If e.Button = MouseButtons.Left AndAlso view.SelectionLength = 0 AndAlso submitButton IsNot Nothing Then
+                Submit(submitButton.Node.Ancestors("form").FirstOrDefault)
+            ElseIf e.Button = MouseButtons.Left AndAlso view.SelectionLength = 0 AndAlso field IsNot Nothing AndAlso view.SelectionStart < field.ValueStart Then
+                view.Select(field.Start + field.Length - 1, 0)
+            ElseIf e.Button = MouseButtons.Left AndAlso view.SelectionLength = 0 AndAlso link IsNot Nothing Then
                 If link.Href.StartsWith("javascript:", StringComparison.OrdinalIgnoreCase) Then
                     ExecuteJavascript(Uri.UnescapeDataString(link.Href.Substring(11)))
                 ElseIf Not {"", "_self", "_top", "_parent"}.Contains(link.Node.GetAttributeValue("target", "").ToLowerInvariant) Then
@@ -463,6 +475,35 @@ Namespace Windows.Forms
                 menuNode = spans.Select(Function(s) s.Node).LastOrDefault
                 RaiseEvent ShowContextMenu(Me, New ContextMenuEventArgs(info))
             End If
+        End Sub
+
+        ''' <summary>Runs document.onsubmit, then sends the form's fields to its action.</summary>
+        Private Sub Submit(form As HtmlAgilityPack.HtmlNode)
+            If form Is Nothing Then Return
+            If scripts IsNot Nothing AndAlso IsJavascriptEnabled Then scripts.Run("if(typeof document.onsubmit=='function')document.onsubmit();")
+            Dim body As String = Nothing
+            Dim target = doc.Submission(form, body)
+            Load(target, -1, False, Nothing, body)
+        End Sub
+
+        Private Sub view_KeyDown(sender As Object, e As KeyEventArgs) Handles view.KeyDown
+            Dim field = FieldAtCaret()
+            If field Is Nothing Then Return
+            If e.KeyCode = Keys.Enter Then
+                e.SuppressKeyPress = True
+                Submit(field.Node.Ancestors("form").FirstOrDefault)
+            ElseIf e.KeyCode = Keys.Back AndAlso (view.SelectionLength > 0 OrElse view.SelectionStart > field.ValueStart) Then
+                e.SuppressKeyPress = True
+                If view.SelectionLength = 0 Then view.Select(view.SelectionStart - 1, 1)
+                EditField(field, "")
+            End If
+        End Sub
+
+        Private Sub view_KeyPress(sender As Object, e As KeyPressEventArgs) Handles view.KeyPress
+            Dim field = FieldAtCaret()
+            If field Is Nothing OrElse Char.IsControl(e.KeyChar) Then Return
+            e.Handled = True
+            EditField(field, e.KeyChar)
         End Sub
 
         Private Sub view_MouseClick(sender As Object, e As MouseEventArgs) Handles view.MouseClick

@@ -1,0 +1,89 @@
+Imports System.Reflection
+
+''' <summary>Pages served on this machine for the tests, and clicks on the forms' link labels.</summary>
+Friend Module LocalSite
+    ''' <summary>Serves each request with the html that respond returns; gives the site's address.</summary>
+    Friend Function Serve(respond As Func(Of Net.HttpListenerContext, String)) As String
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim listener As New Net.HttpListener()
+        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Start()
+        Dim th As New Threading.Thread(
+            Sub()
+                While listener.IsListening
+                    Dim ctx = listener.GetContext()
+                    Dim body = Text.Encoding.UTF8.GetBytes(respond(ctx))
+                    ctx.Response.ContentType = "text/html; charset=utf-8"
+                    ctx.Response.OutputStream.Write(body, 0, body.Length)
+                    ctx.Response.Close()
+                End While
+            End Sub)
+        th.IsBackground = True
+        th.Start()
+        Return "http://127.0.0.1:" & port & "/"
+    End Function
+
+    Friend Sub ClickLink(l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(l, {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+    End Sub
+
+    ''' <summary>Runs a on the window thread once the current call has returned (for code that shows a modal dialog).</summary>
+    Friend Sub Later(a As Action)
+        WindowThread.Run(Sub()
+                             Dim t As New Timer With {.Interval = 10}
+                             AddHandler t.Tick, Sub()
+                                                    t.Dispose()
+                                                    a()
+                                                End Sub
+                             t.Start()
+                         End Sub)
+    End Sub
+
+    Friend Function OpenTab(url As String) As RENRIVO.newinstance
+        Return WindowThread.Run(Function()
+                                    RENRIVO.My.MyProject.Forms.stp.start(url)
+                                    Return CType(RENRIVO.My.MyProject.Forms.mainform.SelectedTab.Content, RENRIVO.newinstance)
+                                End Function)
+    End Function
+
+    Friend Function Shown(Of T As Form)() As T
+        Dim f As T = Nothing
+        Assert.True(WindowThread.WaitFor(Function()
+                                             f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
+                                             Return f IsNot Nothing
+                                         End Function))
+        Return f
+    End Function
+End Module
+
+<Collection("windows")>
+Public Class PageInfoTests
+
+    <Fact>
+    Public Sub PageInfoOfAPageServedHereCountsItsCookies()
+        WindowThread.FreshDataFolder()
+        Dim site = LocalSite.Serve(Function(ctx)
+                                       ctx.Response.Headers.Add("Set-Cookie", "session=abc; Path=/")
+                                       ctx.Response.Headers.Add("Set-Cookie", "theme=dark; Path=/")
+                                       Return "<html><head><title>Cookie page</title></head><body>text</body></html>"
+                                   End Function)
+        Dim tab = LocalSite.OpenTab(site & "info")
+        Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Cookie page")))
+
+        WindowThread.Run(Sub() tab.WebControl1.RequestPageInfo())
+        Dim info = LocalSite.Shown(Of RENRIVO.pageinfo)()
+        Assert.Equal({site & "info", "127.0.0.1", "UTF-8", "There are 2 cookies associated on this page", "No security certificate is present", "No autofill information present"},
+                     WindowThread.Run(Function() {info.address.Text, info.host.Text, info.encoding.Text, info.cookies.Text, info.certificatepresent.Text, info.autofill.Text}))
+
+        LocalSite.Later(Sub() LocalSite.ClickLink(info.LinkLabel1))
+        Dim cookies = LocalSite.Shown(Of RENRIVO.showcookie)()
+        Assert.Equal({"session=abc", "theme=dark"}, WindowThread.Run(Function() cookies.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) (CStr(r.Cells(0).Value) & "=" & CStr(r.Cells(1).Value)).Trim).ToArray))
+        WindowThread.Run(Sub()
+                             cookies.Close()
+                             info.Close()
+                         End Sub)
+    End Sub
+End Class
