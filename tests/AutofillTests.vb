@@ -1,29 +1,116 @@
+Imports System.Reflection
 Imports RENRIVO
 
 <Collection("windows")>
 Public Class AutofillTests
+    Private Const LoginPage As String = "<html><head><title>Sign in</title></head><body><form method=""post"" action=""/done"">" &
+        "<input type=""email"" id=""email"" name=""email""><input type=""password"" id=""pwd"" name=""pwd""><input type=""submit"" value=""Sign in""></form></body></html>"
+
+    ''' <summary>Serves the login page; a post to /done is kept in posted.</summary>
+    Private Shared Function LoginSite(posted As List(Of String)) As String
+        Return LocalSite.Serve(Function(ctx)
+                                   If ctx.Request.HttpMethod = "POST" Then
+                                       Using r As New StreamReader(ctx.Request.InputStream)
+                                           SyncLock posted
+                                               posted.Add(ctx.Request.Url.AbsolutePath & " " & r.ReadToEnd())
+                                           End SyncLock
+                                       End Using
+                                       Return "<html><head><title>Welcome</title></head><body>signed in</body></html>"
+                                   End If
+                                   Return LoginPage
+                               End Function)
+    End Function
+
+    Private Shared Function Field(tab As newinstance, id As String) As String
+        Return WindowThread.Run(Function() tab.WebControl1.ExecuteJavascriptWithResult("document.getElementById('" & id & "').value").ToString)
+    End Function
+
+    ''' <summary>Types into the page's field shown as "[name: ", as a user does: keys into the text view.</summary>
+    Private Shared Sub Type(tab As newinstance, name As String, text As String)
+        WindowThread.Run(Sub()
+                             Dim view = CType(tab.WebControl1.Controls(0), TextBoxBase)
+                             view.Select(view.Text.IndexOf("[" & name & ": ") + name.Length + 3, 0)
+                             Dim press = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
+                             For Each c In text
+                                 press.Invoke(view, {New KeyPressEventArgs(c)})
+                             Next
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALoginSubmittedInThePageIsSavedEncryptedAndFilledOnTheNextVisit()
+        WindowThread.FreshDataFolder()
+        Dim s = RENRIVO.My.Settings
+        s.af.Rows.Clear()
+        s.autofillhosts.Clear()
+        s.afenabled = True
+        Dim posted As New List(Of String)
+        Dim site = LoginSite(posted)
+        Dim tab = LocalSite.OpenTab(site & "login")
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in"))
+
+        Type(tab, "email", "me@example.org")
+        Type(tab, "pwd", "it's s3cret")
+        WindowThread.Run(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab.WebControl1.Controls(0), {New KeyEventArgs(Keys.Enter)}))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Welcome" AndAlso tab.passremember.Visible))
+        Assert.Equal({"/done email=me%40example.org&pwd=it%27s%20s3cret"}, posted)
+
+        WindowThread.Run(Sub() LocalSite.ClickLink(tab.LinkLabel3))
+        Dim row = s.af.Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"127.0.0.1", "me@example.org", "email", "pwd"}, {row(0), row(1), row(3), row(4)})
+        Assert.DoesNotContain("s3cret", row(2).ToString)
+        Assert.Contains("127.0.0.1", s.autofillhosts.Cast(Of String))
+
+        WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in"))
+        Assert.Equal({"me@example.org", "it's s3cret"}, {Field(tab, "email"), Field(tab, "pwd")})
+
+        ' Page info tells of the saved login; its list shows the password decrypted, masked.
+        WindowThread.Run(Sub() tab.WebControl1.RequestPageInfo())
+        Dim info = LocalSite.Shown(Of pageinfo)()
+        Assert.Equal("Autofill information is present for this page", WindowThread.Run(Function() info.autofill.Text))
+        LocalSite.Later(Sub() LocalSite.ClickLink(info.LinkLabel2))
+        Dim saved = LocalSite.Shown(Of autofillinformation)()
+        Assert.Equal({"me@example.org", "***********"}, WindowThread.Run(Function() saved.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) {CStr(r.Cells(0).Value), CStr(r.Cells(1).Value)}).ToArray))
+        WindowThread.Run(Sub()
+                             saved.Close()
+                             info.Close()
+                         End Sub)
+    End Sub
 
     <Fact>
     Public Sub AHostRemovedInTheExceptionListIsNoLongerFilled()
+        WindowThread.FreshDataFolder()
         Dim s = RENRIVO.My.Settings
         s.af = New DataTable("Autofill")
         For Each c In {"URL", "Email", "Password", "emailtag", "pwdtag"}
             s.af.Columns.Add(c, GetType(String))
         Next
-        s.af.Rows.Add("localhost", "me@example.org", "x", "email", "pwd")
+        s.af.Rows.Add("127.0.0.1", "me@example.org", "x", "email", "pwd")
         s.af.Rows.Add("example.org", "you@example.org", "y", "email", "pwd")
-        s.af.Rows.Add("localhost", "other@example.org", "z", "email", "pwd")
+        s.af.Rows.Add("127.0.0.1", "other@example.org", "z", "email", "pwd")
         s.autofillhosts.Clear()
-        s.autofillhosts.AddRange({"localhost", "example.org", "localhost"})
+        s.autofillhosts.AddRange({"127.0.0.1", "example.org", "127.0.0.1"})
+        s.afenabled = True
 
-        Dim f As New autofillexception
-        f.Show()
-        Assert.Equal({"localhost", "example.org"}, f.ListBox1.Items.Cast(Of String)().ToArray())
-        f.ListBox1.SelectedItem = "localhost"
-        f.Button1.PerformClick()
+        Dim f = WindowThread.Run(Function()
+                                     Dim x As New autofillexception
+                                     x.Show()
+                                     Return x
+                                 End Function)
+        Assert.Equal({"127.0.0.1", "example.org"}, WindowThread.Run(Function() f.ListBox1.Items.Cast(Of String)().ToArray()))
+        WindowThread.Run(Sub()
+                             f.ListBox1.SelectedItem = "127.0.0.1"
+                             f.Button1.PerformClick()
+                         End Sub)
 
-        Assert.False(s.autofillhosts.Contains("localhost"))
+        Assert.False(s.autofillhosts.Contains("127.0.0.1"))
         Assert.Equal({"example.org"}, s.af.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString).ToArray())
-        Assert.Equal({"example.org"}, f.ListBox1.Items.Cast(Of String)().ToArray())
+        Assert.Equal({"example.org"}, WindowThread.Run(Function() f.ListBox1.Items.Cast(Of String)().ToArray()))
+        WindowThread.Run(Sub() f.Close())
+
+        Dim tab = LocalSite.OpenTab(LoginSite(New List(Of String)) & "login")
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in"))
+        Assert.Equal("", Field(tab, "email"))
     End Sub
 End Class
