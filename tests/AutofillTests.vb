@@ -3,7 +3,7 @@ Imports RENRIVO
 
 <Collection("windows")>
 Public Class AutofillTests
-    Private Const LoginPage As String = "<html><head><title>Sign in</title></head><body><form method=""post"" action=""/done"">" &
+    Private Const LoginPage As String = "<html><head><title>Sign in</title></head><body><form action=""/search""><input type=""text"" id=""q"" name=""q""></form><form method=""post"" action=""/done"">" &
         "<input type=""email"" id=""email"" name=""email""><input type=""password"" id=""pwd"" name=""pwd""><input type=""submit"" value=""Sign in""></form></body></html>"
 
     ''' <summary>Serves the login page; a post to /done is kept in posted.</summary>

@@ -444,10 +444,11 @@ Partial Public Class newinstance
     End Sub
 
     ''' <summary>
-    ''' Reports a login form's fields and values through an alert when the form is submitted.
+    ''' Reports a login form's fields and values through an alert when the form is submitted: the
+    ''' first password field and the text or e-mail field last before it.
     ''' </summary>
-    Private Const JS_AUTOFILL As String = "(function(){var f=document.getElementsByTagName('input'),e=null,p=null;" & _
-        "for(var i=0;i<f.length;i++){var t=(f[i].type||'').toLowerCase();if(t=='password'&&!p)p=f[i];else if((t=='email'||t=='text')&&!e)e=f[i];}" & _
+    Private Const JS_AUTOFILL As String = "(function(){var f=document.getElementsByTagName('input'),e=null,p=null,l=null;" & _
+        "for(var i=0;i<f.length;i++){var t=(f[i].type||'').toLowerCase();if(t=='password'&&!p){p=f[i];e=l;}else if(t=='email'||t=='text')l=f[i];}" & _
         "if(e&&p)document.onsubmit=function(){alert('YRCG-AUTOFILL-NFO-STARTID-INFOAHEAD('+e.id+'²²'+p.id+')['+e.value+'²²'+p.value+']');};})();"
 
 End Class
