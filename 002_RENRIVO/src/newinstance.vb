@@ -379,6 +379,8 @@ Partial Public Class newinstance
         backButton.Image = If(WebControl1.CanGoBack, My.Resources.BackActive, My.Resources.back_unactive)
         forwardButton.Image = If(WebControl1.CanGoForward, My.Resources.ForwardActive, My.Resources.forward_unactive)
         bkm.Image = If(findbkm() Is Nothing, My.Resources.bkm_unactive, My.Resources.bkm_active)
+        If WebControl1.HasCertificateError Then securityerror.siteurl.Text = WebControl1.Source.ToString
+        If WebControl1.HasCertificateError AndAlso securityerror.ShowDialog() <> DialogResult.Yes Then WebControl1.GoBack() : Exit Sub
         Dim url As String = WebControl1.Source.ToString
         If url.StartsWith("http") AndAlso Not isprivate AndAlso Not WebControl1.IsSourceView AndAlso url <> previousurl Then
             My.Settings.historycollection.Add(WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)
@@ -442,10 +444,11 @@ Partial Public Class newinstance
     End Sub
 
     ''' <summary>
-    ''' Reports a login form's fields and values through an alert when the form is submitted.
+    ''' Reports a login form's fields and values through an alert when the form is submitted: the
+    ''' first password field and the text or e-mail field last before it.
     ''' </summary>
-    Private Const JS_AUTOFILL As String = "(function(){var f=document.getElementsByTagName('input'),e=null,p=null;" & _
-        "for(var i=0;i<f.length;i++){var t=(f[i].type||'').toLowerCase();if(t=='password'&&!p)p=f[i];else if((t=='email'||t=='text')&&!e)e=f[i];}" & _
+    Private Const JS_AUTOFILL As String = "(function(){var f=document.getElementsByTagName('input'),e=null,p=null,l=null;" & _
+        "for(var i=0;i<f.length;i++){var t=(f[i].type||'').toLowerCase();if(t=='password'&&!p){p=f[i];e=l;}else if(t=='email'||t=='text')l=f[i];}" & _
         "if(e&&p)document.onsubmit=function(){alert('YRCG-AUTOFILL-NFO-STARTID-INFOAHEAD('+e.id+'²²'+p.id+')['+e.value+'²²'+p.value+']');};})();"
 
 End Class
