@@ -63,6 +63,12 @@ Namespace Windows.Forms
             container?.Add(Me)
         End Sub
 
+        ''' <summary>A view shown with no address set opens the configured home page.</summary>
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            If _Source Is Nothing AndAlso loading Is Nothing AndAlso doc Is Nothing Then GoToHome()
+        End Sub
+
         Private ReadOnly Property DataPath As String
             Get
                 Return session?.DataPath
