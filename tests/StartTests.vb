@@ -1,11 +1,11 @@
 Imports System.Collections.ObjectModel
 Imports System.Net
 Imports System.Reflection
-Imports System.Windows.Forms
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ' Start of the browser (jobs R1, R2) through My.Application's own Startup handler, and the restart
 ' helper reweb.exe run as the program runs it.
+<Collection("windows")>
 Public Class StartTests
 
     ' Runs My.Application's Startup handler with the given command line, as a start of
