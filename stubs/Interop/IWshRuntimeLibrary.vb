@@ -1,6 +1,7 @@
 ' Stand-in for the Windows Script Host object model (no COM here). CreateObject("WScript.Shell")
 ' finds WshShell by its ProgId. A shortcut is saved as a small shell script at the shortcut's own
-' path (extension kept) that starts the target under Mono with the arguments, made executable.
+' path (extension kept) that starts the target under Mono (with MONO_IOMAP=all, as the program
+' is started) with the arguments, made executable.
 Imports System.Runtime.InteropServices
 
 Namespace IWshRuntimeLibrary
@@ -38,7 +39,7 @@ Namespace IWshRuntimeLibrary
 
         Public Sub Save() Implements IWshShortcut.Save
             Dim q = Function(s As String) "'" & s.Replace("'", "'\''") & "'"
-            Dim script = "#!/bin/sh" & vbLf & "# " & Description & vbLf
+            Dim script = "#!/bin/sh" & vbLf & "# " & Description & vbLf & "export MONO_IOMAP=all" & vbLf
             If WorkingDirectory <> "" Then script &= "cd " & q(WorkingDirectory) & vbLf
             script &= "exec mono " & q(TargetPath) & " " & q(Arguments) & " ""$@""" & vbLf
             File.WriteAllText(FullName, script)
