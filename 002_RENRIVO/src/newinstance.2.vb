@@ -34,7 +34,7 @@ Partial Public Class newinstance
         ElseIf e.Info.HasSelection Then
             If IsValidEmailFormat(e.Info.SelectionText) Then
                 selectedemailaddress = e.Info.SelectionText.ToString
-                MailtToemailToolStripMenuItem.Text = MailtToemailToolStripMenuItem.Text.Replace("$email", selectedemailaddress)
+                MailtToemailToolStripMenuItem.Text = "Mailt to $email".Replace("$email", selectedemailaddress)
                 emailinkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             ElseIf settings.isvalidurl(e.Info.SelectionText.ToLower.ToString) Then
                 selectedurlcoontext = e.Info.SelectionText.ToLower
@@ -160,7 +160,7 @@ Partial Public Class newinstance
         urlTextBox.Undo()
     End Sub
 
-    Private Sub RedoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RedoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click
     End Sub
     ''' <summary>
     ''' Counts the occurrences of ch, so "a=1; b=2" with ';' gives 1. The loop throws if value is
@@ -177,7 +177,7 @@ Partial Public Class newinstance
     End Function
 
 
-    Private Sub secure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub secure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles secure.Click
 
         WebControl1.RequestPageInfo()
     End Sub
@@ -349,7 +349,7 @@ Partial Public Class newinstance
         closenotificationpass()
     End Sub
 
-    Private Sub downloadnotification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub downloadnotification_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles downloadnotification.Click
         downloadmanager.Focus()
     End Sub
 

@@ -355,11 +355,11 @@ Partial Public Class newinstance
         zoomshow.Text = "ZOOM " & defzoom & "%"
         zoomshow.Show()
     End Sub
-    Private Sub ToolStripMenuItem10_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem10_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem10.Click
         stp.start(WebControl1.Source.ToString, 1)
     End Sub
 
-    Private Sub ToolStripMenuItem11_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem11_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem11.Click
         printwebpage()
     End Sub
 
@@ -400,17 +400,17 @@ Partial Public Class newinstance
         bkmunbkm()
     End Sub
 
-    Private Sub ViewDownloadsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ViewDownloadsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ViewDownloadsToolStripMenuItem.Click
         summary.TabControl1.SelectedIndex = 2
         summary.Show()
     End Sub
 
-    Private Sub ToolStripMenuItem6_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem6_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem6.Click
         summary.TabControl1.SelectedIndex = 0
         summary.Show()
     End Sub
 
-    Private Sub ToolStripMenuItem9_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem9_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem9.Click
         showfind()
     End Sub
 
@@ -436,27 +436,27 @@ Partial Public Class newinstance
             MsgBox(ef.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
-    Private Sub ToolStripMenuItem7_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem7_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem7.Click
         savepageasclick()
     End Sub
 
-    Private Sub ToolStripMenuItem19_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem19_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem19.Click
         WebControl1.Cut()
     End Sub
 
-    Private Sub ToolStripMenuItem25_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem25_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem25.Click
         WebControl1.CopyImageAt(imagex, imagey)
     End Sub
 
-    Private Sub MailtToemailToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub MailtToemailToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles MailtToemailToolStripMenuItem.Click
 
     End Sub
 
-    Private Sub GmailToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub GmailToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles GmailToolStripMenuItem.Click
         stp.start("https://mail.google.com/mail/?view=cm&fs=1&tf=1&source=mailto&to=" & selectedemailaddress)
     End Sub
 
-    Private Sub DesktopClientToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub DesktopClientToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DesktopClientToolStripMenuItem.Click
         Try
             ' Process.Start opens the mailto link with the shell's registered handler. If none is
             ' found, the failure is reported and added to the logs setting.
@@ -467,11 +467,11 @@ Partial Public Class newinstance
         End Try
     End Sub
 
-    Private Sub CopyURLToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CopyURLToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles CopyURLToolStripMenuItem1.Click
         Clipboard.SetText(selectedurlcoontext.ToString)
     End Sub
 
-    Private Sub ViewsourceOfToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ViewsourceOfToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ViewsourceOfToolStripMenuItem.Click
         Dim ns As Integer
         If selectedurlcoontext.StartsWith("http://") OrElse selectedurlcoontext.StartsWith("https://") Then
             ns = 0
@@ -487,7 +487,7 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub OpenLinkInnewinstanceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub OpenLinkInnewinstanceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenLinkInnewinstanceToolStripMenuItem.Click
         Dim noh As Integer
         ' Same prefixing and lowercasing as for view source, but opened without the second
         ' argument.
@@ -521,39 +521,39 @@ Partial Public Class newinstance
     End Sub
 
 
-    Private Sub ToolStripMenuItem13_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem13_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem13.Click
         Clipboard.SetText(selectedemailaddress)
     End Sub
 
-    Private Sub ToolStripMenuItem17_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem17_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem17.Click
         WebControl1.Copy()
     End Sub
 
-    Private Sub CopyElementHTMLToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CopyElementHTMLToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CopyElementHTMLToolStripMenuItem.Click
         WebControl1.CopyHTML()
     End Sub
 
-    Private Sub ToolStripMenuItem21_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem21_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem21.Click
         WebControl1.Copy()
     End Sub
 
-    Private Sub ToolStripMenuItem22_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem22_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem22.Click
         WebControl1.Paste()
     End Sub
 
-    Private Sub PasteWithStyleToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub PasteWithStyleToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PasteWithStyleToolStripMenuItem.Click
         WebControl1.PasteAndMatchStyle()
     End Sub
 
-    Private Sub ToolStripMenuItem23_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem23_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem23.Click
         WebControl1.Undo()
     End Sub
 
-    Private Sub RedoToolStripMenuItem_Click_1(sender As System.Object, e As System.EventArgs)
+    Private Sub RedoToolStripMenuItem_Click_1(sender As System.Object, e As System.EventArgs) Handles RedoToolStripMenuItem.Click
         WebControl1.Redo()
     End Sub
 
-    Private Sub SelectAllToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub SelectAllToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles SelectAllToolStripMenuItem1.Click
         WebControl1.SelectAll()
     End Sub
 
@@ -664,7 +664,7 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub ToolStripMenuItem12_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripMenuItem12_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem12.Click
 
         ' The app dialog starts out filled with the page title, the desktop folder and the page's
         ' absolute address.
@@ -675,7 +675,7 @@ Partial Public Class newinstance
         ftt.ShowDialog()
     End Sub
 
-    Private Sub textlinkmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub textlinkmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles textlinkmenu.Opening
         If WebControl1.IsSourceView Then
             ViewsourceOfToolStripMenuItem.Enabled = False
 
@@ -686,11 +686,11 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub editmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub editmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles editmenu.Opening
 
     End Sub
 
-    Private Sub zoomshow_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub zoomshow_Click(sender As System.Object, e As System.EventArgs) Handles zoomshow.Click
         WebControl1.ResetZoom()
         ' Resetting the control and the shown figure together keeps the label in step, so one
         ' zoom-in after this shows 120%.
@@ -703,7 +703,7 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub contentmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub contentmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles contentmenu.Opening
         ' In Visual Basic, a string compared with Nothing equals the empty string, so both Nothing
         ' and "" count as no link here.
         If selectedurlcoontext <> Nothing Then
@@ -724,7 +724,7 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub ViewSourceOflinkToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub ViewSourceOflinkToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ViewSourceOflinkToolStripMenuItem.Click
         stp.start(selectedurlcoontext, 1)
     End Sub
 End Class

@@ -12,39 +12,39 @@ Partial Public Class newinstance
     Private WithEvents options As PictureBox
 
 
-    Private Sub OpenlinkToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenlinkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenlinkToolStripMenuItem.Click
         stp.start(selectedurlcoontext)
     End Sub
 
-    Private Sub ToolStripMenuItem24_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem24_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem24.Click
         stp.start(mediasourceurl)
     End Sub
 
-    Private Sub ToolStripMenuItem26_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem26_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem26.Click
         Clipboard.SetText(mediasourceurl)
     End Sub
 
-    Private Sub CopyImageToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopyImageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyImageToolStripMenuItem.Click
         WebControl1.CopyImageAt(imagex, imagey)
     End Sub
 
-    Private Sub CopyImageAddressToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopyImageAddressToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyImageAddressToolStripMenuItem.Click
         Clipboard.SetText(mediasourceurl)
     End Sub
 
-    Private Sub OpenImageInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenImageInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageInnewinstanceToolStripMenuItem.Click
         stp.start(mediasourceurl)
     End Sub
 
-    Private Sub OpenImageLinkInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub OpenImageLinkInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageLinkInnewinstanceToolStripMenuItem.Click
         stp.start(targetlinkprocessor.ToString)
     End Sub
 
-    Private Sub CopyLinklocationToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopyLinklocationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyLinklocationToolStripMenuItem.Click
         Clipboard.SetText(targetlinkprocessor.ToString)
     End Sub
 
-    Private Sub MakeANoteToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub MakeANoteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MakeANoteToolStripMenuItem.Click
         Dim nt As New addnote
         nt.urlTextBox.Text = WebControl1.Title
         nt.RichTextBox1.Text = WebControl1.Selection.Text
@@ -52,46 +52,48 @@ Partial Public Class newinstance
         nt.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem28_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem28_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem28.Click
         stp.start(targetlinkprocessor.ToString)
     End Sub
 
-    Private Sub ToolStripMenuItem30_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem30_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem30.Click
         Clipboard.SetText(targetlinkprocessor.ToString)
     End Sub
 
-    Private Sub ToolStripMenuItem29_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem29_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem29.Click
         stp.adddownload(targetlinkprocessor.ToString)
     End Sub
 
-    Private Sub SaveSelectedURLAsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveSelectedURLAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveSelectedURLAsToolStripMenuItem.Click
         stp.adddownload(targetlinkprocessor.ToString)
     End Sub
 
 
-    Private Sub ToolStripMenuItem14_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem14_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem14.Click
         saveselectionasa()
     End Sub
 
-    Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem18.Click
         saveselectionasa()
     End Sub
 
-    Private Sub SaveImageAsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveImageAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveImageAsToolStripMenuItem.Click
         stp.adddownload(mediasourceurl.ToString)
     End Sub
 
-    Private Sub SaveLinkAsToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SaveLinkAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveLinkAsToolStripMenuItem.Click
         stp.adddownload(targetlinkprocessor.ToString)
     End Sub
 
-    Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem27.Click
         stp.adddownload(mediasourceurl.ToString)
     End Sub
 
     Private Sub WebControl1_LoadingFrameFailed(ByVal sender As Object, ByVal e As Awesomium.Core.LoadingFrameFailedEventArgs) Handles WebControl1.LoadingFrameFailed
         If e.IsMainFrame Then
             linkhover.Hide()
+            loading.Hide()
+            loadunload.Image = My.Resources.reload
             ToolTip1.SetToolTip(loadunload, "Reload Page")
             If e.ErrorCode = -106 Then
                 WebControl1.LoadHTML(My.Settings.notconnected.Replace("$site", e.Url.Host))
@@ -155,7 +157,7 @@ Partial Public Class newinstance
 
     Private Sub checkprotocol(url As String)
         If url.ToString = "weblink://update/" Then
-            stp.BackgroundWorker1.RunWorkerAsync()
+            If Not stp.BackgroundWorker1.IsBusy Then stp.BackgroundWorker1.RunWorkerAsync()
         ElseIf url.ToString = "weblink://signin/" Then
             login_datasync.Show()
         ElseIf url.ToString = "weblink://sethomepage/" Then
@@ -189,7 +191,7 @@ Partial Public Class newinstance
         End If
     End Sub
 
-    Private Sub datasyncmonitor_Tick(sender As Object, e As EventArgs)
+    Private Sub datasyncmonitor_Tick(sender As Object, e As EventArgs) Handles datasyncmonitor.Tick
         If My.Settings.logs.Count <> 0 Then
             notifs.Show()
         Else
@@ -207,15 +209,15 @@ Partial Public Class newinstance
         End If
     End Sub
 
-    Private Sub notifs_Click(sender As Object, e As EventArgs)
+    Private Sub notifs_Click(sender As Object, e As EventArgs) Handles notifs.Click
         errorlog.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripMenuItem20_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem20.Click
         stp.start(My.Settings.currentsearchstring + WebControl1.Selection.Text.ToString)
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
         about.ShowDialog()
     End Sub
 
@@ -223,22 +225,22 @@ Partial Public Class newinstance
         Me.Size = Me.ParentForm.Size
     End Sub
 
-    Private Sub newinstance_ParentChanged(sender As Object, e As EventArgs)
+    Private Sub newinstance_ParentChanged(sender As Object, e As EventArgs) Handles Me.ParentChanged
     End Sub
 
-    Private Sub newinstance_SizeChanged(sender As Object, e As EventArgs)
+    Private Sub newinstance_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
     End Sub
 
-    Private Sub newinstance_TextChanged(sender As Object, e As EventArgs)
+    Private Sub newinstance_TextChanged(sender As Object, e As EventArgs) Handles Me.TextChanged
         Me.Refresh()
     End Sub
 
-    Private Sub ShowNotesToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ShowNotesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowNotesToolStripMenuItem.Click
         summary.TabControl1.SelectedIndex = 3
         summary.Show()
     End Sub
 
-    Private Sub ChooseToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ChooseToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChooseToolStripMenuItem.Click
         Dim trnsprmpt As New translationprompt
         trnsprmpt.urltotranslate = WebControl1.Source.ToString
         If trnsprmpt.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -247,32 +249,32 @@ Partial Public Class newinstance
         End If
     End Sub
 
-    Private Sub HindiToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HindiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HindiToolStripMenuItem.Click
         WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=hi&u=" + WebControl1.Source.ToString)
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
-    Private Sub EnglishToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub EnglishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnglishToolStripMenuItem.Click
         WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=en&u=" + WebControl1.Source.ToString)
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
-    Private Sub GermanToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub GermanToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GermanToolStripMenuItem.Click
         WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=de&u=" + WebControl1.Source.ToString)
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
-    Private Sub SpanishToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub SpanishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SpanishToolStripMenuItem.Click
         WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=es&u=" + WebControl1.Source.ToString)
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
-    Private Sub UrduToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub UrduToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UrduToolStripMenuItem.Click
         WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=ur&u=" + WebControl1.Source.ToString)
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
-    Private Sub FrenchToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FrenchToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FrenchToolStripMenuItem.Click
         WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=fr&u=" + WebControl1.Source.ToString)
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
@@ -434,7 +436,7 @@ Partial Public Class newinstance
         summary.Show()
     End Sub
 
-    Private Sub DataSyncToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DataSyncToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataSyncToolStripMenuItem.Click
         sync.Show()
     End Sub
 
@@ -462,16 +464,16 @@ Partial Public Class newinstance
         settings.Show()
     End Sub
 
-    Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
         stp.start("http://support.example/forum", "This is our forum where you can find answers to your questions, also you can ask about your queries in General section.")
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         mainform.Dispose()
         stp.Close()
     End Sub
 
-    Private Sub AboutWeblinkToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub AboutWeblinkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutWeblinkToolStripMenuItem.Click
         about.Show()
     End Sub
 
@@ -494,12 +496,12 @@ Partial Public Class newinstance
     End Function
 
 
-    Private Sub InsertPaymentInfoToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub InsertPaymentInfoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InsertPaymentInfoToolStripMenuItem.Click
         insrtpinfo()
     End Sub
 
 
-    Private Sub StartBackupManagerToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub StartBackupManagerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StartBackupManagerToolStripMenuItem.Click
         backupmanager.Show()
     End Sub
 

@@ -16,11 +16,11 @@ Partial Public Class newinstance
         NotificationManager.Show(WebControl1, "Print failed with request id: " & e.RequestId & "!", Color.Blue, 5000)
     End Sub
 
-    Private Sub CompressThisPageToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CompressThisPageToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CompressThisPageToolStripMenuItem.Click
         compressopt.ShowDialog()
     End Sub
 
-    Private Sub compressoractivate_Tick(sender As Object, e As EventArgs)
+    Private Sub compressoractivate_Tick(sender As Object, e As EventArgs) Handles compressoractivate.Tick
         ' Mode 2 runs the image script and mode 1 the script-shrinking one; any other mode runs
         ' nothing.
         If My.Settings.compressmode = 2 Then
@@ -39,7 +39,7 @@ Partial Public Class newinstance
         compressoractivate.Enabled = False
     End Sub
 
-    Private Sub compressionnotifier_Click(sender As Object, e As EventArgs)
+    Private Sub compressionnotifier_Click(sender As Object, e As EventArgs) Handles compressionnotifier.Click
         compressopt.ShowDialog()
     End Sub
 End Class

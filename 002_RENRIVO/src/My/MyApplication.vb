@@ -46,10 +46,10 @@ Namespace My
                             ' The edit prefix does not start with this prefix, so the order of
                             ' these two checks does not matter.
                             If Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var=") Then
-                                Dim SessionParam As String = Str.Remove(0, 54)
+                                Dim SessionParam As String = Str.Remove(0, 51)
                                 stp.start(SessionParam, True)
                             ElseIf Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var=") Then
-                                Dim SessionParam As String = Str.Remove(0, 64)
+                                Dim SessionParam As String = Str.Remove(0, 61)
                                 stp.editableapp(SessionParam)
                             Else
                                 ' Any argument without a known prefix is passed on as it is.
@@ -99,10 +99,10 @@ Namespace My
                         If Str = "STARTUP" Then Exit Sub
 
                         If Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var=") Then
-                            Dim SessionParam As String = Str.Remove(0, 54)
+                            Dim SessionParam As String = Str.Remove(0, 51)
                             stp.start(SessionParam, True)
                         ElseIf Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var=") Then
-                            Dim SessionParam As String = Str.Remove(0, 64)
+                            Dim SessionParam As String = Str.Remove(0, 61)
                             stp.editableapp(SessionParam)
                         Else
                             stp.start(Str)
