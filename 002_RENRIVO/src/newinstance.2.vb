@@ -355,12 +355,12 @@ Partial Public Class newinstance
 
 
     ''' <summary>
-    ''' The panel moves in 31-pixel steps, so 62 is reached or left in exactly two steps.
+    ''' The panel moves in 31-pixel steps until it is closed or at least 62 pixels high.
     ''' </summary>
     Private Sub closefind()
 
         find.Show()
-        Do Until find.Height = 0
+        Do Until find.Height <= 0
             find.Height -= 31
             Me.Refresh()
 
@@ -370,7 +370,7 @@ Partial Public Class newinstance
     Private Sub showfind()
 
 
-        Do Until find.Height = 62
+        Do Until find.Height >= 62
             find.Height += 31
             Me.Refresh()
 

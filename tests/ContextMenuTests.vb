@@ -1,0 +1,82 @@
+Imports RENRIVO
+
+' The tab's context menus, translation and notes (jobs R11, R12, R16), right-clicking the page
+' as a user does.
+<Collection("windows")>
+Public Class ContextMenuTests
+
+    <Fact>
+    Public Sub ALinkGetsTheLinkMenuAnEditFieldTheEditMenuAnAddressTheMailMenu()
+        Dim site = Serve()
+        Dim tab = OpenTab(site, "Page home")
+
+        MouseOn(tab, "second page", MouseButtons.Right)
+        Assert.True(WindowThread.Run(Function() tab.linkmenu.Visible AndAlso Not tab.editmenu.Visible))
+        Dim n = WindowThread.Run(Function() RENRIVO.My.Forms.mainform.Tabs.Count)
+        WindowThread.Run(Sub() tab.ToolStripMenuItem28.PerformClick())
+        Assert.Equal(n + 1, WindowThread.Run(Function() RENRIVO.My.Forms.mainform.Tabs.Count))
+        Assert.Equal(site & "two", WindowThread.Run(Function() CType(RENRIVO.My.Forms.mainform.SelectedTab.Content, newinstance).WebControl1.Source.ToString))
+        WindowThread.Run(Sub() RENRIVO.My.Forms.mainform.SelectedTab = RENRIVO.My.Forms.mainform.Tabs.First(Function(t) t.Content Is tab))
+
+        MouseOn(tab, "abc", MouseButtons.Right)
+        Assert.True(WindowThread.Run(Function() tab.editmenu.Visible AndAlso Not tab.linkmenu.Visible))
+        WindowThread.Run(Sub()
+                             tab.editmenu.Close()
+                             Clipboard.SetText("XY")
+                             tab.ToolStripMenuItem22.PerformClick()
+                         End Sub)
+        Assert.Contains("XY", WindowThread.Run(Function() tab.WebControl1.Controls(0).Text))
+        WindowThread.Run(Sub() tab.ToolStripMenuItem23.PerformClick())
+        Assert.DoesNotContain("XY", WindowThread.Run(Function() tab.WebControl1.Controls(0).Text))
+
+        MouseOn(tab, "a@example.org", MouseButtons.Right, True)
+        Assert.Equal("Mailt to a@example.org", WindowThread.Run(Function() tab.MailtToemailToolStripMenuItem.Text))
+        WindowThread.Run(Sub() tab.emailinkmenu.Close())
+        MouseOn(tab, "b@example.net", MouseButtons.Right, True)
+        Assert.Equal("Mailt to b@example.net", WindowThread.Run(Function() tab.MailtToemailToolStripMenuItem.Text))
+        WindowThread.Run(Sub() tab.emailinkmenu.Close())
+    End Sub
+
+    <Fact>
+    Public Sub ASelectionBecomesANoteThatTheSummaryLists()
+        Dim site = Serve()
+        Dim tab = OpenTab(site, "Page home")
+        RENRIVO.My.Settings.notes.Clear()
+        MouseOn(tab, "kittens", MouseButtons.Right, True)
+        Assert.True(WindowThread.Run(Function() tab.contentmenu.Visible AndAlso Not tab.OpenlinkToolStripMenuItem.Enabled))
+        WhenShown(Of addnote)(Sub(f) f.Button1.PerformClick())
+        WindowThread.Run(Sub()
+                             tab.contentmenu.Close()
+                             tab.MakeANoteToolStripMenuItem.PerformClick()
+                         End Sub)
+        Assert.Equal({"Page home²²kittens"}, RENRIVO.My.Settings.notes.Cast(Of String).ToArray)
+
+        Dim s = WindowThread.Run(Function()
+                                     Dim f As New summary
+                                     f.Show()
+                                     Return f
+                                 End Function)
+        Assert.True(WindowThread.WaitFor(Function() s.DataGridView4.Rows.Count = 1))
+        Assert.Equal("kittens", WindowThread.Run(Function() s.DataGridView4.Rows(0).Cells(1).Value))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
+    Public Sub AChosenLanguageTranslatesThePageThroughItsCode()
+        Dim site = Serve()
+        Dim tab = OpenTab(site, "Page home")
+        Dim loads = TabPages.Loads(tab)
+        WhenShown(Of translationprompt)(Sub(f)
+                                            f.ComboBox2.SelectedItem = "German"
+                                            f.Button1.PerformClick()
+                                        End Sub)
+        WindowThread.Run(Sub() tab.ChooseToolStripMenuItem.PerformClick())
+        Assert.Equal("http://translate.google.com/translate?sl=auto&tl=de&u=" & site, loads(0))
+        Assert.True(WindowThread.Run(Function() tab.notificationbox.Visible AndAlso tab.notificationtext.Text.StartsWith("The website has been translated!")))
+
+        Go(tab, site)
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Page home" AndAlso Not tab.WebControl1.IsLoading))
+        WindowThread.Run(Sub() tab.UrduToolStripMenuItem.PerformClick())
+        Assert.Contains("http://translate.google.com/translate?sl=auto&tl=ur&u=" & site, loads)
+    End Sub
+End Class
