@@ -72,7 +72,7 @@ Public Class AppTests
         Assert.True(WindowThread.WaitFor(Function() app.WebControl1.Title = "Calc App"))
         WindowThread.Run(Sub()
                              Assert.True(app.Visible)
-                             Assert.False(app.urlTextBox.Visible)
+                             Assert.True(app.urlTextBox.ReadOnly)
                              app.Close()
                          End Sub)
     End Sub

@@ -7,7 +7,7 @@ Public Class ContextMenuTests
 
     <Fact>
     Public Sub ALinkGetsTheLinkMenuAnEditFieldTheEditMenuAnAddressTheMailMenu()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
 
         MouseOn(tab, "second page", MouseButtons.Right)
@@ -39,7 +39,7 @@ Public Class ContextMenuTests
 
     <Fact>
     Public Sub ASelectionBecomesANoteThatTheSummaryLists()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         RENRIVO.My.Settings.notes.Clear()
         MouseOn(tab, "kittens", MouseButtons.Right, True)
@@ -63,7 +63,7 @@ Public Class ContextMenuTests
 
     <Fact>
     Public Sub AChosenLanguageTranslatesThePageThroughItsCode()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         Dim loads = TabPages.Loads(tab)
         WhenShown(Of translationprompt)(Sub(f)

@@ -15,10 +15,16 @@ Friend Module LocalSite
             Sub()
                 While listener.IsListening
                     Dim ctx = listener.GetContext()
-                    Dim body = Text.Encoding.UTF8.GetBytes(respond(ctx))
-                    ctx.Response.ContentType = "text/html; charset=utf-8"
-                    ctx.Response.OutputStream.Write(body, 0, body.Length)
-                    ctx.Response.Close()
+                    Threading.ThreadPool.QueueUserWorkItem(
+                        Sub(o)
+                            Dim body = Text.Encoding.UTF8.GetBytes(respond(ctx))
+                            ctx.Response.ContentType = "text/html; charset=utf-8"
+                            Try
+                                ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                ctx.Response.Close()
+                            Catch ex As Exception
+                            End Try
+                        End Sub)
                 End While
             End Sub)
         th.IsBackground = True
@@ -47,6 +53,15 @@ Friend Module LocalSite
                                     RENRIVO.My.MyProject.Forms.stp.start(url)
                                     Return CType(RENRIVO.My.MyProject.Forms.mainform.SelectedTab.Content, RENRIVO.newinstance)
                                 End Function)
+    End Function
+
+    ''' <summary>A tab opened by stp.start(url) in a fresh data folder, once the page has loaded.</summary>
+    Friend Function OpenTab(url As String, title As String) As RENRIVO.newinstance
+        WindowThread.FreshDataFolder()
+        RENRIVO.My.Settings.tabbing = True
+        Dim tab = OpenTab(url)
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = title AndAlso Not tab.WebControl1.IsLoading))
+        Return tab
     End Function
 
     Friend Function Shown(Of T As Form)() As T

@@ -9,47 +9,12 @@ Friend Module TabPages
         "<p>Name: <input type=""text"" id=""name"" value=""abc""></p></body></html>"
 
     ''' <summary>Serves Home at /, a page titled after its path elsewhere; /slow answers after two seconds.</summary>
-    Friend Function Serve() As String
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
-        Dim listener As New Net.HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
-        listener.Start()
-        Dim th As New Threading.Thread(
-            Sub()
-                While listener.IsListening
-                    Dim ctx = listener.GetContext()
-                    Threading.ThreadPool.QueueUserWorkItem(
-                        Sub(o)
-                            Dim p = ctx.Request.Url.AbsolutePath.Trim("/"c)
-                            If p = "slow" Then Threading.Thread.Sleep(2000)
-                            Dim body = Text.Encoding.UTF8.GetBytes(If(p = "", Home, "<html><head><title>Page " & p & "</title></head><body>text of " & p & "</body></html>"))
-                            ctx.Response.ContentType = "text/html"
-                            Try
-                                ctx.Response.OutputStream.Write(body, 0, body.Length)
-                                ctx.Response.Close()
-                            Catch ex As Exception
-                            End Try
-                        End Sub)
-                End While
-            End Sub)
-        th.IsBackground = True
-        th.Start()
-        Return "http://127.0.0.1:" & port & "/"
-    End Function
-
-    ''' <summary>A tab opened by stp.start(url), once the page has loaded.</summary>
-    Friend Function OpenTab(url As String, title As String) As newinstance
-        WindowThread.FreshDataFolder()
-        Dim tab = WindowThread.Run(Function()
-                                       RENRIVO.My.Settings.tabbing = True
-                                       RENRIVO.My.Forms.stp.start(url)
-                                       Return CType(RENRIVO.My.Forms.mainform.SelectedTab.Content, newinstance)
-                                   End Function)
-        Assert.True(WindowThread.WaitFor(Function() tab.Text = title AndAlso Not tab.WebControl1.IsLoading))
-        Return tab
+    Friend Function ServeHome() As String
+        Return LocalSite.Serve(Function(ctx)
+                                   Dim p = ctx.Request.Url.AbsolutePath.Trim("/"c)
+                                   If p = "slow" Then Threading.Thread.Sleep(2000)
+                                   Return If(p = "", Home, "<html><head><title>Page " & p & "</title></head><body>text of " & p & "</body></html>")
+                               End Function)
     End Function
 
     Friend Function Ctl(Of T As Control)(tab As Form, name As String) As T
@@ -114,7 +79,7 @@ Public Class TabTests
         Assert.Equal("http://intranet.com", newinstance.addressof_input("intranet"))
         Assert.Equal("http://search.example/?q=two%20words", newinstance.addressof_input("two words"))
 
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         Go(tab, site.Substring(7) & "typed")
         Assert.True(WindowThread.WaitFor(Function() tab.Text = "Page typed"))
@@ -126,7 +91,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub BackForwardReloadStopAndHome()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site & "one", "Page one")
         Go(tab, site & "two")
         Assert.True(WindowThread.WaitFor(Function() tab.Text = "Page two" AndAlso Not tab.WebControl1.IsLoading))
@@ -155,7 +120,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub ZoomInOutAndResetShowTheirFigure()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site & "zoom", "Page zoom")
         WindowThread.Run(Sub() tab.ToolStripMenuItem16.PerformClick())
         Assert.Equal("ZOOM 120%", WindowThread.Run(Function() tab.zoomshow.Text))
@@ -172,7 +137,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub FindSelectsTheTextOrSaysNothingWasFound()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         WindowThread.Run(Sub() tab.FindToolStripMenuItem.PerformClick())
         Assert.True(WindowThread.Run(Function() tab.find.Visible))
@@ -190,7 +155,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub NewTabPrivateTabAndATargetBlankLinkOpenTabs()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         Dim tabs = Function() WindowThread.Run(Function() RENRIVO.My.Forms.mainform.Tabs.Count)
         Dim n = tabs()
@@ -211,7 +176,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub SavePagePrintToFileAndViewSource()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site & "keep", "Page keep")
         Dim dir = Path.Combine(Path.GetTempPath(), "weblink-save-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
@@ -251,7 +216,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub AnUnknownSchemeAsksThroughDialog4AndWeblinkAddressesOpenTheProgramsWindows()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         Dim asked As Boolean
         WhenShown(Of Dialog4)(Sub(d)
@@ -277,7 +242,7 @@ Public Class TabTests
 
     <Fact>
     Public Sub ANotificationShowsAndClosesByTimeOrByItsButton()
-        Dim site = Serve()
+        Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         WindowThread.Run(Sub() NotificationManager.Show(tab.WebControl1, "Hello there", Drawing.Color.Blue, 300))
         Assert.True(WindowThread.Run(Function() tab.notificationbox.Visible AndAlso tab.notificationtext.Text = "Hello there"))

@@ -332,6 +332,7 @@ Partial Public Class newinstance
             emailautofillvalue = stval2.Substring(0, stval2.IndexOf("²²"))
             pwdautofillvalue = stval2.Substring(stval2.IndexOf("²²") + 2)
             Label1.Text = Label1.Text.Replace("#site", autofillurl.Host)
+            passremember.Height = 68
             passremember.Show()
         End If
     End Sub

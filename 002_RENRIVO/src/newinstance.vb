@@ -218,7 +218,7 @@ Partial Public Class newinstance
     End Sub
 
     ''' <summary>
-    ''' isChild: opened by a page (popup, private tab); isapp: an app window without the toolbar.
+    ''' isChild: opened by a page (popup, private tab); isapp: an app window, its address bar read-only.
     ''' </summary>
     Public Sub New(ByVal isChild As Boolean, ByVal isapp As Boolean)
         InitializeComponent()
@@ -226,7 +226,7 @@ Partial Public Class newinstance
         _isapp = isapp
         _crypto = New Crypto
         defzoom = 100
-        toolbarBackground.Visible = Not isapp
+        urlTextBox.ReadOnly = isapp
         IWebViewBindingSource.DataSource = WebControl1
         urlTextBox.AutoCompleteCustomSource.AddRange(My.Settings.visitedurls.Cast(Of String).ToArray)
         urlTextBox.AutoCompleteSource = AutoCompleteSource.CustomSource
