@@ -126,7 +126,7 @@ Partial Public Class newinstance
                         Dim yy As String = Nothing
                         Dim hname As String = Nothing
                         Dim d As String = Nothing
-                        Dim n As New copypaymentinfo
+                        Dim n As New copypaymentinfo With {.itm = deus.selecteditem}
 
                         If returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString) = "Paypal" Then
                             unamepp = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(6).ToString)
@@ -182,7 +182,7 @@ Partial Public Class newinstance
                             n.upd.Show()
                             n.Show()
 
-                        ElseIf My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString = "Google Checkout" Then
+                        ElseIf returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString) = "Google Checkout" Then
                             unamegg = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(8).ToString)
                             passgg = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(9).ToString)
                             n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
