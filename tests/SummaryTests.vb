@@ -1,37 +1,26 @@
 ''' <summary>
-''' One STA thread with a message loop for the window tests: the program's default forms (stp,
-''' mainform) are kept per thread, background loaders post back to it, and message boxes the
-''' code shows are closed on it.
+''' The window tests' UI thread: the test thread itself, which runs every test (parallelization
+''' is off). Under Mono every WinForms synchronization context posts to the thread that made the
+''' first control, so the program's background loaders only report back to that one thread; and
+''' My.Forms keeps the default forms (stp, mainform) per thread. Run lets the thread's pending
+''' messages through first and closes the message boxes the code shows; WaitFor keeps the
+''' messages going while it waits.
 ''' </summary>
 Friend NotInheritable Class WindowThread
-    Private Shared ReadOnly gate As New Object
-    Private Shared host As System.Windows.Forms.Control
-
     Friend Shared Function Run(Of T)(f As Func(Of T)) As T
-        SyncLock gate
-            If host Is Nothing Then
-                Dim ready As New Threading.ManualResetEvent(False)
-                Dim th As New Threading.Thread(
-                    Sub()
-                        host = New System.Windows.Forms.Control()
-                        host.CreateControl()
-                        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
-                        AddHandler closer.Tick, Sub()
-                                                    For Each f2 As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToArray()
-                                                        If f2.GetType().Name = "MessageBoxForm" Then f2.Close()
-                                                    Next
-                                                End Sub
-                        closer.Start()
-                        ready.Set()
-                        System.Windows.Forms.Application.Run()
-                    End Sub)
-                th.IsBackground = True
-                th.SetApartmentState(Threading.ApartmentState.STA)
-                th.Start()
-                ready.WaitOne()
-            End If
-        End SyncLock
-        Return CType(host.Invoke(f), T)
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each f2 As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToArray()
+                                        If f2.GetType().Name = "MessageBoxForm" AndAlso Not f2.InvokeRequired Then f2.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            System.Windows.Forms.Application.DoEvents()
+            Return f()
+        Finally
+            closer.Dispose()
+        End Try
     End Function
 
     Friend Shared Sub Run(a As Action)
@@ -45,7 +34,7 @@ Friend NotInheritable Class WindowThread
         Dim until = Now.AddSeconds(seconds)
         Do
             If Run(cond) Then Return True
-            Threading.Thread.Sleep(50)
+            Threading.Thread.Sleep(20)
         Loop While Now < until
         Return False
     End Function

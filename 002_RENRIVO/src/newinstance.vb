@@ -382,6 +382,7 @@ Partial Public Class newinstance
         Dim url As String = WebControl1.Source.ToString
         If url.StartsWith("http") AndAlso Not isprivate AndAlso Not WebControl1.IsSourceView AndAlso url <> previousurl Then
             My.Settings.historycollection.Add(WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)
+            With XDocument.Load(stp.WebSessionProvider1.DataPath & "\appdata.YHIST") : .Root.Add(New XElement("URL", My.Settings.historycollection(My.Settings.historycollection.Count - 1))) : .Save(stp.WebSessionProvider1.DataPath & "\appdata.YHIST") : End With
             If Not My.Settings.visitedurls.Contains(url) Then
                 My.Settings.visitedurls.Add(url)
                 urlTextBox.AutoCompleteCustomSource.Add(url)
