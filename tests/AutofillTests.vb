@@ -66,16 +66,22 @@ Public Class AutofillTests
         Assert.Equal({"me@example.org", "it's s3cret"}, {Field(tab, "email"), Field(tab, "pwd")})
 
         ' Page info tells of the saved login; its list shows the password decrypted, masked.
+        Dim autofill As String = Nothing, saved As String() = Nothing
+        WhenShown(Of pageinfo)(Sub(info)
+                                   autofill = info.autofill.Text
+                                   info.BeginInvoke(Sub()
+                                                        LocalSite.ClickLink(info.LinkLabel2)
+                                                        info.Close()
+                                                    End Sub)
+                               End Sub)
+        WhenShown(Of autofillinformation)(Sub(f)
+                                              saved = f.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) {CStr(r.Cells(0).Value), CStr(r.Cells(1).Value)}).ToArray
+                                              f.Close()
+                                          End Sub)
         WindowThread.Run(Sub() tab.WebControl1.RequestPageInfo())
-        Dim info = LocalSite.Shown(Of pageinfo)()
-        Assert.Equal("Autofill information is present for this page", WindowThread.Run(Function() info.autofill.Text))
-        LocalSite.Later(Sub() LocalSite.ClickLink(info.LinkLabel2))
-        Dim saved = LocalSite.Shown(Of autofillinformation)()
-        Assert.Equal({"me@example.org", "***********"}, WindowThread.Run(Function() saved.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) {CStr(r.Cells(0).Value), CStr(r.Cells(1).Value)}).ToArray))
-        WindowThread.Run(Sub()
-                             saved.Close()
-                             info.Close()
-                         End Sub)
+        Assert.True(WindowThread.WaitFor(Function() saved IsNot Nothing))
+        Assert.Equal("Autofill information is present for this page", autofill)
+        Assert.Equal({"me@example.org", "***********"}, saved)
     End Sub
 
     <Fact>

@@ -29,6 +29,14 @@ Public NotInheritable Class FreshStateAttribute
         WindowThread.FreshDataFolder()
     End Sub
 
+    Public Overrides Sub After(m As MethodInfo)
+        ' Tray icons (the download manager's, also those made on other threads) are put away while
+        ' the display is still there; finalized after X is gone, they stop the run.
+        RENRIVO.My.Forms.downloadmanager.Dispose()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+
     Private Shared Sub CloseUnanswered(state As Object)
         SyncLock seen
             Try

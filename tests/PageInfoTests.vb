@@ -37,17 +37,6 @@ Friend Module LocalSite
     End Sub
 
     ''' <summary>Runs a on the window thread once the current call has returned (for code that shows a modal dialog).</summary>
-    Friend Sub Later(a As Action)
-        WindowThread.Run(Sub()
-                             Dim t As New Timer With {.Interval = 10}
-                             AddHandler t.Tick, Sub()
-                                                    t.Dispose()
-                                                    a()
-                                                End Sub
-                             t.Start()
-                         End Sub)
-    End Sub
-
     Friend Function OpenTab(url As String) As RENRIVO.newinstance
         Return WindowThread.Run(Function()
                                     RENRIVO.My.MyProject.Forms.stp.start(url)
@@ -62,15 +51,6 @@ Friend Module LocalSite
         Dim tab = OpenTab(url)
         Assert.True(WindowThread.WaitFor(Function() tab.Text = title AndAlso Not tab.WebControl1.IsLoading))
         Return tab
-    End Function
-
-    Friend Function Shown(Of T As Form)() As T
-        Dim f As T = Nothing
-        Assert.True(WindowThread.WaitFor(Function()
-                                             f = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-                                             Return f IsNot Nothing
-                                         End Function))
-        Return f
     End Function
 End Module
 
@@ -88,17 +68,22 @@ Public Class PageInfoTests
         Dim tab = LocalSite.OpenTab(site & "info")
         Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Cookie page")))
 
+        ' Page info and the cookie list are modal: they are read and closed while they show.
+        Dim shown As String() = Nothing, rows As String() = Nothing
+        WhenShown(Of RENRIVO.pageinfo)(Sub(info)
+                                           shown = {info.address.Text, info.host.Text, info.encoding.Text, info.cookies.Text, info.certificatepresent.Text, info.autofill.Text}
+                                           info.BeginInvoke(Sub()
+                                                                LocalSite.ClickLink(info.LinkLabel1)
+                                                                info.Close()
+                                                            End Sub)
+                                       End Sub)
+        WhenShown(Of RENRIVO.showcookie)(Sub(cookies)
+                                             rows = cookies.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) (CStr(r.Cells(0).Value) & "=" & CStr(r.Cells(1).Value)).Trim).ToArray
+                                             cookies.Close()
+                                         End Sub)
         WindowThread.Run(Sub() tab.WebControl1.RequestPageInfo())
-        Dim info = LocalSite.Shown(Of RENRIVO.pageinfo)()
-        Assert.Equal({site & "info", "127.0.0.1", "UTF-8", "There are 2 cookies associated on this page", "No security certificate is present", "No autofill information present"},
-                     WindowThread.Run(Function() {info.address.Text, info.host.Text, info.encoding.Text, info.cookies.Text, info.certificatepresent.Text, info.autofill.Text}))
-
-        LocalSite.Later(Sub() LocalSite.ClickLink(info.LinkLabel1))
-        Dim cookies = LocalSite.Shown(Of RENRIVO.showcookie)()
-        Assert.Equal({"session=abc", "theme=dark"}, WindowThread.Run(Function() cookies.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) (CStr(r.Cells(0).Value) & "=" & CStr(r.Cells(1).Value)).Trim).ToArray))
-        WindowThread.Run(Sub()
-                             cookies.Close()
-                             info.Close()
-                         End Sub)
+        Assert.True(WindowThread.WaitFor(Function() rows IsNot Nothing))
+        Assert.Equal({site & "info", "127.0.0.1", "UTF-8", "There are 2 cookies associated on this page", "No security certificate is present", "No autofill information present"}, shown)
+        Assert.Equal({"session=abc", "theme=dark"}, rows)
     End Sub
 End Class

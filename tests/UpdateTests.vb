@@ -5,7 +5,7 @@ Imports Tests.Ui
 
 Public Class UpdateTests
    ' The shipped update server files.
-   Private Shared ReadOnly Updates As String = Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", "stubs", "updates")
+   Private Shared ReadOnly Updates As String = Path.Combine(Path.GetDirectoryName(GetType(UpdateTests).Assembly.Location), "..", "..", "..", "..", "stubs", "updates")
 
    ' Opens about (which starts stp's update check) against the given server and returns the
    ' about form once its status line is filled.

@@ -379,12 +379,20 @@ Partial Public Class newinstance
         backButton.Image = If(WebControl1.CanGoBack, My.Resources.BackActive, My.Resources.back_unactive)
         forwardButton.Image = If(WebControl1.CanGoForward, My.Resources.ForwardActive, My.Resources.forward_unactive)
         bkm.Image = If(findbkm() Is Nothing, My.Resources.bkm_unactive, My.Resources.bkm_active)
-        If WebControl1.HasCertificateError Then securityerror.siteurl.Text = WebControl1.Source.ToString
-        If WebControl1.HasCertificateError AndAlso securityerror.ShowDialog() <> DialogResult.Yes Then WebControl1.GoBack() : Exit Sub
+        If WebControl1.HasCertificateError Then
+            securityerror.siteurl.Text = WebControl1.Source.ToString
+            If securityerror.ShowDialog() <> DialogResult.Yes Then
+                WebControl1.GoBack()
+                Exit Sub
+            End If
+        End If
         Dim url As String = WebControl1.Source.ToString
         If url.StartsWith("http") AndAlso Not isprivate AndAlso Not WebControl1.IsSourceView AndAlso url <> previousurl Then
-            My.Settings.historycollection.Add(WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)
-            With XDocument.Load(stp.WebSessionProvider1.DataPath & "\appdata.YHIST") : .Root.Add(New XElement("URL", My.Settings.historycollection(My.Settings.historycollection.Count - 1))) : .Save(stp.WebSessionProvider1.DataPath & "\appdata.YHIST") : End With
+            Dim visit As String = WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString
+            My.Settings.historycollection.Add(visit)
+            Dim userdata As XDocument = XDocument.Load(stp.WebSessionProvider1.DataPath & "\appdata.YHIST")
+            userdata.Element("User_History_Backup").Add(New XElement("URL", visit))
+            userdata.Save(stp.WebSessionProvider1.DataPath & "\appdata.YHIST")
             If Not My.Settings.visitedurls.Contains(url) Then
                 My.Settings.visitedurls.Add(url)
                 urlTextBox.AutoCompleteCustomSource.Add(url)
