@@ -47,6 +47,7 @@ Friend Class LocalServer
       Try
          Dim body As Byte() = Nothing
          If Files.TryGetValue(ctx.Request.Url.AbsolutePath.TrimStart("/"c), body) Then
+            ctx.Response.ContentType = "application/octet-stream"
             ctx.Response.ContentLength64 = body.Length
             For i = 0 To body.Length - 1 Step 4096
                ctx.Response.OutputStream.Write(body, i, Math.Min(4096, body.Length - i))
@@ -68,6 +69,9 @@ End Class
 
 ' Runs a test body with a context that, like a UI thread's, takes posted callbacks (events of
 ' FileDownloader, BackgroundWorker completions) and runs them on the test's thread while it waits.
+' Mono's WindowsFormsSynchronizationContext posts to the first thread that made one (the single UI
+' thread of the program, but any test thread here), and each new control installs it again: Here
+' puts this context back right before the code under test captures it.
 Friend Class Ui
    Inherits SynchronizationContext
    Private ReadOnly posted As New Concurrent.ConcurrentQueue(Of Action)
@@ -86,6 +90,10 @@ Friend Class Ui
       Finally
          SynchronizationContext.SetSynchronizationContext(old)
       End Try
+   End Sub
+
+   Friend Shared Sub Here()
+      SynchronizationContext.SetSynchronizationContext(current)
    End Sub
 
    Friend Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
@@ -109,6 +117,7 @@ Friend Class Ui
    End Function
 End Class
 
+<Collection("windows")>
 Public Class DownloadTests
    <Fact>
    Public Sub NewDownloadSavesAServedFileIntoTheChosenFolderAndRecordsIt()
@@ -131,6 +140,7 @@ Public Class DownloadTests
                downloader.Files.Clear()
                downloader.LocalDirectory = folder
                downloader.Files.Add(New FileDownloader.FileInfo(url))
+               Here()
                downloader.Start()
 
                Assert.True(WaitFor(Function() dl.status.Text.StartsWith("Done on")), dl.status.Text)
@@ -139,6 +149,8 @@ Public Class DownloadTests
                Dim record = File.ReadAllText(RENRIVO.My.MyProject.Forms.stp.WebSessionProvider1.DataPath & "\appdata.YDOWN")
                Assert.Contains(name & "²²" & url & "²²", record)
                dl.Dispose()
+               ' As the download manager's FormClosing does: its tray icon (showing the balloon) goes.
+               RENRIVO.My.MyProject.Forms.downloadmanager.NotifyIcon1.Dispose()
             End Using
          End Sub)
    End Sub

@@ -3,6 +3,7 @@ Imports System.Text
 Imports RENRIVO
 Imports Tests.Ui
 
+<Collection("windows")>
 Public Class UpdateTests
    ' The shipped update server files.
    Private Shared ReadOnly Updates As String = Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..", "stubs", "updates")
@@ -18,6 +19,7 @@ Public Class UpdateTests
          Dim app = RENRIVO.My.MyProject.Forms.stp
          GetType(stp).GetField("currentversion", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(app, GetType(stp).Assembly.GetCustomAttribute(Of AssemblyInformationalVersionAttribute)().InformationalVersion)
          Dim ab = RENRIVO.My.MyProject.Forms.about
+         Here()
          ab.Show()
          Assert.True(WaitFor(Function() ab.Label4.Text <> "Checking for updates..." AndAlso Not app.BackgroundWorker2.IsBusy), ab.Label4.Text)
          Return ab
