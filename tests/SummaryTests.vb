@@ -60,26 +60,7 @@ Public Class SummaryTests
 
     ''' <summary>Serves a page titled after its path on this machine.</summary>
     Private Shared Function Serve() As String
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
-        Dim listener As New Net.HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
-        listener.Start()
-        Dim th As New Threading.Thread(
-            Sub()
-                While listener.IsListening
-                    Dim ctx = listener.GetContext()
-                    Dim body = Text.Encoding.UTF8.GetBytes("<html><head><title>Page " & ctx.Request.Url.AbsolutePath.Trim("/"c) & "</title></head><body>text</body></html>")
-                    ctx.Response.ContentType = "text/html"
-                    ctx.Response.OutputStream.Write(body, 0, body.Length)
-                    ctx.Response.Close()
-                End While
-            End Sub)
-        th.IsBackground = True
-        th.Start()
-        Return "http://127.0.0.1:" & port & "/"
+        Return LocalSite.Serve(Function(ctx) "<html><head><title>Page " & ctx.Request.Url.AbsolutePath.Trim("/"c) & "</title></head><body>text</body></html>")
     End Function
 
     Private Shared Function OpenSummary() As RENRIVO.summary
@@ -100,11 +81,7 @@ Public Class SummaryTests
     Public Sub VisitedPagesAreListedInHistory()
         WindowThread.FreshDataFolder()
         Dim site = Serve()
-        Dim tab = WindowThread.Run(Function()
-                                       RENRIVO.My.MyProject.Forms.stp.start(site & "one")
-                                       Return CType(RENRIVO.My.MyProject.Forms.mainform.SelectedTab.Content, RENRIVO.newinstance)
-                                   End Function)
-        Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Page one")))
+        Dim tab = LocalSite.OpenTab(site & "one", "Page one")
         WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "two"))
         Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Page two")))
 
@@ -119,11 +96,7 @@ Public Class SummaryTests
     Public Sub BookmarkFromATabIsListedAndRemoved()
         WindowThread.FreshDataFolder()
         Dim site = Serve()
-        Dim tab = WindowThread.Run(Function()
-                                       RENRIVO.My.MyProject.Forms.stp.start(site & "mark")
-                                       Return CType(RENRIVO.My.MyProject.Forms.mainform.SelectedTab.Content, RENRIVO.newinstance)
-                                   End Function)
-        Assert.True(WindowThread.WaitFor(Function() tab.Text.Contains("Page mark")))
+        Dim tab = LocalSite.OpenTab(site & "mark", "Page mark")
         WindowThread.Run(Sub() tab.ToolStripMenuItem5.PerformClick())
         Dim before = Settings.bkmcollection.Count
 
