@@ -4,9 +4,8 @@ Imports System.Reflection
 Imports System.Threading
 Imports RENRIVO
 Imports RENRIVO.Bn.Classes
-Imports Tests.Ui
 
-' Serves files from memory on 127.0.0.1 for the download and update tests.
+' Serves files from memory on 127.0.0.1 (as a download, slowly if asked; 404 for other paths).
 Friend Class LocalServer
    Implements IDisposable
    Private ReadOnly listener As New HttpListener
@@ -65,50 +64,6 @@ Friend Class LocalServer
    Public Sub Dispose() Implements IDisposable.Dispose
       listener.Close()
    End Sub
-End Class
-
-' Runs a test body with a context that, like a UI thread's, takes posted callbacks (events of
-' FileDownloader, BackgroundWorker completions) and runs them on the test's thread while it waits.
-' Mono's WindowsFormsSynchronizationContext posts to the first thread that made one (the single UI
-' thread of the program, but any test thread here), and each new control installs it again: Here
-' puts this context back right before the code under test captures it.
-Friend Class Ui
-   Inherits SynchronizationContext
-   Private ReadOnly posted As New Concurrent.ConcurrentQueue(Of Action)
-   <ThreadStatic> Private Shared current As Ui
-
-   Public Overrides Sub Post(d As SendOrPostCallback, state As Object)
-      posted.Enqueue(Sub() d(state))
-   End Sub
-
-   Friend Shared Sub Run(body As Action)
-      Dim old = SynchronizationContext.Current
-      current = New Ui
-      SynchronizationContext.SetSynchronizationContext(current)
-      Try
-         body()
-      Finally
-         SynchronizationContext.SetSynchronizationContext(old)
-      End Try
-   End Sub
-
-   Friend Shared Sub Here()
-      SynchronizationContext.SetSynchronizationContext(current)
-   End Sub
-
-   Friend Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
-      Dim limit = DateTime.Now.AddSeconds(30)
-      While Not condition()
-         If DateTime.Now > limit Then Return False
-         Dim callback As Action = Nothing
-         While current.posted.TryDequeue(callback)
-            callback()
-         End While
-         Application.DoEvents()
-         Thread.Sleep(10)
-      End While
-      Return True
-   End Function
 
    Friend Shared Function NewFolder() As String
       Dim folder = Path.Combine(Path.GetTempPath(), "weblink-test-" & Guid.NewGuid().ToString("N"))
@@ -117,90 +72,90 @@ Friend Class Ui
    End Function
 End Class
 
+' Downloads run on the window thread, whose message loop gets the downloader's events as a UI thread does.
 <Collection("windows")>
 Public Class DownloadTests
    <Fact>
    Public Sub NewDownloadSavesAServedFileIntoTheChosenFolderAndRecordsIt()
-      Ui.Run(
-         Sub()
-            Using server As New LocalServer
-               Dim name = "setup-" & Guid.NewGuid().ToString("N") & ".bin"
-               Dim data(300000) As Byte
-               Dim rnd As New Random(1)
-               rnd.NextBytes(data)
-               server.Files(name) = data
-               Dim folder = NewFolder()
-               Dim url = server.Prefix & name
-               Dim dl As New newdownload
-               dl.iswebdownload = False
-               dl.currenturi = New Uri(url)
-               dl.openFolderDialog.SelectedPath = folder
+      Using server As New LocalServer
+         Dim name = "setup-" & Guid.NewGuid().ToString("N") & ".bin"
+         Dim data(300000) As Byte
+         Dim rnd As New Random(1)
+         rnd.NextBytes(data)
+         server.Files(name) = data
+         Dim folder = LocalServer.NewFolder()
+         Dim dataFolder = WindowThread.FreshDataFolder()
+         Dim url = server.Prefix & name
+         Dim dl = WindowThread.Run(
+            Function()
+               Dim d As New newdownload
+               d.iswebdownload = False
+               d.currenturi = New Uri(url)
+               d.openFolderDialog.SelectedPath = folder
                ' What adddownload does once the folder dialog answers OK.
-               Dim downloader = CType(GetType(newdownload).GetProperty("downloader", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dl), FileDownloader)
+               Dim downloader = CType(GetType(newdownload).GetProperty("downloader", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), FileDownloader)
                downloader.Files.Clear()
                downloader.LocalDirectory = folder
                downloader.Files.Add(New FileDownloader.FileInfo(url))
-               Here()
                downloader.Start()
+               Return d
+            End Function)
 
-               Assert.True(WaitFor(Function() dl.status.Text.StartsWith("Done on")), dl.status.Text)
-               Assert.Equal(Path.Combine(folder, name), dl.filepath)
-               Assert.Equal(data, File.ReadAllBytes(dl.filepath))
-               Dim record = File.ReadAllText(RENRIVO.My.MyProject.Forms.stp.WebSessionProvider1.DataPath & "\appdata.YDOWN")
-               Assert.Contains(name & "²²" & url & "²²", record)
+         Assert.True(WindowThread.WaitFor(Function() dl.status.Text.StartsWith("Done on")))
+         Assert.Equal(Path.Combine(folder, name), dl.filepath)
+         Assert.Equal(data, File.ReadAllBytes(dl.filepath))
+         Assert.Contains(name & "²²" & url & "²²", File.ReadAllText(Path.Combine(dataFolder, "appdata.YDOWN")))
+         WindowThread.Run(
+            Sub()
                dl.Dispose()
                ' As the download manager's FormClosing does: its tray icon (showing the balloon) goes.
-               RENRIVO.My.MyProject.Forms.downloadmanager.NotifyIcon1.Dispose()
-            End Using
-         End Sub)
+               Dim dm = RENRIVO.My.MyProject.Forms.downloadmanager
+               dm.NotifyIcon1.Dispose()
+               dm.Dispose()
+            End Sub)
+      End Using
    End Sub
 
    <Fact>
    Public Sub StopCancelsAndLeavesNoPartialFile()
-      Ui.Run(
-         Sub()
-            Using server As New LocalServer
-               server.Slow = True
-               server.Files("big.bin") = New Byte(2000000) {}
-               Dim folder = NewFolder()
-               Dim downloader As New FileDownloader(False)
-               Dim canceled = False, succeeded = False
-               AddHandler downloader.ProgressChanged,
-                  Sub()
-                     If downloader.CurrentFileProgress > 0 AndAlso Not canceled Then
-                        ' In newdownload's order: Stop, then ask for the files to be removed.
-                        downloader.Stop()
-                        downloader.DeleteCompletedFilesAfterCancel = True
-                     End If
-                  End Sub
-               AddHandler downloader.Canceled, Sub() canceled = True
-               AddHandler downloader.FileDownloadSucceeded, Sub() succeeded = True
-               downloader.LocalDirectory = folder
-               downloader.Files.Add(New FileDownloader.FileInfo(server.Prefix & "big.bin"))
-               downloader.Start()
+      Using server As New LocalServer
+         server.Slow = True
+         server.Files("big.bin") = New Byte(2000000) {}
+         Dim folder = LocalServer.NewFolder()
+         Dim downloader As New FileDownloader(False)
+         Dim canceled = False, succeeded = False
+         AddHandler downloader.ProgressChanged,
+            Sub()
+               If downloader.CurrentFileProgress > 0 AndAlso Not canceled Then
+                  ' In newdownload's order: Stop, then ask for the files to be removed.
+                  downloader.Stop()
+                  downloader.DeleteCompletedFilesAfterCancel = True
+               End If
+            End Sub
+         AddHandler downloader.Canceled, Sub() canceled = True
+         AddHandler downloader.FileDownloadSucceeded, Sub() succeeded = True
+         downloader.LocalDirectory = folder
+         downloader.Files.Add(New FileDownloader.FileInfo(server.Prefix & "big.bin"))
+         WindowThread.Run(Sub() downloader.Start())
 
-               Assert.True(WaitFor(Function() canceled))
-               Assert.False(succeeded)
-               Assert.Empty(Directory.GetFiles(folder))
-            End Using
-         End Sub)
+         Assert.True(WindowThread.WaitFor(Function() canceled))
+         Assert.False(succeeded)
+         Assert.Empty(Directory.GetFiles(folder))
+      End Using
    End Sub
 
    <Fact>
    Public Sub AnAddressThatFailsRaisesFileDownloadFailed()
-      Ui.Run(
-         Sub()
-            Using server As New LocalServer
-               Dim downloader As New FileDownloader(False)
-               Dim failure As Exception = Nothing
-               AddHandler downloader.FileDownloadFailed, Sub(sender, e) failure = e
-               downloader.LocalDirectory = NewFolder()
-               downloader.Files.Add(New FileDownloader.FileInfo(server.Prefix & "missing.bin"))
-               downloader.Start()
+      Using server As New LocalServer
+         Dim downloader As New FileDownloader(False)
+         Dim failure As Exception = Nothing
+         AddHandler downloader.FileDownloadFailed, Sub(sender, e) failure = e
+         downloader.LocalDirectory = LocalServer.NewFolder()
+         downloader.Files.Add(New FileDownloader.FileInfo(server.Prefix & "missing.bin"))
+         WindowThread.Run(Sub() downloader.Start())
 
-               Assert.True(WaitFor(Function() failure IsNot Nothing))
-               Assert.IsType(Of WebException)(failure)
-            End Using
-         End Sub)
+         Assert.True(WindowThread.WaitFor(Function() failure IsNot Nothing))
+         Assert.IsType(Of WebException)(failure)
+      End Using
    End Sub
 End Class
