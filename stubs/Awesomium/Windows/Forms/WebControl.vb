@@ -579,7 +579,17 @@ Namespace Windows.Forms
             container?.Add(Me)
         End Sub
 
-        Public Property DataPath As String = ""
+        ''' <summary>The session's folder (cookie jar, cache); made when it is set, as the engine does.</summary>
+        Public Property DataPath As String
+            Get
+                Return _DataPath
+            End Get
+            Set(value As String)
+                _DataPath = value
+                If value <> "" Then IO.Directory.CreateDirectory(value)
+            End Set
+        End Property
+        Private _DataPath As String = ""
         Public Property Preferences As New WebPreferences(True)
         ''' <summary>A view added here uses this session.</summary>
         Public ReadOnly Property Views As ObjectModel.Collection(Of WebControl)
