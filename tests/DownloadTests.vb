@@ -47,6 +47,7 @@ Friend Class LocalServer
          Dim body As Byte() = Nothing
          If Files.TryGetValue(ctx.Request.Url.AbsolutePath.TrimStart("/"c), body) Then
             ctx.Response.ContentType = "application/octet-stream"
+            ctx.Response.ContentType = "application/octet-stream"
             ctx.Response.ContentLength64 = body.Length
             For i = 0 To body.Length - 1 Step 4096
                ctx.Response.OutputStream.Write(body, i, Math.Min(4096, body.Length - i))
@@ -116,13 +117,19 @@ Public Class DownloadTests
       End Using
    End Sub
 
+   ' A downloader made as newdownload makes it: on the UI thread, whose context takes its events.
+   Private Shared Function UiMade() As FileDownloader
+      SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+      Return New FileDownloader(False)
+   End Function
+
    <Fact>
    Public Sub StopCancelsAndLeavesNoPartialFile()
       Using server As New LocalServer
          server.Slow = True
          server.Files("big.bin") = New Byte(2000000) {}
          Dim folder = LocalServer.NewFolder()
-         Dim downloader As New FileDownloader(False)
+         Dim downloader = WindowThread.Run(Function() UiMade())
          Dim canceled = False, succeeded = False
          AddHandler downloader.ProgressChanged,
             Sub()
@@ -147,7 +154,7 @@ Public Class DownloadTests
    <Fact>
    Public Sub AnAddressThatFailsRaisesFileDownloadFailed()
       Using server As New LocalServer
-         Dim downloader As New FileDownloader(False)
+         Dim downloader = WindowThread.Run(Function() UiMade())
          Dim failure As Exception = Nothing
          AddHandler downloader.FileDownloadFailed, Sub(sender, e) failure = e
          downloader.LocalDirectory = LocalServer.NewFolder()
@@ -156,6 +163,36 @@ Public Class DownloadTests
 
          Assert.True(WindowThread.WaitFor(Function() failure IsNot Nothing))
          Assert.IsType(Of WebException)(failure)
+      End Using
+   End Sub
+
+   <Fact>
+   Public Sub AFileOpenedInATabDownloadsThroughTheEngine()
+      Using server As New LocalServer
+         Dim name = "engine-" & Guid.NewGuid().ToString("N") & ".bin"
+         Dim data(100000) As Byte
+         Call New Random(2).NextBytes(data)
+         server.Files(name) = data
+         Dim dataFolder = WindowThread.FreshDataFolder()
+         WindowThread.Run(Sub()
+                             ' The host shows as the program's main form does; its Load joins the engine's downloads.
+                             RENRIVO.My.MyProject.Forms.stp.Show()
+                             RENRIVO.My.MyProject.Forms.stp.start(server.Prefix & name)
+                          End Sub)
+         Dim dl As newdownload = Nothing
+         Assert.True(WindowThread.WaitFor(Function()
+                                             dl = RENRIVO.My.MyProject.Forms.downloadmanager.Panel2.Controls.OfType(Of newdownload)().FirstOrDefault()
+                                             Return dl IsNot Nothing AndAlso File.Exists(dl.filepath) AndAlso New FileInfo(dl.filepath).Length = data.Length
+                                          End Function))
+         Assert.Equal(data, File.ReadAllBytes(dl.filepath))
+         Assert.Contains(name & "²²" & server.Prefix & name & "²²", File.ReadAllText(Path.Combine(dataFolder, "appdata.YDOWN")))
+         File.Delete(dl.filepath)
+         WindowThread.Run(
+            Sub()
+               Dim dm = RENRIVO.My.MyProject.Forms.downloadmanager
+               dm.NotifyIcon1.Dispose()
+               dm.Dispose()
+            End Sub)
       End Using
    End Sub
 End Class
