@@ -27,35 +27,37 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartWithAUrlOpensOneWindowWithOneTabOnThatPage()
-        Dim listener As New HttpListener
-        Dim port = New Random().Next(20000, 60000)
-        listener.Prefixes.Add("http://localhost:" & port & "/")
-        listener.Start()
-        listener.BeginGetContext(Sub(ar)
-                                     Dim ctx = listener.EndGetContext(ar)
-                                     Dim page = Text.Encoding.UTF8.GetBytes("<html><head><title>Start page</title></head><body>hello</body></html>")
-                                     ctx.Response.ContentType = "text/html"
-                                     ctx.Response.OutputStream.Write(page, 0, page.Length)
-                                     ctx.Response.Close()
-                                 End Sub, Nothing)
-        Try
-            RENRIVO.My.Settings.first = False
-            RENRIVO.My.Settings.requiresettingsupdate = False
-            RENRIVO.My.Settings.tabbing = True
-            Dim url = "http://localhost:" & port & "/start"
-            Startup(url)
-            Dim win = RENRIVO.My.Forms.mainform
-            Assert.True(win.Visible)
-            Dim tab = Assert.Single(win.Tabs)
-            Assert.Same(tab, win.SelectedTab)
-            Dim ni = Assert.IsType(Of RENRIVO.newinstance)(tab.Content)
-            Assert.Equal(New Uri(url), ni.WebControl1.Source)
-            WaitFor(Function() ni.WebControl1.Title = "Start page")
-            Assert.Equal("Start page", ni.WebControl1.Title)
-            win.Close()
-        Finally
-            listener.Close()
-        End Try
+        RENRIVO.My.Settings.first = False
+        RENRIVO.My.Settings.requiresettingsupdate = False
+        RENRIVO.My.Settings.tabbing = True
+        Dim url = LocalSite.Serve(Function(ctx) "<html><head><title>Start page</title></head><body>hello</body></html>") & "start"
+        Startup(url)
+        Dim win = RENRIVO.My.Forms.mainform
+        Assert.True(win.Visible)
+        Dim tab = Assert.Single(win.Tabs)
+        Assert.Same(tab, win.SelectedTab)
+        Dim ni = Assert.IsType(Of RENRIVO.newinstance)(tab.Content)
+        Assert.Equal(New Uri(url), ni.WebControl1.Source)
+        WaitFor(Function() ni.WebControl1.Title = "Start page")
+        Assert.Equal("Start page", ni.WebControl1.Title)
+        win.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AStartAfterAnUncleanExitRestoresTheSessionWithTheNotice()
+        RENRIVO.My.Settings.first = False
+        RENRIVO.My.Settings.requiresettingsupdate = False
+        RENRIVO.My.Settings.tabbing = True
+        RENRIVO.My.Settings.sessionrestorestatus = True
+        RENRIVO.My.Settings.sessionrestoreurl = LocalSite.Serve(Function(ctx) "<html><head><title>Left page</title></head><body>hello</body></html>") & "left"
+        Startup()
+        Dim ni = Assert.IsType(Of RENRIVO.newinstance)(Assert.Single(RENRIVO.My.Forms.mainform.Tabs).Content)
+        WaitFor(Function() ni.WebControl1.Title = "Left page")
+        Assert.Equal(RENRIVO.My.Settings.sessionrestoreurl, ni.WebControl1.Source.ToString)
+        Assert.True(ni.notificationbox.Visible)
+        Assert.StartsWith("The application was not closed successfully", ni.notificationtext.Text)
+        Assert.False(RENRIVO.My.Settings.sessionrestorestatus)
+        RENRIVO.My.Forms.mainform.Close()
     End Sub
 
     <Fact>
