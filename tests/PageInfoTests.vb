@@ -4,12 +4,9 @@ Imports System.Reflection
 Friend Module LocalSite
     ''' <summary>Serves each request with the html that respond returns; gives the site's address.</summary>
     Friend Function Serve(respond As Func(Of Net.HttpListenerContext, String)) As String
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
+        Dim prefix = LocalServer.FreePrefix()
         Dim listener As New Net.HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Prefixes.Add(prefix)
         listener.Start()
         Dim th As New Threading.Thread(
             Sub()
@@ -29,7 +26,7 @@ Friend Module LocalSite
             End Sub)
         th.IsBackground = True
         th.Start()
-        Return "http://127.0.0.1:" & port & "/"
+        Return prefix
     End Function
 
     Friend Sub ClickLink(l As LinkLabel)
