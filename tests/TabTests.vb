@@ -228,12 +228,16 @@ Public Class TabTests
 
         Dim errors As New List(Of Exception)
         WindowThread.Run(Sub() AddHandler Application.ThreadException, Sub(s, e) errors.Add(e.Exception))
-        RENRIVO.My.Settings.updateserver = "http://10.255.255.1/"
+        ' An update server on this machine that takes the request and never answers keeps the check busy.
+        Dim silent As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        silent.Start()
+        RENRIVO.My.Settings.updateserver = "http://127.0.0.1:" & CType(silent.LocalEndpoint, Net.IPEndPoint).Port & "/"
         Go(tab, "weblink://update/")
         Assert.True(WindowThread.WaitFor(Function() RENRIVO.My.Forms.stp.BackgroundWorker1.IsBusy))
         Go(tab, "weblink://update/")
         Threading.Thread.Sleep(500)
         Assert.Empty(errors)
+        silent.Stop()
 
         Go(tab, "weblink://summary/")
         Assert.True(WindowThread.WaitFor(Function() RENRIVO.My.Forms.summary.Visible))
