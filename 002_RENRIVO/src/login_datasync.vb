@@ -13,11 +13,10 @@ Public Class login_datasync
         Dim hash As String = sync.passhash(email, password)
         Using con As MySqlConnection = sync.syncconnection()
             con.Open()
-            Dim cmd As New MySqlCommand("SELECT passhash FROM account WHERE email = @email", con)
-            cmd.Parameters.AddWithValue("@email", email)
-            Dim stored As Object = cmd.ExecuteScalar()
+            Dim stored As Object = sync.storedhash(con, email)
             If stored Is Nothing Then
-                cmd.CommandText = "INSERT INTO account (email, passhash) VALUES (@email, @passhash)"
+                Dim cmd As New MySqlCommand("INSERT INTO account (email, passhash) VALUES (@email, @passhash)", con)
+                cmd.Parameters.AddWithValue("@email", email)
                 cmd.Parameters.AddWithValue("@passhash", hash)
                 cmd.ExecuteNonQuery()
             ElseIf Not hash.Equals(stored) Then

@@ -15,6 +15,13 @@ Public Class sync
         Return New MySqlConnection(csb.ConnectionString)
     End Function
 
+    ''' <summary>The password hash the account table keeps for the e-mail, or Nothing for an unknown one.</summary>
+    Friend Shared Function storedhash(con As MySqlConnection, email As String) As Object
+        Dim cmd As New MySqlCommand("SELECT passhash FROM account WHERE email = @email", con)
+        cmd.Parameters.AddWithValue("@email", email)
+        Return cmd.ExecuteScalar()
+    End Function
+
     Friend Shared Function passhash(email As String, password As String) As String
         Using kdf As New Security.Cryptography.Rfc2898DeriveBytes(password, System.Text.Encoding.UTF8.GetBytes("weblinksync:" & email), 10000)
             Return Convert.ToBase64String(kdf.GetBytes(32))
@@ -30,9 +37,7 @@ Public Class sync
         Dim server(tables.Length - 1)() As String
         Using con As MySqlConnection = syncconnection()
             con.Open()
-            Dim check As New MySqlCommand("SELECT passhash FROM account WHERE email = @account", con)
-            check.Parameters.AddWithValue("@account", account)
-            If Not hash.Equals(check.ExecuteScalar()) Then Throw New Exception("The account " & account & " isn't known with this password, please sign in again.")
+            If Not hash.Equals(storedhash(con, account)) Then Throw New Exception("The account " & account & " isn't known with this password, please sign in again.")
             Using tx As MySqlTransaction = con.BeginTransaction()
                 For t As Integer = 0 To tables.Length - 1
                     Dim up As New MySqlCommand("INSERT IGNORE INTO " & tables(t) & " (account, item) VALUES (@account, @item)", con, tx)
@@ -67,12 +72,6 @@ Public Class sync
         Next
     End Sub
 
-    Private Shared Function items(c As StringCollection) As String()
-        Dim a(c.Count - 1) As String
-        c.CopyTo(a, 0)
-        Return a
-    End Function
-
     ''' <summary>
     ''' Starts a sync off the UI thread; without a signed-in account it opens the sign-in instead.
     ''' </summary>
@@ -85,7 +84,7 @@ Public Class sync
             stp.syncstatus = False
             showstate()
             BackgroundWorker1.RunWorkerAsync(New Object() {My.Settings.syncaccount, My.Settings.syncaccountpassword,
-                New String()() {items(My.Settings.bkmcollection), items(My.Settings.historycollection), items(My.Settings.notes)}})
+                New String()() {My.Settings.bkmcollection.Cast(Of String).ToArray, My.Settings.historycollection.Cast(Of String).ToArray, My.Settings.notes.Cast(Of String).ToArray}})
         End If
     End Sub
 
