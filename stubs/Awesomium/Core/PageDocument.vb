@@ -160,7 +160,9 @@ Namespace Core
                     Return
             End Select
             Dim block = Blocks.Contains(name)
-            If block Then NewLine(sb, If(name = "p" OrElse name.StartsWith("h") AndAlso name.Length = 2, 2, 1))
+            ' Paragraphs and headings stand apart by an empty line, other blocks on lines of their own.
+            Dim lines = If(name = "p" OrElse name.StartsWith("h") AndAlso name.Length = 2, 2, 1)
+            If block Then NewLine(sb, lines)
             If name = "li" Then sb.Append(ChrW(&H2022) & " ")
             If name = "td" OrElse name = "th" Then sb.Append(vbTab)
             Dim start = sb.Length
@@ -175,7 +177,7 @@ Namespace Core
                 Dim target = If(href.StartsWith("javascript:", StringComparison.OrdinalIgnoreCase), href, Resolve(href)?.AbsoluteUri)
                 Spans.Add(New Span With {.Start = start, .Length = sb.Length - start, .Kind = SpanKind.Link, .Node = node, .Href = target})
             End If
-            If block Then NewLine(sb, If(name = "p" OrElse name.StartsWith("h") AndAlso name.Length = 2, 2, 1))
+            If block Then NewLine(sb, lines)
         End Sub
 
         Private Sub AddSpan(sb As StringBuilder, kind As SpanKind, node As HtmlAgilityPack.HtmlNode, text As String, href As String, valueOffset As Integer)

@@ -248,7 +248,7 @@ Namespace Windows.Forms
         ''' <summary>Loads the page again from the network (never from the cache).</summary>
         Public Sub Reload(ignoreCache As Boolean)
             If historyIndex >= 0 Then
-                Load(history(historyIndex).Key, historyIndex, False, history(historyIndex).Value, Nothing)
+                LoadEntry(historyIndex, False)
             ElseIf _Source IsNot Nothing Then
                 Load(_Source, -1, False, Nothing, Nothing)
             End If
@@ -271,11 +271,15 @@ Namespace Windows.Forms
 
         ''' <summary>Back and forward take the page from the cache when it is there.</summary>
         Public Sub GoBack()
-            If CanGoBack Then Load(history(historyIndex - 1).Key, historyIndex - 1, True, history(historyIndex - 1).Value, Nothing)
+            If CanGoBack Then LoadEntry(historyIndex - 1, True)
         End Sub
 
         Public Sub GoForward()
-            If CanGoForward Then Load(history(historyIndex + 1).Key, historyIndex + 1, True, history(historyIndex + 1).Value, Nothing)
+            If CanGoForward Then LoadEntry(historyIndex + 1, True)
+        End Sub
+
+        Private Sub LoadEntry(entry As Integer, useCache As Boolean)
+            Load(history(entry).Key, entry, useCache, history(entry).Value, Nothing)
         End Sub
 
         Public Sub ZoomIn()
