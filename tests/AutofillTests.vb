@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports RENRIVO
 
 <Collection("windows")>
@@ -30,9 +29,8 @@ Public Class AutofillTests
         WindowThread.Run(Sub()
                              Dim view = CType(tab.WebControl1.Controls(0), TextBoxBase)
                              view.Select(view.Text.IndexOf("[" & name & ": ") + name.Length + 3, 0)
-                             Dim press = GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance)
                              For Each c In text
-                                 press.Invoke(view, {New KeyPressEventArgs(c)})
+                                 Raise(view, "OnKeyPress", New KeyPressEventArgs(c))
                              Next
                          End Sub)
     End Sub
@@ -51,7 +49,7 @@ Public Class AutofillTests
 
         Type(tab, "email", "me@example.org")
         Type(tab, "pwd", "it's s3cret")
-        WindowThread.Run(Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tab.WebControl1.Controls(0), {New KeyEventArgs(Keys.Enter)}))
+        WindowThread.Run(Sub() Raise(tab.WebControl1.Controls(0), "OnKeyDown", New KeyEventArgs(Keys.Enter)))
         Assert.True(WindowThread.WaitFor(Function() tab.Text = "Welcome" AndAlso tab.passremember.Visible))
         Assert.Equal({"/done email=me%40example.org&pwd=it%27s%20s3cret"}, posted)
 

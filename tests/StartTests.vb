@@ -17,14 +17,6 @@ Public Class StartTests
         Return GetType(WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app)
     End Function
 
-    Private Shared Sub WaitFor(done As Func(Of Boolean))
-        Dim until = DateTime.Now.AddSeconds(15)
-        Do Until done() OrElse DateTime.Now > until
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-    End Sub
-
     <Fact>
     Public Sub StartWithAUrlOpensOneWindowWithOneTabOnThatPage()
         RENRIVO.My.Settings.first = False
@@ -38,7 +30,7 @@ Public Class StartTests
         Assert.Same(tab, win.SelectedTab)
         Dim ni = Assert.IsType(Of RENRIVO.newinstance)(tab.Content)
         Assert.Equal(New Uri(url), ni.WebControl1.Source)
-        WaitFor(Function() ni.WebControl1.Title = "Start page")
+        WindowThread.WaitFor(Function() ni.WebControl1.Title = "Start page")
         Assert.Equal("Start page", ni.WebControl1.Title)
         win.Close()
     End Sub
@@ -52,7 +44,7 @@ Public Class StartTests
         RENRIVO.My.Settings.sessionrestoreurl = LocalSite.Serve(Function(ctx) "<html><head><title>Left page</title></head><body>hello</body></html>") & "left"
         Startup()
         Dim ni = Assert.IsType(Of RENRIVO.newinstance)(Assert.Single(RENRIVO.My.Forms.mainform.Tabs).Content)
-        WaitFor(Function() ni.WebControl1.Title = "Left page")
+        WindowThread.WaitFor(Function() ni.WebControl1.Title = "Left page")
         Assert.Equal(RENRIVO.My.Settings.sessionrestoreurl, ni.WebControl1.Source.ToString)
         Assert.True(ni.notificationbox.Visible)
         Assert.StartsWith("The application was not closed successfully", ni.notificationtext.Text)
