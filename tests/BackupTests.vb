@@ -4,7 +4,7 @@ Imports RENRIVO
 Public Class BackupTests
     Private ReadOnly s As RENRIVO.My.MySettings = RENRIVO.My.Settings
     Private Const Bookmark As String = "http://localhost/a²²Page A"
-    Private Const Visit As String = "http://localhost/h²²Page H²²1-1-2030"
+    Private Const Visit As String = "Page H²²http://localhost/h²²1-1-2030"
 
     ' Backs up the bookmarks and the history file with the given passkey, then empties both.
     Private Function BackUp(passkey As String) As String
@@ -22,7 +22,7 @@ Public Class BackupTests
         saver.dowork(file)
         s.bkmcollection.Clear()
         s.historycollection.Clear()
-        IO.File.Delete(data & "\appdata.YHIST")
+        IO.File.WriteAllText(data & "\appdata.YHIST", "<User_History_Backup/>")
         Return file
     End Function
 
@@ -53,6 +53,7 @@ Public Class BackupTests
         Restore(file, {"pk", "OK", "OK"})
         Assert.Equal({Bookmark}, s.bkmcollection.Cast(Of String)().ToArray())
         Assert.Equal({Visit}, s.historycollection.Cast(Of String)().ToArray())
+        Assert.Contains("http://localhost/h", SummaryTests.Column(SummaryTests.OpenSummary().DataGridView1, 1))
         IO.File.Delete(file)
     End Sub
 

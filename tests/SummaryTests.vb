@@ -63,7 +63,7 @@ Public Class SummaryTests
         Return LocalSite.Serve(Function(ctx) "<html><head><title>Page " & ctx.Request.Url.AbsolutePath.Trim("/"c) & "</title></head><body>text</body></html>")
     End Function
 
-    Private Shared Function OpenSummary() As RENRIVO.summary
+    Friend Shared Function OpenSummary() As RENRIVO.summary
         Dim s = WindowThread.Run(Function()
                                      Dim f As New RENRIVO.summary
                                      f.Show()
@@ -73,7 +73,7 @@ Public Class SummaryTests
         Return s
     End Function
 
-    Private Shared Function Column(grid As System.Windows.Forms.DataGridView, i As Integer) As List(Of String)
+    Friend Shared Function Column(grid As System.Windows.Forms.DataGridView, i As Integer) As List(Of String)
         Return WindowThread.Run(Function() grid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells(i).Value)).ToList())
     End Function
 
@@ -110,6 +110,24 @@ Public Class SummaryTests
         Assert.Equal(before - 1, Settings.bkmcollection.Count)
         Assert.DoesNotContain(Settings.bkmcollection.Cast(Of String), Function(b) b.EndsWith(site & "mark"))
         Assert.DoesNotContain(site & "mark", Column(s.DataGridView2, 1))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyHistorySearchReloadsEachListOnce()
+        Dim dir = WindowThread.FreshDataFolder()
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup><URL>Old²²http://old.example/²²1/1/2024</URL></User_History_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>")
+        Settings.bkmcollection.AddRange({"A²²http://a.example/", "B²²http://b.example/"})
+        Settings.notes.Add("Note²²text")
+
+        Dim s = OpenSummary()
+        WindowThread.Run(Sub()
+                             s.urlTextBox.Text = ""
+                             Raise(s.urlTextBox, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                         End Sub)
+        Assert.True(WindowThread.WaitFor(Function() Not (s.historyloader.IsBusy OrElse s.bookmarksloader.IsBusy OrElse s.downloadsloader.IsBusy OrElse s.notesloader.IsBusy)))
+        Assert.Equal({1, 2, 1, 1}, WindowThread.Run(Function() {s.DataGridView1, s.DataGridView2, s.DataGridView3, s.DataGridView4}.Select(Function(g) g.Rows.Count).ToArray()))
         WindowThread.Run(Sub() s.Close())
     End Sub
 

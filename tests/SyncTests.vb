@@ -53,6 +53,16 @@ Public Class SyncTests
    End Sub
 
    <Fact>
+   Public Sub HistorySyncedDownIsListedInTheHistoryPage()
+      Dim email = NewEmail()
+      login_datasync.signin(email, "secret")
+      sync.exchange(email, RENRIVO.My.Settings.syncaccountpassword, {New String() {}, New String() {"Page S²²http://s.example/²²1/1/2024"}, New String() {}})
+      WindowThread.Run(Sub() Call New sync().Show())
+      Assert.True(WindowThread.WaitFor(Function() RENRIVO.My.Forms.stp.syncstatus))
+      Assert.Contains("http://s.example/", SummaryTests.Column(SummaryTests.OpenSummary().DataGridView1, 1))
+   End Sub
+
+   <Fact>
    Public Sub SyncRefusesAnAccountWhosePasswordHashDoesNotMatch()
       Dim email = NewEmail()
       login_datasync.signin(email, "secret")

@@ -467,7 +467,7 @@ Public Class backupmanageropener
                     Next
                 End If
                 For Each recover_Data In _recover2.Items
-                    My.Settings.historycollection.Add(recover_Data)
+                    stp.addhistory(recover_Data)
                 Next
             End If
             If CheckBox3.CheckState = CheckState.Checked Then

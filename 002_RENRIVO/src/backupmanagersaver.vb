@@ -39,7 +39,7 @@ Public Class backupmanagersaver
                     End If
                 End If
             End While
-
+            reader.Close()
         End If
 
         'increasing the state height of the app to show other options

@@ -389,10 +389,7 @@ Partial Public Class newinstance
         Dim url As String = WebControl1.Source.ToString
         If url.StartsWith("http") AndAlso Not isprivate AndAlso Not WebControl1.IsSourceView AndAlso url <> previousurl Then
             Dim visit As String = WebControl1.Title & "²²" & url & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString
-            My.Settings.historycollection.Add(visit)
-            Dim userdata As XDocument = XDocument.Load(stp.WebSessionProvider1.DataPath & "\appdata.YHIST")
-            userdata.Element("User_History_Backup").Add(New XElement("URL", visit))
-            userdata.Save(stp.WebSessionProvider1.DataPath & "\appdata.YHIST")
+            stp.addhistory(visit)
             If Not My.Settings.visitedurls.Contains(url) Then
                 My.Settings.visitedurls.Add(url)
                 urlTextBox.AutoCompleteCustomSource.Add(url)

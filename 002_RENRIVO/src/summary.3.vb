@@ -90,9 +90,11 @@ Partial Public Class summary
 
     ''' <summary>
     ''' The loaders are chained history, bookmarks, downloads, notes. Each starts from the previous
-    ''' one's completion, so only one runs at a time and the grids fill in that order.
+    ''' one's completion, so only one runs at a time and the grids fill in that order. A rerun of
+    ''' the history loader reruns the others too, so each grid is cleared before its loader starts.
     ''' </summary>
     Private Sub historyloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles historyloader.RunWorkerCompleted
+        DataGridView2.Rows.Clear()
 
         bookmarksloader.RunWorkerAsync()
     End Sub
@@ -124,12 +126,14 @@ Partial Public Class summary
     End Sub
 
     Private Sub bookmarksloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bookmarksloader.RunWorkerCompleted
+        DataGridView3.Rows.Clear()
         downloadsloader.RunWorkerAsync()
 
     End Sub
 
 
     Private Sub downloadsloader_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles downloadsloader.RunWorkerCompleted
+        DataGridView4.Rows.Clear()
         notesloader.RunWorkerAsync()
 
     End Sub

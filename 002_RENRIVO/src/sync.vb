@@ -65,10 +65,11 @@ Public Class sync
         Return server
     End Function
 
-    ''' <summary>Adds to a local collection the server's items it lacks.</summary>
-    Friend Shared Sub merge(local As StringCollection, server As String())
+    ''' <summary>Adds to a local collection the server's items it lacks, through add where one is given.</summary>
+    Friend Shared Sub merge(local As StringCollection, server As String(), Optional add As Action(Of String) = Nothing)
+        If add Is Nothing Then add = AddressOf local.Add
         For Each item As String In server
-            If Not local.Contains(item) Then local.Add(item)
+            If Not local.Contains(item) Then add(item)
         Next
     End Sub
 
@@ -118,7 +119,7 @@ Public Class sync
         Else
             Dim server As String()() = e.Result
             merge(My.Settings.bkmcollection, server(0))
-            merge(My.Settings.historycollection, server(1))
+            merge(My.Settings.historycollection, server(1), AddressOf stp.addhistory)
             merge(My.Settings.notes, server(2))
             stp.syncstatus = True
         End If
