@@ -5,8 +5,8 @@ Public Class AutofillTests
     Private Const LoginPage As String = "<html><head><title>Sign in</title></head><body><form action=""/search""><input type=""text"" id=""q"" name=""q""></form><form method=""post"" action=""/done"">" &
         "<input type=""email"" id=""email"" name=""email""><input type=""password"" id=""pwd"" name=""pwd""><input type=""submit"" value=""Sign in""></form></body></html>"
 
-    ''' <summary>Serves the login page; a post to /done is kept in posted.</summary>
-    Private Shared Function LoginSite(posted As List(Of String)) As String
+    ''' <summary>Serves the login page (or page); a post to /done is kept in posted.</summary>
+    Private Shared Function LoginSite(posted As List(Of String), Optional page As String = LoginPage) As String
         Return LocalSite.Serve(Function(ctx)
                                    If ctx.Request.HttpMethod = "POST" Then
                                        Using r As New StreamReader(ctx.Request.InputStream)
@@ -16,7 +16,7 @@ Public Class AutofillTests
                                        End Using
                                        Return "<html><head><title>Welcome</title></head><body>signed in</body></html>"
                                    End If
-                                   Return LoginPage
+                                   Return page
                                End Function)
     End Function
 
@@ -80,6 +80,36 @@ Public Class AutofillTests
         Assert.True(WindowThread.WaitFor(Function() saved IsNot Nothing))
         Assert.Equal("Autofill information is present for this page", autofill)
         Assert.Equal({"me@example.org", "***********"}, saved)
+    End Sub
+
+    ''' <summary>Types the fields of the page at site/login, submits it and presses Remember on the bar.</summary>
+    Private Shared Function SignInAndRemember(site As String, fields As String()) As newinstance
+        Dim tab = LocalSite.OpenTab(site & "login", "Sign in")
+        For i = 0 To fields.Length - 1 Step 2
+            Type(tab, fields(i), fields(i + 1))
+        Next
+        WindowThread.Run(Sub() Raise(tab.WebControl1.Controls(0), "OnKeyDown", New KeyEventArgs(Keys.Enter)))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Welcome" AndAlso tab.passremember.Visible))
+        WindowThread.Run(Sub() LocalSite.ClickLink(tab.LinkLabel3))
+        Return tab
+    End Function
+
+    <Fact>
+    Public Sub AnEmptyPasswordRememberedSavesNothing()
+        RENRIVO.My.Settings.afenabled = True
+        SignInAndRemember(LoginSite(New List(Of String)), {"email", "me@example.org"})
+        Assert.Empty(RENRIVO.My.Settings.af.Rows)
+    End Sub
+
+    <Fact>
+    Public Sub ALoginFormWithoutIdsIsNotFilledWithThePassword()
+        RENRIVO.My.Settings.afenabled = True
+        Dim site = LoginSite(New List(Of String), "<html><head><title>Sign in</title></head><body><form method=""post"" action=""/done""><input type=""text"" name=""user""><input type=""password"" name=""pass""><input type=""submit""></form></body></html>")
+        Dim tab = SignInAndRemember(site, {"user", "me", "pass", "s3cret"})
+        Assert.Equal(1, RENRIVO.My.Settings.af.Rows.Count)
+        WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
+        Assert.DoesNotContain("s3cret", WindowThread.Run(Function() tab.WebControl1.Controls(0).Text))
     End Sub
 
     <Fact>

@@ -68,6 +68,28 @@ Public Class PaymentTests
     End Sub
 
     <Fact>
+    Public Sub ASecondProfileAddedInTheSelecterCanBeChosenAndFilled()
+        AddVisa("")
+        Dim tab = LocalSite.OpenTab(TabPages.ServeHome(), "Page home")
+        WhenShown(Of creditcardinfo)(Sub(f)
+                                         f.ComboBox1.SelectedItem = "Master Card"
+                                         f.pname.Text = "Second card" : f.cardnumber.Text = "5555555555554444" : f.holdername.Text = "B Holder" : f.mm.Text = "07" : f.yy.Text = "29" : f.csv.Text = "456"
+                                         f.BeginInvoke(Sub() f.Button1.PerformClick())
+                                     End Sub)
+        Dim rows As Object() = Nothing
+        WhenShown(Of paymentinfoselecter)(Sub(s)
+                                              s.Button4.PerformClick()
+                                              rows = s.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value).ToArray
+                                              s.DataGridView1.CurrentCell = s.DataGridView1.Rows(1).Cells(0)
+                                              s.Button1.PerformClick()
+                                          End Sub)
+        WindowThread.Run(Sub() tab.InsertPaymentInfoToolStripMenuItem.PerformClick())
+        Assert.Equal({"Everyday card", "Second card"}, rows)
+        Dim shown = Application.OpenForms.OfType(Of copypaymentinfo).Single()
+        Assert.Equal({"Second card", "5555555555554444"}, {shown.pname.Text, shown.cnum.Text})
+    End Sub
+
+    <Fact>
     Public Sub AnInvalidCardNumberIsNotSaved()
         RENRIVO.My.Settings.paymentaf = Nothing
         Dim f As New creditcardinfo

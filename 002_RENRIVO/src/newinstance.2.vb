@@ -315,10 +315,10 @@ Partial Public Class newinstance
     ''' stored.
     ''' </summary>
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
-        Dim spwd = _crypto.EncryptStringToBase64String(pwdautofillvalue, _crypto.gkey(paskey))
         ' In VB, "<> Nothing" on strings also treats "" as Nothing, so an empty email or password
         ' saves nothing.
         If emailautofillvalue <> Nothing And pwdautofillvalue <> Nothing Then
+            Dim spwd = _crypto.EncryptStringToBase64String(pwdautofillvalue, _crypto.gkey(paskey))
             ' The table is created on the first save. Row values must follow the column order URL,
             ' Email, Password, emailtag, pwdtag.
             If My.Settings.af Is Nothing Then

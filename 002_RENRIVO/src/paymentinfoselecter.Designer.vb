@@ -27,6 +27,7 @@ Partial Class paymentinfoselecter
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
+        Me.Button4 = New System.Windows.Forms.Button()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
@@ -38,7 +39,7 @@ Partial Class paymentinfoselecter
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(464, 40)
         Me.Label1.TabIndex = 0
-        Me.Label1.Text = "Select the payment profile to fill in this page, or view and edit it."
+        Me.Label1.Text = "Select the payment profile to fill in this page, view and edit it, or add a new one."
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'DataGridView1
@@ -79,6 +80,7 @@ Partial Class paymentinfoselecter
         Me.Panel1.Controls.Add(Me.Button1)
         Me.Panel1.Controls.Add(Me.Button2)
         Me.Panel1.Controls.Add(Me.Button3)
+        Me.Panel1.Controls.Add(Me.Button4)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(0, 261)
         Me.Panel1.Name = "Panel1"
@@ -113,6 +115,15 @@ Partial Class paymentinfoselecter
         Me.Button3.Text = "Cancel"
         Me.Button3.UseVisualStyleBackColor = True
         '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(189, 8)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(75, 23)
+        Me.Button4.TabIndex = 3
+        Me.Button4.Text = "Add New"
+        Me.Button4.UseVisualStyleBackColor = True
+        '
         'paymentinfoselecter
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -141,4 +152,5 @@ Partial Class paymentinfoselecter
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
 End Class

@@ -50,6 +50,12 @@ Public Class paymentinfoselecter
         Me.Close()
     End Sub
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        Dim creditcardinfoinfo As New creditcardinfo
+        creditcardinfoinfo.ShowDialog()
+        paymentinfoselecter_Load(Me, EventArgs.Empty)
+    End Sub
+
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         If e.RowIndex >= 0 Then choose(DialogResult.OK)
     End Sub

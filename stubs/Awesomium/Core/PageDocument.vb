@@ -83,9 +83,9 @@ Namespace Core
             Return RegularExpressions.Regex.Replace(s, "\s+", " ")
         End Function
 
-        ''' <summary>An input element of the page by id, or Nothing.</summary>
+        ''' <summary>An input element of the page by id, or Nothing (also for an empty id).</summary>
         Public Function Input(id As String) As HtmlAgilityPack.HtmlNode
-            Return Values.Keys.FirstOrDefault(Function(n) n.Id = id)
+            Return Values.Keys.FirstOrDefault(Function(n) id <> "" AndAlso n.Id = id)
         End Function
 
         ''' <summary>The address a form is sent to and, for method post, its body (else Nothing):
