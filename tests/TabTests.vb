@@ -245,6 +245,27 @@ Public Class TabTests
     End Sub
 
     <Fact>
+    Public Sub CompressModesTakeTheImagesOrTheScriptsOutOfTheNextLoadedPage()
+        Dim site = LocalSite.Serve(Function(ctx) "<html><head><title>Pictures</title><script>var x = 1;</script></head><body><p>Two <img src=""/a.png"" alt=""a""> pictures <img src=""/b.png""></p></body></html>")
+        Dim tab = OpenTab(site, "Pictures")
+        Dim view = tab.WebControl1.Controls(0)
+        Assert.Equal("Two [image: a] pictures [image]", WindowThread.Run(Function() view.Text))
+        Dim compress = Sub(images As Boolean)
+                           WhenShown(Of compressopt)(Sub(f)
+                                                         If images Then f.RadioButton3.Checked = True Else f.RadioButton2.Checked = True
+                                                         f.OK_Button.PerformClick()
+                                                     End Sub)
+                           WindowThread.Run(Sub() tab.CompressThisPageToolStripMenuItem.PerformClick())
+                           WindowThread.Run(Sub() tab.WebControl1.Reload(True))
+                       End Sub
+        compress(True)
+        Assert.True(WindowThread.WaitFor(Function() view.Text = "Two pictures"))
+        compress(False)
+        Assert.True(WindowThread.WaitFor(Function() tab.WebControl1.ExecuteJavascriptWithResult("document.getElementsByTagName('script').length").ToString = "0"))
+        Assert.Equal("Two [image: a] pictures [image]", WindowThread.Run(Function() view.Text))
+    End Sub
+
+    <Fact>
     Public Sub ANotificationShowsAndClosesByTimeOrByItsButton()
         Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")

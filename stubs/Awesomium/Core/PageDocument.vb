@@ -120,7 +120,7 @@ Namespace Core
 
         Private Sub Walk(node As HtmlAgilityPack.HtmlNode, sb As StringBuilder, pre As Boolean)
             Dim name = node.Name.ToLowerInvariant
-            If Skipped.Contains(name) Then Return
+            If Skipped.Contains(name) OrElse RegularExpressions.Regex.IsMatch(node.GetAttributeValue("style", ""), "display\s*:\s*none", RegularExpressions.RegexOptions.IgnoreCase) Then Return
             Select Case name
                 Case "#text"
                     Dim s = HtmlAgilityPack.HtmlEntity.DeEntitize(node.InnerText)

@@ -1,8 +1,10 @@
 ' Stand-in for the Awesomium web engine (a renderer, not rebuilt): runs the scripts the browser
 ' sends to a view in Jint, against a small document: document.cookie, document.charset,
-' document.getElementById(id) and document.getElementsByTagName('input') over the page's input
-' fields (type, id, value), document.onsubmit (run when the user submits a form), and window.find,
-' alert, open, close and print. The page's own scripts are not run.
+' document.getElementById(id) over the page's input fields (type, id, value),
+' document.getElementsByTagName(name) and document.images over its elements (also style.display
+' and parentNode.removeChild, after which the view lays the page out again), document.onsubmit
+' (run when the user submits a form), and window.find, alert, open, close and print. The page's
+' own scripts are not run.
 Namespace Core
 
     Friend Class ScriptHost
@@ -57,8 +59,14 @@ Namespace Core
 
         Public Function getElementsByTagName(name As String) As ScriptElement()
             If view.Page Is Nothing Then Return {}
-            Return view.Page.Values.Keys.Where(Function(n) n.Name = If(name, "").ToLowerInvariant).Select(Function(n) New ScriptElement(view, n)).ToArray
+            Return view.Page.Dom.DocumentNode.Descendants(If(name, "").ToLowerInvariant).Select(Function(n) New ScriptElement(view, n)).ToArray
         End Function
+
+        Public ReadOnly Property images As ScriptElement()
+            Get
+                Return getElementsByTagName("img")
+            End Get
+        End Property
 
         Public Function getElementById(id As String) As ScriptElement
             Dim n = view.Page?.Input(id)
@@ -66,7 +74,7 @@ Namespace Core
         End Function
     End Class
 
-    ''' <summary>An input field of the page.</summary>
+    ''' <summary>An element of the page; value is an input field's.</summary>
     Friend Class ScriptElement
         Private ReadOnly view As Windows.Forms.WebControl
         Private ReadOnly node As HtmlAgilityPack.HtmlNode
@@ -94,6 +102,42 @@ Namespace Core
             End Get
             Set(v As String)
                 view.SetInputValue(node, v)
+            End Set
+        End Property
+
+        Public ReadOnly Property style As ScriptStyle
+            Get
+                Return New ScriptStyle(view, node)
+            End Get
+        End Property
+
+        Public ReadOnly Property parentNode As ScriptElement
+            Get
+                Return If(node.ParentNode Is Nothing, Nothing, New ScriptElement(view, node.ParentNode))
+            End Get
+        End Property
+
+        Public Sub removeChild(child As ScriptElement)
+            child.node.Remove()
+            view.Relayout()
+        End Sub
+    End Class
+
+    ''' <summary>An element's inline style; setting display rewrites its style attribute.</summary>
+    Friend Class ScriptStyle
+        Private ReadOnly view As Windows.Forms.WebControl
+        Private ReadOnly node As HtmlAgilityPack.HtmlNode
+
+        Friend Sub New(view As Windows.Forms.WebControl, node As HtmlAgilityPack.HtmlNode)
+            Me.view = view
+            Me.node = node
+        End Sub
+
+        Public WriteOnly Property display As String
+            Set(v As String)
+                Dim rest = RegularExpressions.Regex.Replace(node.GetAttributeValue("style", ""), "display\s*:[^;]*;?", "", RegularExpressions.RegexOptions.IgnoreCase).Trim
+                node.SetAttributeValue("style", "display:" & v & ";" & rest)
+                view.Relayout()
             End Set
         End Property
     End Class

@@ -376,8 +376,13 @@ Namespace Windows.Forms
         End Sub
 
         Friend Sub SetInputValue(node As HtmlAgilityPack.HtmlNode, value As String)
-            Dim caret = view.SelectionStart
             doc.Values(node) = If(value, "")
+            Relayout()
+        End Sub
+
+        ''' <summary>Lays the page out and shows it again after a field or a script changed it; the caret stays.</summary>
+        Friend Sub Relayout()
+            Dim caret = view.SelectionStart
             doc.Render()
             ShowPage()
             view.Select(Math.Min(caret, view.TextLength), 0)
