@@ -107,9 +107,16 @@ Namespace Core
 
         Public ReadOnly Property style As ScriptStyle
             Get
-                Return New ScriptStyle(view, node)
+                Return New ScriptStyle(Me)
             End Get
         End Property
+
+        ''' <summary>Sets display in the element's style attribute.</summary>
+        Friend Sub SetDisplay(v As String)
+            Dim rest = RegularExpressions.Regex.Replace(node.GetAttributeValue("style", ""), "display\s*:[^;]*;?", "", RegularExpressions.RegexOptions.IgnoreCase).Trim
+            node.SetAttributeValue("style", "display:" & v & ";" & rest)
+            view.Relayout()
+        End Sub
 
         Public ReadOnly Property parentNode As ScriptElement
             Get
@@ -125,19 +132,15 @@ Namespace Core
 
     ''' <summary>An element's inline style; setting display rewrites its style attribute.</summary>
     Friend Class ScriptStyle
-        Private ReadOnly view As Windows.Forms.WebControl
-        Private ReadOnly node As HtmlAgilityPack.HtmlNode
+        Private ReadOnly element As ScriptElement
 
-        Friend Sub New(view As Windows.Forms.WebControl, node As HtmlAgilityPack.HtmlNode)
-            Me.view = view
-            Me.node = node
+        Friend Sub New(element As ScriptElement)
+            Me.element = element
         End Sub
 
         Public WriteOnly Property display As String
             Set(v As String)
-                Dim rest = RegularExpressions.Regex.Replace(node.GetAttributeValue("style", ""), "display\s*:[^;]*;?", "", RegularExpressions.RegexOptions.IgnoreCase).Trim
-                node.SetAttributeValue("style", "display:" & v & ";" & rest)
-                view.Relayout()
+                element.SetDisplay(v)
             End Set
         End Property
     End Class
