@@ -466,9 +466,7 @@ Public Class backupmanageropener
                         _recover2.Items.Add(Me.readarrays.Items(i))
                     Next
                 End If
-                For Each recover_Data In _recover2.Items
-                    stp.addhistory(recover_Data)
-                Next
+                stp.addhistory(_recover2.Items.Cast(Of String).ToArray)
             End If
             If CheckBox3.CheckState = CheckState.Checked Then
                 If hashomepage = True Then

@@ -383,11 +383,11 @@ Public Class stp
 
         End Try
     End Sub
-    ''' <summary>Keeps a history entry in the settings, the list that sync sends, and appends it to the catalog the history page shows.</summary>
-    Friend Sub addhistory(entry As String)
-        My.Settings.historycollection.Add(entry)
+    ''' <summary>Keeps history entries in the settings, the list that sync sends, and appends them to the catalog the history page shows (read and written once).</summary>
+    Friend Sub addhistory(ParamArray entries As String())
+        My.Settings.historycollection.AddRange(entries)
         Dim userdata As XDocument = XDocument.Load(WebSessionProvider1.DataPath & "\appdata.YHIST")
-        userdata.Element("User_History_Backup").Add(New XElement("URL", entry))
+        userdata.Element("User_History_Backup").Add(entries.Select(Function(entry) New XElement("URL", entry)))
         userdata.Save(WebSessionProvider1.DataPath & "\appdata.YHIST")
     End Sub
     Private Sub generatehistoryfile()

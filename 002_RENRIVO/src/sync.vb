@@ -65,12 +65,10 @@ Public Class sync
         Return server
     End Function
 
-    ''' <summary>Adds to a local collection the server's items it lacks, through add where one is given.</summary>
-    Friend Shared Sub merge(local As StringCollection, server As String(), Optional add As Action(Of String) = Nothing)
-        If add Is Nothing Then add = AddressOf local.Add
-        For Each item As String In server
-            If Not local.Contains(item) Then add(item)
-        Next
+    ''' <summary>Adds to a local collection the server's items it lacks, all at once through add where one is given.</summary>
+    Friend Shared Sub merge(local As StringCollection, server As String(), Optional add As Action(Of String()) = Nothing)
+        Dim missing As String() = server.Where(Function(item) Not local.Contains(item)).Distinct.ToArray
+        If add Is Nothing Then local.AddRange(missing) Else add(missing)
     End Sub
 
     ''' <summary>
