@@ -2,15 +2,17 @@
 ' sends to a view in Jint, against a small document: document.cookie, document.charset,
 ' document.getElementById(id) over the page's input fields (type, id, value),
 ' document.getElementsByTagName(name) and document.images over its elements (also style.display
-' and parentNode.removeChild, after which the view lays the page out again), document.onsubmit
+' and parentNode.removeChild, after which the view lays the page out once the script has run), document.onsubmit
 ' (run when the user submits a form), and window.find, alert, open, close and print. The page's
 ' own scripts are not run.
 Namespace Core
 
     Friend Class ScriptHost
         Private ReadOnly engine As Jint.Engine
+        Private ReadOnly view As Windows.Forms.WebControl
 
         Public Sub New(view As Windows.Forms.WebControl)
+            Me.view = view
             engine = New Jint.Engine(Sub(o As Jint.Options) Jint.ConstraintsOptionsExtensions.TimeoutInterval(o, TimeSpan.FromSeconds(5)))
             engine.Execute("var window = this;")
             engine.SetValue("document", New ScriptDocument(view))
@@ -30,6 +32,12 @@ Namespace Core
             Catch ex As Exception
                 ' A failing script ends silently (script errors, a time-out, a host call that throws).
                 Return JSValue.Undefined
+            Finally
+                ' Elements the script hid or removed are laid out once, after it.
+                If view.PageChanged Then
+                    view.PageChanged = False
+                    view.Relayout()
+                End If
             End Try
         End Function
     End Class
@@ -115,7 +123,7 @@ Namespace Core
         Friend Sub SetDisplay(v As String)
             Dim rest = RegularExpressions.Regex.Replace(node.GetAttributeValue("style", ""), "display\s*:[^;]*;?", "", RegularExpressions.RegexOptions.IgnoreCase).Trim
             node.SetAttributeValue("style", "display:" & v & ";" & rest)
-            view.Relayout()
+            view.PageChanged = True
         End Sub
 
         Public ReadOnly Property parentNode As ScriptElement
@@ -126,7 +134,7 @@ Namespace Core
 
         Public Sub removeChild(child As ScriptElement)
             child.node.Remove()
-            view.Relayout()
+            view.PageChanged = True
         End Sub
     End Class
 

@@ -40,6 +40,8 @@ Namespace Windows.Forms
         Private loading As Fetcher
         Private doc As PageDocument
         Private scripts As ScriptHost
+        ''' <summary>Set by a script that hid or removed elements; ScriptHost lays the page out again after it.</summary>
+        Friend PageChanged As Boolean
         Private sourceView As Boolean
         Private zoomLevel As Integer = 100
         Private printCount As Integer
