@@ -37,23 +37,15 @@ Public Class AutofillTests
 
     <Fact>
     Public Sub ALoginSubmittedInThePageIsSavedEncryptedAndFilledOnTheNextVisit()
-        WindowThread.FreshDataFolder()
         Dim s = RENRIVO.My.Settings
         s.af.Rows.Clear()
         s.autofillhosts.Clear()
         s.afenabled = True
         Dim posted As New List(Of String)
         Dim site = LoginSite(posted)
-        Dim tab = LocalSite.OpenTab(site & "login")
-        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in"))
-
-        Type(tab, "email", "me@example.org")
-        Type(tab, "pwd", "it's s3cret")
-        WindowThread.Run(Sub() Raise(tab.WebControl1.Controls(0), "OnKeyDown", New KeyEventArgs(Keys.Enter)))
-        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Welcome" AndAlso tab.passremember.Visible))
+        Dim tab = SignInAndRemember(site, {"email", "me@example.org", "pwd", "it's s3cret"})
         Assert.Equal({"/done email=me%40example.org&pwd=it%27s%20s3cret"}, posted)
 
-        WindowThread.Run(Sub() LocalSite.ClickLink(tab.LinkLabel3))
         Dim row = s.af.Rows.Cast(Of DataRow).Single()
         Assert.Equal({"127.0.0.1", "me@example.org", "email", "pwd"}, {row(0), row(1), row(3), row(4)})
         Assert.DoesNotContain("s3cret", row(2).ToString)
