@@ -146,4 +146,40 @@ Public Class SummaryTests
         Assert.DoesNotContain("<URL>", File.ReadAllText(Path.Combine(dir, "appdata.YHIST")))
         WindowThread.Run(Sub() s.Close())
     End Sub
+
+    <Fact>
+    Public Sub RemoveTakesOutAHistoryAndADownloadEntryWithAnApostrophe()
+        Dim dir = WindowThread.FreshDataFolder()
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup>" & vbLf & "<URL>Kiwi's Page²²http://kiwi.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup>" & vbLf & "<URL>Kiwi's.zip²²http://kiwi.example/k.zip²²1/1/2024</URL>" & vbLf & "</User_Download_Backup>")
+
+        Dim s = OpenSummary()
+        WindowThread.Run(Sub()
+                             s.DataGridView1.Rows(0).Selected = True
+                             s.RemoveFromHistoryToolStripMenuItem.PerformClick()
+                         End Sub)
+        Assert.True(WindowThread.WaitFor(Function() Not (s.historyloader.IsBusy OrElse s.bookmarksloader.IsBusy OrElse s.downloadsloader.IsBusy OrElse s.notesloader.IsBusy)))
+        WindowThread.Run(Sub()
+                             s.DataGridView3.Rows(0).Selected = True
+                             s.ToolStripMenuItem7.PerformClick()
+                         End Sub)
+        Assert.DoesNotContain("Kiwi", File.ReadAllText(Path.Combine(dir, "appdata.YHIST")))
+        Assert.DoesNotContain("Kiwi", File.ReadAllText(Path.Combine(dir, "appdata.YDOWN")))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
+    Public Sub AnEntryWithAnAmpersandIsListedAsItIsAndStaysRemoved()
+        Dim dir = WindowThread.FreshDataFolder()
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup>" & vbLf & "<URL>Salt &amp; Pepper²²http://salt.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")
+
+        Dim s = OpenSummary()
+        Assert.Equal({"Salt & Pepper"}, Column(s.DataGridView1, 0))
+        WindowThread.Run(Sub()
+                             s.DataGridView1.Rows(0).Selected = True
+                             s.RemoveFromHistoryToolStripMenuItem.PerformClick()
+                             s.Close()
+                         End Sub)
+        Assert.Empty(Column(OpenSummary().DataGridView1, 0))
+    End Sub
 End Class

@@ -63,6 +63,21 @@ Public Class SyncTests
    End Sub
 
    <Fact>
+   Public Sub HistoryRemovedInTheHistoryPageIsNotUploaded()
+      Dim email = NewEmail()
+      login_datasync.signin(email, "secret")
+      WindowThread.Run(Sub() RENRIVO.My.Forms.stp.addhistory("Page R²²http://r.example/²²1/1/2024"))
+      Dim s = SummaryTests.OpenSummary()
+      WindowThread.Run(Sub()
+                          s.DataGridView1.Rows(0).Selected = True
+                          s.RemoveFromHistoryToolStripMenuItem.PerformClick()
+                          Call New sync().Show()
+                       End Sub)
+      Assert.True(WindowThread.WaitFor(Function() RENRIVO.My.Forms.stp.syncstatus))
+      Assert.Empty(sync.exchange(email, RENRIVO.My.Settings.syncaccountpassword, {New String() {}, New String() {}, New String() {}})(1))
+   End Sub
+
+   <Fact>
    Public Sub SyncRefusesAnAccountWhosePasswordHashDoesNotMatch()
       Dim email = NewEmail()
       login_datasync.signin(email, "secret")

@@ -33,7 +33,7 @@ Public Class backupmanagersaver
             While reader.Read()
                 If reader.NodeType = XmlNodeType.Element Then
                     If reader.Name = "URL" Then
-                        hiscache.Items.Add(reader.ReadInnerXml.ToString)
+                        hiscache.Items.Add(reader.ReadElementContentAsString)
 
 
                     End If

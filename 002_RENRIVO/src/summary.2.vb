@@ -301,10 +301,9 @@ Partial Public Class summary
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
                         If reader.Name = "URL" Then
-                            ' ReadInnerXml returns the element's markup, so escaped characters
-                            ' stay escaped. For example, & is kept as "&amp;". It also moves the
-                            ' reader past the end tag.
-                            hiscache.Items.Add(reader.ReadInnerXml.ToString)
+                            ' ReadElementContentAsString returns the element's text, with & read
+                            ' back from "&amp;". It also moves the reader past the end tag.
+                            hiscache.Items.Add(reader.ReadElementContentAsString)
                         End If
 
 
@@ -322,7 +321,7 @@ Partial Public Class summary
             Try
                 Dim settings As New XmlWriterSettings()
                 ' Indentation puts whitespace between URL elements, and the read loop steps over
-                ' that whitespace after each ReadInnerXml.
+                ' that whitespace after each ReadElementContentAsString.
                 settings.Indent = True
 
                 Dim writer As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath & "\appdata.YHIST", settings)
@@ -374,7 +373,7 @@ Partial Public Class summary
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
                         If reader.Name = "URL" Then
-                            downcache.Items.Add(reader.ReadInnerXml.ToString)
+                            downcache.Items.Add(reader.ReadElementContentAsString)
                         End If
 
 

@@ -228,9 +228,7 @@ Partial Public Class summary
         If hiscache.Items.Contains(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString) Then
             Dim xmlhisdoc As New XmlDocument
             xmlhisdoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
-            ' The key is placed inside a single-quoted XPath literal, so it must not contain an
-            ' apostrophe. Otherwise the expression cannot be parsed.
-            Dim removableitem As XmlNode = xmlhisdoc.SelectSingleNode("//URL[. = '" + DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString + "']")
+            Dim removableitem As XmlNode = xmlhisdoc.SelectNodes("//URL").Cast(Of XmlNode).FirstOrDefault(Function(node) node.InnerText = DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
             If Not removableitem Is Nothing Then
                 removableitem.ParentNode.RemoveChild(removableitem)
                 xmlhisdoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
@@ -239,6 +237,7 @@ Partial Public Class summary
             ' The cache entry is removed even when no XML node matched, so the grid follows the
             ' cache after the reload.
             hiscache.Items.Remove(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
+            My.Settings.historycollection.Remove(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
             ' RunWorkerAsync throws while the worker is busy. In that case the rows are left as
             ' they are and no reload starts.
             If historyloader.IsBusy = False Then
@@ -332,9 +331,8 @@ Partial Public Class summary
         If downcache.Items.Contains(DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString) Then
             Dim xmldowndoc As New XmlDocument
             xmldowndoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
-            ' "//URL" matches the URL elements under the catalog's root. The same apostrophe
-            ' rule as for history applies to the key.
-            Dim removeitem As XmlNode = xmldowndoc.SelectSingleNode("//URL[. = '" + DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString + "']")
+            ' "//URL" matches the URL elements under the catalog's root.
+            Dim removeitem As XmlNode = xmldowndoc.SelectNodes("//URL").Cast(Of XmlNode).FirstOrDefault(Function(node) node.InnerText = DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString)
             If Not removeitem Is Nothing Then
                 removeitem.ParentNode.RemoveChild(removeitem)
                 xmldowndoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
