@@ -75,8 +75,9 @@ Public Class AutofillTests
     End Sub
 
     ''' <summary>Types the fields of the page at site/login, submits it and presses Remember on the bar.</summary>
-    Private Shared Function SignInAndRemember(site As String, fields As String()) As newinstance
-        Dim tab = LocalSite.OpenTab(site & "login", "Sign in")
+    Private Shared Function SignInAndRemember(site As String, fields As String(), Optional tab As newinstance = Nothing) As newinstance
+        If tab Is Nothing Then tab = LocalSite.OpenTab(site & "login", "Sign in") Else WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
         For i = 0 To fields.Length - 1 Step 2
             Type(tab, fields(i), fields(i + 1))
         Next
@@ -85,6 +86,16 @@ Public Class AutofillTests
         WindowThread.Run(Sub() LocalSite.ClickLink(tab.LinkLabel3))
         Return tab
     End Function
+
+    <Fact>
+    Public Sub EachRememberPromptNamesTheHostOfItsOwnLogin()
+        RENRIVO.My.Settings.afenabled = True
+        Dim site = LoginSite(New List(Of String))
+        Dim tab = SignInAndRemember(site, {"email", "me@example.org", "pwd", "s3cret"})
+        Assert.Contains("for 127.0.0.1?", tab.Label1.Text)
+        SignInAndRemember(site.Replace("127.0.0.1", "localhost"), {"email", "me@example.org", "pwd", "s3cret"}, tab)
+        Assert.Contains("for localhost?", tab.Label1.Text)
+    End Sub
 
     <Fact>
     Public Sub AnEmptyPasswordRememberedSavesNothing()

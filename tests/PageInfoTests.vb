@@ -7,6 +7,7 @@ Friend Module LocalSite
         Dim prefix = LocalServer.FreePrefix()
         Dim listener As New Net.HttpListener()
         listener.Prefixes.Add(prefix)
+        listener.Prefixes.Add(prefix.Replace("127.0.0.1", "localhost"))
         listener.Start()
         Dim th As New Threading.Thread(
             Sub()

@@ -78,6 +78,29 @@ Public Class SyncTests
    End Sub
 
    <Fact>
+   Public Sub TheDataSyncWindowPreviewsTheNotesAndShowsTheOneClicked()
+      Dim email = NewEmail()
+      login_datasync.signin(email, "secret")
+      sync.exchange(email, RENRIVO.My.Settings.syncaccountpassword, {New String() {}, New String() {}, New String() {"Note S²²synced body"}})
+      RENRIVO.My.Settings.notes.Add("Note L²²local body")
+      Dim s = WindowThread.Run(Function()
+                                  Dim f As New sync
+                                  f.Show()
+                                  Return f
+                               End Function)
+      Assert.True(WindowThread.WaitFor(Function() RENRIVO.My.Forms.stp.syncstatus))
+      Dim preview = WindowThread.Run(Function()
+                                        LocalSite.ClickLink(s.LinkLabel1)
+                                        Return Application.OpenForms.OfType(Of notespreview).Single()
+                                     End Function)
+      Assert.Equal({"Note L", "local body", "Note S", "synced body"}, WindowThread.Run(Function() preview.DataGridView1.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) {CStr(r.Cells(0).Value), CStr(r.Cells(1).Value)}).ToArray))
+      WindowThread.Run(Sub() Raise(preview.DataGridView1, "OnCellContentClick", New DataGridViewCellEventArgs(0, 1)))
+      Assert.Equal({"Note S", "synced body"}, {preview.notetitle.Text, preview.notebody.Text})
+      WindowThread.Run(Sub() Raise(preview.Label1, "OnClick", EventArgs.Empty))
+      Assert.True(preview.IsDisposed)
+   End Sub
+
+   <Fact>
    Public Sub SyncRefusesAnAccountWhosePasswordHashDoesNotMatch()
       Dim email = NewEmail()
       login_datasync.signin(email, "secret")

@@ -23,7 +23,7 @@ Friend Module TabPages
 
     ''' <summary>Raises a protected Control event method (OnClick, OnKeyDown, OnMouseUp...).</summary>
     Friend Sub Raise(c As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
+        c.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {e})
     End Sub
 
     ''' <summary>Types text into the address bar and presses Enter.</summary>
@@ -263,6 +263,20 @@ Public Class TabTests
         compress(False)
         Assert.True(WindowThread.WaitFor(Function() tab.WebControl1.ExecuteJavascriptWithResult("document.getElementsByTagName('script').length").ToString = "0"))
         Assert.Equal("Two [image: a] pictures [image]", WindowThread.Run(Function() view.Text))
+    End Sub
+
+    <Fact>
+    Public Sub TheCompressIndicatorShowsWhileAModeIsOnAndOpensItsOptions()
+        RENRIVO.My.Settings.compressmode = 2
+        Dim tab = OpenTab(ServeHome(), "Page home")
+        Assert.True(WindowThread.Run(Function() tab.compressionnotifier.Visible))
+        WhenShown(Of compressopt)(Sub(f)
+                                      f.RadioButton1.Checked = True
+                                      f.OK_Button.PerformClick()
+                                  End Sub)
+        WindowThread.Run(Sub() Raise(tab.compressionnotifier, "OnClick", EventArgs.Empty))
+        WindowThread.Run(Sub() tab.WebControl1.Reload(True))
+        Assert.True(WindowThread.WaitFor(Function() Not tab.compressionnotifier.Visible))
     End Sub
 
     <Fact>

@@ -331,7 +331,8 @@ Partial Public Class newinstance
             stval2 = stval2.Substring(0, stval2.LastIndexOf("]"))
             emailautofillvalue = stval2.Substring(0, stval2.IndexOf("²²"))
             pwdautofillvalue = stval2.Substring(stval2.IndexOf("²²") + 2)
-            Label1.Text = Label1.Text.Replace("#site", autofillurl.Host)
+            If Label1.Tag Is Nothing Then Label1.Tag = Label1.Text
+            Label1.Text = Label1.Tag.ToString.Replace("#site", autofillurl.Host)
             passremember.Height = 68
             passremember.Show()
         End If

@@ -407,6 +407,7 @@ Partial Public Class newinstance
                 End If
             Next
         End If
+        compressionnotifier.Visible = My.Settings.compressmode <> 0
         If My.Settings.compressmode <> 0 Then compressoractivate.Enabled = True
     End Sub
 

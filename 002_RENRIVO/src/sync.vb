@@ -106,6 +106,15 @@ Public Class sync
         startsync()
     End Sub
 
+    ''' <summary>Opens the notes preview listing each note, split into title and body as the summary's notes list splits them.</summary>
+    Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        Dim preview As New notespreview
+        For Each n As String In My.Settings.notes
+            preview.DataGridView1.Rows.Add(n.Substring(0, n.IndexOf("²²")), n.Substring(n.LastIndexOf("²²") + 2))
+        Next
+        preview.Show()
+    End Sub
+
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Dim args As Object() = e.Argument
         e.Result = exchange(args(0), args(1), args(2))
