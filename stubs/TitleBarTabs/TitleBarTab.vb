@@ -48,7 +48,8 @@ Public Class TitleBarTab
 
     Private Sub ShowCaption()
         Dim c = Caption
-        Button.Text = If(c.Length > 30, c.Substring(0, 30) & "...", c)
+        ' & is doubled, or the tool strip takes it for a mnemonic and hides it.
+        Button.Text = If(c.Length > 30, c.Substring(0, 30) & "...", c).Replace("&", "&&")
         Button.ToolTipText = c
         Parent.Caption(Me)
     End Sub
