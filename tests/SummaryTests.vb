@@ -77,6 +77,14 @@ Public Class SummaryTests
         Return WindowThread.Run(Function() grid.Rows.Cast(Of System.Windows.Forms.DataGridViewRow).Select(Function(r) CStr(r.Cells(i).Value)).ToList())
     End Function
 
+    ''' <summary>Selects the history page's first row and presses Remove from history.</summary>
+    Friend Shared Sub RemoveFirstHistoryRow(s As RENRIVO.summary)
+        WindowThread.Run(Sub()
+                             s.DataGridView1.Rows(0).Selected = True
+                             s.RemoveFromHistoryToolStripMenuItem.PerformClick()
+                         End Sub)
+    End Sub
+
     <Fact>
     Public Sub VisitedPagesAreListedInHistory()
         WindowThread.FreshDataFolder()
@@ -154,10 +162,7 @@ Public Class SummaryTests
         File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup>" & vbLf & "<URL>Kiwi's.zip²²http://kiwi.example/k.zip²²1/1/2024</URL>" & vbLf & "</User_Download_Backup>")
 
         Dim s = OpenSummary()
-        WindowThread.Run(Sub()
-                             s.DataGridView1.Rows(0).Selected = True
-                             s.RemoveFromHistoryToolStripMenuItem.PerformClick()
-                         End Sub)
+        RemoveFirstHistoryRow(s)
         Assert.True(WindowThread.WaitFor(Function() Not (s.historyloader.IsBusy OrElse s.bookmarksloader.IsBusy OrElse s.downloadsloader.IsBusy OrElse s.notesloader.IsBusy)))
         WindowThread.Run(Sub()
                              s.DataGridView3.Rows(0).Selected = True
@@ -175,11 +180,8 @@ Public Class SummaryTests
 
         Dim s = OpenSummary()
         Assert.Equal({"Salt & Pepper"}, Column(s.DataGridView1, 0))
-        WindowThread.Run(Sub()
-                             s.DataGridView1.Rows(0).Selected = True
-                             s.RemoveFromHistoryToolStripMenuItem.PerformClick()
-                             s.Close()
-                         End Sub)
+        RemoveFirstHistoryRow(s)
+        WindowThread.Run(Sub() s.Close())
         Assert.Empty(Column(OpenSummary().DataGridView1, 0))
     End Sub
 End Class

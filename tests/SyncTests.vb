@@ -67,12 +67,8 @@ Public Class SyncTests
       Dim email = NewEmail()
       login_datasync.signin(email, "secret")
       WindowThread.Run(Sub() RENRIVO.My.Forms.stp.addhistory("Page R²²http://r.example/²²1/1/2024"))
-      Dim s = SummaryTests.OpenSummary()
-      WindowThread.Run(Sub()
-                          s.DataGridView1.Rows(0).Selected = True
-                          s.RemoveFromHistoryToolStripMenuItem.PerformClick()
-                          Call New sync().Show()
-                       End Sub)
+      SummaryTests.RemoveFirstHistoryRow(SummaryTests.OpenSummary())
+      WindowThread.Run(Sub() Call New sync().Show())
       Assert.True(WindowThread.WaitFor(Function() RENRIVO.My.Forms.stp.syncstatus))
       Assert.Empty(sync.exchange(email, RENRIVO.My.Settings.syncaccountpassword, {New String() {}, New String() {}, New String() {}})(1))
    End Sub
