@@ -225,10 +225,11 @@ Partial Public Class summary
     Private Sub RemoveFromHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RemoveFromHistoryToolStripMenuItem.Click
         ' The cache key is rebuilt from cells 0, 1 and 2 joined by "²²". It must match the stored
         ' entry exactly and in this order, or nothing is removed.
-        If hiscache.Items.Contains(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString) Then
+        Dim key As String = DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString
+        If hiscache.Items.Contains(key) Then
             Dim xmlhisdoc As New XmlDocument
             xmlhisdoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
-            Dim removableitem As XmlNode = xmlhisdoc.SelectNodes("//URL").Cast(Of XmlNode).FirstOrDefault(Function(node) node.InnerText = DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
+            Dim removableitem As XmlNode = xmlhisdoc.SelectNodes("//URL").Cast(Of XmlNode).FirstOrDefault(Function(node) node.InnerText = key)
             If Not removableitem Is Nothing Then
                 removableitem.ParentNode.RemoveChild(removableitem)
                 xmlhisdoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST")
@@ -236,8 +237,8 @@ Partial Public Class summary
             End If
             ' The cache entry is removed even when no XML node matched, so the grid follows the
             ' cache after the reload.
-            hiscache.Items.Remove(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
-            My.Settings.historycollection.Remove(DataGridView1.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView1.SelectedRows(0).Cells(2).Value.ToString)
+            hiscache.Items.Remove(key)
+            My.Settings.historycollection.Remove(key)
             ' RunWorkerAsync throws while the worker is busy. In that case the rows are left as
             ' they are and no reload starts.
             If historyloader.IsBusy = False Then
@@ -328,17 +329,18 @@ Partial Public Class summary
     End Sub
 
     Private Sub ToolStripMenuItem7_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem7.Click
-        If downcache.Items.Contains(DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString) Then
+        Dim key As String = DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString
+        If downcache.Items.Contains(key) Then
             Dim xmldowndoc As New XmlDocument
             xmldowndoc.Load(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
             ' "//URL" matches the URL elements under the catalog's root.
-            Dim removeitem As XmlNode = xmldowndoc.SelectNodes("//URL").Cast(Of XmlNode).FirstOrDefault(Function(node) node.InnerText = DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString)
+            Dim removeitem As XmlNode = xmldowndoc.SelectNodes("//URL").Cast(Of XmlNode).FirstOrDefault(Function(node) node.InnerText = key)
             If Not removeitem Is Nothing Then
                 removeitem.ParentNode.RemoveChild(removeitem)
                 xmldowndoc.Save(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN")
                 MsgBox("The selected download item has been removed!", MsgBoxStyle.Information)
             End If
-            downcache.Items.Remove(DataGridView3.SelectedRows(0).Cells(0).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(1).Value.ToString + "²²" + DataGridView3.SelectedRows(0).Cells(2).Value.ToString)
+            downcache.Items.Remove(key)
             ' This uses the same busy guard as the history reload. The download rows are only
             ' cleared when a reload can actually start.
             If downloadsloader.IsBusy = False Then
