@@ -25,6 +25,8 @@ Public NotInheritable Class FreshStateAttribute
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
             f.Dispose()
         Next
+        ' Mono's Reset keeps what an earlier run saved until a setting has been read once.
+        Dim loaded = RENRIVO.My.Settings.af
         RENRIVO.My.Settings.Reset()
         WindowThread.FreshDataFolder()
     End Sub
