@@ -5,7 +5,7 @@ Public Class AutofillTests
     Private Const LoginPage As String = "<html><head><title>Sign in</title></head><body><form action=""/search""><input type=""text"" id=""q"" name=""q""></form><form method=""post"" action=""/done"">" &
         "<input type=""email"" id=""email"" name=""email""><input type=""password"" id=""pwd"" name=""pwd""><input type=""submit"" value=""Sign in""></form></body></html>"
 
-    ''' <summary>Serves the login page (or page); a post to /done is kept in posted.</summary>
+    ''' <summary>Serves the login page (or page, with #port made the server's port); a post to /done is kept in posted.</summary>
     Private Shared Function LoginSite(posted As List(Of String), Optional page As String = LoginPage) As String
         Return LocalSite.Serve(Function(ctx)
                                    If ctx.Request.HttpMethod = "POST" Then
@@ -16,7 +16,7 @@ Public Class AutofillTests
                                        End Using
                                        Return "<html><head><title>Welcome</title></head><body>signed in</body></html>"
                                    End If
-                                   Return page
+                                   Return page.Replace("#port", CStr(ctx.Request.Url.Port))
                                End Function)
     End Function
 
@@ -95,6 +95,21 @@ Public Class AutofillTests
         Assert.Contains("for 127.0.0.1?", tab.Label1.Text)
         SignInAndRemember(site.Replace("127.0.0.1", "localhost"), {"email", "me@example.org", "pwd", "s3cret"}, tab)
         Assert.Contains("for localhost?", tab.Label1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ALoginIsRememberedForTheHostItWasSentFromNotForThePageLoadedAfterIt()
+        RENRIVO.My.Settings.afenabled = True
+        Dim site = LoginSite(New List(Of String), LoginPage.Replace("action=""/done""", "action=""http://127.0.0.1:#port/done"""))
+        Dim local = site.Replace("127.0.0.1", "localhost")
+        Dim tab = SignInAndRemember(local, {"email", "me@example.org", "pwd", "s3cret"})
+        Assert.Contains("for localhost?", tab.Label1.Text)
+        Assert.Equal("localhost", RENRIVO.My.Settings.af.Rows.Cast(Of DataRow).Single()(0))
+        For Each visit In {(site, ""), (local, "me@example.org")}
+            WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(visit.Item1 & "login"))
+            Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
+            Assert.Equal(visit.Item2, Field(tab, "email"))
+        Next
     End Sub
 
     <Fact>

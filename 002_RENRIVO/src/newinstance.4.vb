@@ -331,6 +331,7 @@ Partial Public Class newinstance
             stval2 = stval2.Substring(0, stval2.LastIndexOf("]"))
             emailautofillvalue = stval2.Substring(0, stval2.IndexOf("²²"))
             pwdautofillvalue = stval2.Substring(stval2.IndexOf("²²") + 2)
+            autofillurl = WebControl1.Source
             If Label1.Tag Is Nothing Then Label1.Tag = Label1.Text
             Label1.Text = Label1.Tag.ToString.Replace("#site", autofillurl.Host)
             passremember.Height = 68

@@ -397,11 +397,10 @@ Partial Public Class newinstance
             My.Settings.Save()
         End If
         previousurl = url
-        autofillurl = WebControl1.Source
         If My.Settings.afenabled AndAlso WebControl1.IsJavascriptEnabled AndAlso url.StartsWith("http") Then
             WebControl1.ExecuteJavascript(JS_AUTOFILL)
             For Each row As DataRow In My.Settings.af.Rows
-                If row(0).ToString = autofillurl.Host Then
+                If row(0).ToString = WebControl1.Source.Host Then
                     Dim p As String = _crypto.DecryptStringFromBase64String(row(2).ToString, "YRCG", _crypto.gkey(paskey))
                     WebControl1.ExecuteJavascript("document.getElementById('" & row(3).ToString & "').value='" & Replace(Replace(row(1).ToString, "\", "\\"), "'", "\'") & "';document.getElementById('" & row(4).ToString & "').value='" & Replace(Replace(p, "\", "\\"), "'", "\'") & "';")
                 End If
