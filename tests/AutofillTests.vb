@@ -51,8 +51,7 @@ Public Class AutofillTests
         Assert.DoesNotContain("s3cret", row(2).ToString)
         Assert.Contains("127.0.0.1", s.autofillhosts.Cast(Of String))
 
-        WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
-        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in"))
+        VisitLogin(tab, site)
         Assert.Equal({"me@example.org", "it's s3cret"}, {Field(tab, "email"), Field(tab, "pwd")})
 
         ' Page info tells of the saved login; its list shows the password decrypted, masked.
@@ -74,10 +73,15 @@ Public Class AutofillTests
         Assert.Equal({"me@example.org", "***********"}, saved)
     End Sub
 
+    ''' <summary>Loads the page at site/login in the tab and waits until it has loaded.</summary>
+    Private Shared Sub VisitLogin(tab As newinstance, site As String)
+        WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
+        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
+    End Sub
+
     ''' <summary>Types the fields of the page at site/login, submits it and presses Remember on the bar.</summary>
     Private Shared Function SignInAndRemember(site As String, fields As String(), Optional tab As newinstance = Nothing) As newinstance
-        If tab Is Nothing Then tab = LocalSite.OpenTab(site & "login", "Sign in") Else WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
-        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
+        If tab Is Nothing Then tab = LocalSite.OpenTab(site & "login", "Sign in") Else VisitLogin(tab, site)
         For i = 0 To fields.Length - 1 Step 2
             Type(tab, fields(i), fields(i + 1))
         Next
@@ -106,8 +110,7 @@ Public Class AutofillTests
         Assert.Contains("for localhost?", tab.Label1.Text)
         Assert.Equal("localhost", RENRIVO.My.Settings.af.Rows.Cast(Of DataRow).Single()(0))
         For Each visit In {(site, ""), (local, "me@example.org")}
-            WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(visit.Item1 & "login"))
-            Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
+            VisitLogin(tab, visit.Item1)
             Assert.Equal(visit.Item2, Field(tab, "email"))
         Next
     End Sub
@@ -125,8 +128,7 @@ Public Class AutofillTests
         Dim site = LoginSite(New List(Of String), "<html><head><title>Sign in</title></head><body><form method=""post"" action=""/done""><input type=""text"" name=""user""><input type=""password"" name=""pass""><input type=""submit""></form></body></html>")
         Dim tab = SignInAndRemember(site, {"user", "me", "pass", "s3cret"})
         Assert.Equal(1, RENRIVO.My.Settings.af.Rows.Count)
-        WindowThread.Run(Sub() tab.WebControl1.Source = New Uri(site & "login"))
-        Assert.True(WindowThread.WaitFor(Function() tab.Text = "Sign in" AndAlso Not tab.WebControl1.IsLoading))
+        VisitLogin(tab, site)
         Assert.DoesNotContain("s3cret", WindowThread.Run(Function() tab.WebControl1.Controls(0).Text))
     End Sub
 
