@@ -49,6 +49,10 @@ Public Class CryptoTests
          c.EncryptFile(plain, enc, "x")
          Assert.Equal(total, sofar)
          Assert.Equal(CLng(data.Length), total)
+         ' Another password, or a file that Crypto did not write, is denied, and both files are let go.
+         Assert.Throws(Of ArgumentException)(Sub() c.DecryptFile(enc, dec, "y"))
+         Assert.Throws(Of ArgumentException)(Sub() c.DecryptFile(plain, dec, "x"))
+         File.Open(plain, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
          c.DecryptFile(enc, dec, "x")
          Assert.Equal(data, File.ReadAllBytes(dec))
          Assert.Equal(c.HashFileToBase64String(plain), Convert.ToBase64String(Security.Cryptography.SHA512.Create().ComputeHash(data)))

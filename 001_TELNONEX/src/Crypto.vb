@@ -87,7 +87,7 @@ End Function
       'Setup the provider's block size to it's max balue
       provider.BlockSize = provider.LegalBlockSizes(0).MaxSize
       'Create the Key
-      Dim key() As Byte = HashStringToByteArray(Me._data)
+      Dim key() As Byte = HashStringToByteArray(password)
       'Copy part of the key to another buffer
       Array.Copy(key, buffer, buffer.Length)
       'Assign the key to the provider
@@ -146,6 +146,8 @@ End Function
             provider = New TripleDESCryptoServiceProvider
          ElseIf IVString = "RI" Then
             provider = New RijndaelManaged
+         Else
+            Throw New ArgumentException("Passkey is incorrect, Decryption Denied.")
          End If
          Dim buffer(provider.LegalKeySizes(0).MaxSize \ 8 - 1) As Byte
          'Setup the provider's block size to it's max balue
@@ -206,12 +208,14 @@ End Function
             provider = New TripleDESCryptoServiceProvider
         ElseIf IVString = "RI" Then
             provider = New RijndaelManaged
+        Else
+            Throw New ArgumentException("Passkey is incorrect, Decryption Denied.")
         End If
         Dim buffer(provider.LegalKeySizes(0).MaxSize \ 8 - 1) As Byte
         'Setup the provider's block size to it's max balue
         provider.BlockSize = provider.LegalBlockSizes(0).MaxSize
         'Create the Key
-        Dim key() As Byte = HashStringToByteArray(Me._data)
+        Dim key() As Byte = HashStringToByteArray(password)
         'Copy part of the key to another buffer
         Array.Copy(key, buffer, buffer.Length)
         'Assign the key to the provider
@@ -246,10 +250,10 @@ End Function
 #End Region
 #Region " EncryptFile "
    Public Sub EncryptFile(ByVal inFile As String, ByVal outFile As String, ByVal password As String)
-      EncryptFile(inFile, outFile, Me._data, Nothing, Nothing)
+      EncryptFile(inFile, outFile, password, Nothing, Nothing)
    End Sub
    Public Sub EncryptFile(ByVal inFile As String, ByVal outFile As String, ByVal password As String, ByVal provider As SymmetricAlgorithm)
-      EncryptFile(inFile, outFile, Me._data, provider, Nothing)
+      EncryptFile(inFile, outFile, password, provider, Nothing)
    End Sub
    Public Sub EncryptFile(ByVal inFile As String, ByVal outFile As String, ByVal password As String, ByVal provider As SymmetricAlgorithm, ByVal bufferSize As Integer)
       'Sanity Checks
@@ -283,7 +287,7 @@ End Function
       'Setup the base provider settings
       provider.BlockSize = provider.LegalBlockSizes(0).MaxSize
       'Setup the key
-      Dim key() As Byte = HashStringToByteArray(Me._data)
+      Dim key() As Byte = HashStringToByteArray(password)
       'Copy a value of the key to the buffer array
       Array.Copy(key, buffer, buffer.Length)
       'Set the key to the provider
@@ -347,7 +351,7 @@ End Function
 #End Region
 #Region " DecryptFile "
    Public Sub DecryptFile(ByVal inFile As String, ByVal outFile As String, ByVal password As String)
-      DecryptFile(inFile, outFile, Me._data, Nothing)
+      DecryptFile(inFile, outFile, password, Nothing)
    End Sub
    Public Sub DecryptFile(ByVal inFile As String, ByVal outFile As String, ByVal password As String, ByVal bufferSize As Integer)
       'Sanity Checks
@@ -403,13 +407,18 @@ End Function
          provider = New TripleDESCryptoServiceProvider
       ElseIf IV_IDString = "RI" Then
          provider = New RijndaelManaged
+      Else
+         'no known provider tag: close the streams and deny it like a wrong passkey
+         fsInFile.Close()
+         fsOutFile.Close()
+         Throw New ArgumentException("Passkey is incorrect, Decryption Denied.")
       End If
       'setup some buffer sizes/variables
       Dim stringofdata(provider.LegalKeySizes(0).MaxSize \ 8 - 1) As Byte
       'set some base properties of the provider
       provider.BlockSize = provider.LegalBlockSizes(0).MaxSize
       'Create the Key
-      Dim key() As Byte = HashStringToByteArray(Me._data)
+      Dim key() As Byte = HashStringToByteArray(password)
       'Copy part of the key to another buffer
       Array.Copy(key, stringofdata, stringofdata.Length)
       'Assign the key to the provider
@@ -450,14 +459,17 @@ End Function
          'if need be break out of the loop to cancel everything
          If ea.Cancel Then Exit While
       End While
-      'Close up the resources
-      cs.FlushFinalBlock()
-      cs.Close()
-      'Release the resources
-      cs.Clear()
-      fsOutFile.Close()
-      fsInFile.Close()
-      provider.Clear()
+      'Close up the resources, also when the last block fails its padding check (cancelled or corrupted input)
+      Try
+         cs.FlushFinalBlock()
+         cs.Close()
+         'Release the resources
+         cs.Clear()
+      Finally
+         fsOutFile.Close()
+         fsInFile.Close()
+         provider.Clear()
+      End Try
       'End the EventArgs
       'Set the end time
       ea.EndTime = Now
