@@ -27,6 +27,7 @@ Public Class CryptoTests
          Dim enc = c.EncryptStringToBase64String("user@example.org", passkey)
          Assert.NotEqual("Northwind Labs", enc)
          Assert.Equal("user@example.org", c.DecryptStringFromBase64String(enc, "YRCG", passkey))
+         Assert.Equal("Café Zürich", c.DecryptStringFromBase64String(c.EncryptStringToBase64String("Café Zürich", passkey), "YRCG", passkey))
          Assert.Equal("Northwind Labs", c.DecryptStringFromBase64String(enc, "YRCG", "wrong"))
          Assert.Equal("Northwind Labs", c.EncryptStringToBase64String("x", "wrong"))
          Assert.Equal("Invalid Key", c.gkey("wrong"))

@@ -114,7 +114,7 @@ End Function
       'Create the Crypto stream
       Dim csEncrypt As New CryptoStream(msEncrypt, provider.CreateEncryptor, CryptoStreamMode.Write)
       'Wrtie the data to the stream, flush it out including pading
-      csEncrypt.Write(Encoding.ASCII.GetBytes(value), 0, Encoding.ASCII.GetBytes(value).Length)
+      csEncrypt.Write(Encoding.UTF8.GetBytes(value), 0, Encoding.UTF8.GetBytes(value).Length)
       csEncrypt.FlushFinalBlock()
       'Create the output
       output &= Convert.ToBase64String(msEncrypt.ToArray)
@@ -177,7 +177,7 @@ End Function
          csDecrypt.Write(Convert.FromBase64String(value.Substring(256)), 0, Convert.FromBase64String(value.Substring(256)).Length)
          csDecrypt.FlushFinalBlock()
          'Output our convert string
-         outPut = Encoding.ASCII.GetString(msDecrypt.ToArray)
+         outPut = Encoding.UTF8.GetString(msDecrypt.ToArray)
          'Clear proviers, crpyto 
          msDecrypt.Close()
          csDecrypt.Clear()
@@ -239,7 +239,7 @@ End Function
         csDecrypt.Write(Convert.FromBase64String(value.Substring(256)), 0, Convert.FromBase64String(value.Substring(256)).Length)
         csDecrypt.FlushFinalBlock()
         'Output our convert string
-        outPut = Encoding.ASCII.GetString(msDecrypt.ToArray)
+        outPut = Encoding.UTF8.GetString(msDecrypt.ToArray)
         'Clear proviers, crpyto 
         msDecrypt.Close()
         csDecrypt.Clear()
