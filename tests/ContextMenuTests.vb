@@ -66,17 +66,22 @@ Public Class ContextMenuTests
         Dim site = ServeHome()
         Dim tab = OpenTab(site, "Page home")
         Dim loads = TabPages.Loads(tab)
+        ' The page address that the translation request carries in its u parameter.
+        Dim translated = Function(load As String) Uri.UnescapeDataString(New Uri(load).Query.Split("&"c).First(Function(p) p.StartsWith("u=")).Substring(2))
         WhenShown(Of translationprompt)(Sub(f)
                                             f.ComboBox2.SelectedItem = "German"
                                             f.Button1.PerformClick()
                                         End Sub)
         WindowThread.Run(Sub() tab.ChooseToolStripMenuItem.PerformClick())
-        Assert.Equal("http://translate.google.com/translate?sl=auto&tl=de&u=" & site, loads(0))
+        Assert.StartsWith("http://translate.google.com/translate?sl=auto&tl=de&u=", loads(0))
+        Assert.Equal(site, translated(loads(0)))
         Assert.True(WindowThread.Run(Function() tab.notificationbox.Visible AndAlso tab.notificationtext.Text.StartsWith("The website has been translated!")))
 
-        Go(tab, site)
+        ' An address with its own query and fragment goes whole, as the one u parameter.
+        Go(tab, site & "?a=1&b=2#top")
         Assert.True(WindowThread.WaitFor(Function() tab.Text = "Page home" AndAlso Not tab.WebControl1.IsLoading))
         WindowThread.Run(Sub() tab.UrduToolStripMenuItem.PerformClick())
-        Assert.Contains("http://translate.google.com/translate?sl=auto&tl=ur&u=" & site, loads)
+        Assert.StartsWith("http://translate.google.com/translate?sl=auto&tl=ur&u=", loads.Last)
+        Assert.Equal(site & "?a=1&b=2#top", translated(loads.Last))
     End Sub
 End Class

@@ -250,32 +250,32 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub HindiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HindiToolStripMenuItem.Click
-        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=hi&u=" + WebControl1.Source.ToString)
+        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=hi&u=" + Uri.EscapeDataString(WebControl1.Source.ToString))
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
     Private Sub EnglishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EnglishToolStripMenuItem.Click
-        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=en&u=" + WebControl1.Source.ToString)
+        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=en&u=" + Uri.EscapeDataString(WebControl1.Source.ToString))
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
     Private Sub GermanToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GermanToolStripMenuItem.Click
-        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=de&u=" + WebControl1.Source.ToString)
+        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=de&u=" + Uri.EscapeDataString(WebControl1.Source.ToString))
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
     Private Sub SpanishToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SpanishToolStripMenuItem.Click
-        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=es&u=" + WebControl1.Source.ToString)
+        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=es&u=" + Uri.EscapeDataString(WebControl1.Source.ToString))
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
     Private Sub UrduToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UrduToolStripMenuItem.Click
-        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=ur&u=" + WebControl1.Source.ToString)
+        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=ur&u=" + Uri.EscapeDataString(WebControl1.Source.ToString))
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 
     Private Sub FrenchToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FrenchToolStripMenuItem.Click
-        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=fr&u=" + WebControl1.Source.ToString)
+        WebControl1.Source = New Uri("http://translate.google.com/translate?sl=auto&tl=fr&u=" + Uri.EscapeDataString(WebControl1.Source.ToString))
         NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
     End Sub
 

@@ -342,8 +342,8 @@ Public Class translationprompt
         End If
         Try
             ' Example: source "Auto Detect" (65) and target index 15 give
-            ' "...translate?sl=auto&tl=en&u=" followed by the page address.
-            newur = "http://translate.google.com/translate?sl=" + sourcelangcode + "&tl=" + translangcode + "&u=" + urltotranslate
+            ' "...translate?sl=auto&tl=en&u=" followed by the page address, escaped as one parameter.
+            newur = "http://translate.google.com/translate?sl=" + sourcelangcode + "&tl=" + translangcode + "&u=" + Uri.EscapeDataString(urltotranslate)
             ' Setting DialogResult on a modal form also closes it. OK tells the caller newur is
             ' ready.
             DialogResult = Windows.Forms.DialogResult.OK
