@@ -2,7 +2,7 @@ Imports System.Security.Permissions
 Imports System.IO
 Public Class saveasapp
     Dim iconurls As String = Application.ExecutablePath
-    Private Shared Sub PinUnpinTaskBar(ByVal filePath As String, ByVal pin As Boolean)
+    Private Shared Function PinUnpinTaskBar(ByVal filePath As String, ByVal pin As Boolean) As Boolean
         Try
             Dim shell As New Shell32.Shell
             Dim directory As String = System.IO.Path.GetDirectoryName(filePath)
@@ -13,17 +13,19 @@ Public Class saveasapp
             For i As Integer = 0 To verbs.Count() - 1
                 Dim verb As Shell32.FolderItemVerb = verbs.Item(i)
                 ' Verb names are compared lowercase with accelerator ampersands removed. When none
-                ' matches, nothing happens and no error shows.
+                ' matches, nothing happens, no error shows and False is returned.
                 Dim verbName As String = verb.Name.Replace("&", String.Empty).ToLower()
                 If (pin AndAlso verbName.Equals("pin to taskbar")) OrElse (Not pin AndAlso verbName.Equals("unpin from taskbar")) Then
                     verb.DoIt()
+                    Return True
                 End If
             Next
             shell = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
-    End Sub
+        Return False
+    End Function
     Private Function CreateShortCut(url As String, ByVal shortcutName As String, ByVal creationDir As String, ByVal targetFullpath As String, ByVal workingDir As String, ByVal iconFile As String, ByVal iconNumber As Integer) As Boolean
         Try
             Dim searchvars As String = Nothing
@@ -143,18 +145,20 @@ Public Class saveasapp
             Else
                 iconurls = iconpath.Text
             End If
-            CreateShortCut(url.Text, appname.Text, savepath.Text, Application.ExecutablePath, Application.StartupPath, iconurls, 0)
+            ' A declined folder or a failed save gives no launcher, so no success is shown.
+            Dim saved As Boolean = CreateShortCut(url.Text, appname.Text, savepath.Text, Application.ExecutablePath, Application.StartupPath, iconurls, 0)
             ProgressBar1.Value = 100
             Timer1.Enabled = False
-            If isplatformsupported() = True Then
+            If saved AndAlso isplatformsupported() = True Then
                 If CheckBox1.CheckState = CheckState.Checked Then
                     ' This path must match the one CreateShortCut builds from the same folder and
                     ' name.
-                    PinUnpinTaskBar(IO.Path.Combine(savepath.Text, appname.Text & ".lnk"), True)
-                    stringg = "The Application has been succesfully saved & pinned to the taskbar!"
+                    If PinUnpinTaskBar(IO.Path.Combine(savepath.Text, appname.Text & ".lnk"), True) Then
+                        stringg = "The Application has been succesfully saved & pinned to the taskbar!"
+                    End If
                 End If
             End If
-            MsgBox(stringg, MsgBoxStyle.Information)
+            If saved Then MsgBox(stringg, MsgBoxStyle.Information)
 
         End If
         ' This check follows the 55 branch so the same tick that sets 100 also closes the form.
