@@ -130,8 +130,10 @@ Public Class popup
 
             ' If a created view requires chrome, show it.
 
-            cf.Width = e.Specs.InitialPosition.Width
-            cf.Height = e.Specs.InitialPosition.Height
+            If Not e.Specs.InitialPosition.Size.IsEmpty Then
+                cf.Width = e.Specs.InitialPosition.Width
+                cf.Height = e.Specs.InitialPosition.Height
+            End If
             cf.WebControl1.Source = e.TargetURL
             cf.Show()
         End If
@@ -287,7 +289,7 @@ Public Class popup
 
     Private Sub checkprotocol(ByVal url As String)
         If url.ToString = "weblink://update/" Then
-            stp.BackgroundWorker1.RunWorkerAsync()
+            If Not stp.BackgroundWorker1.IsBusy Then stp.BackgroundWorker1.RunWorkerAsync()
         ElseIf url.ToString = "weblink://signin/" Then
             login_datasync.Show()
         ElseIf url.ToString = "weblink://sethomepage/" Then
