@@ -11,9 +11,10 @@ Public Class pageinfo
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Dim c As New showcookie
         For Each c1 In cookiesinfo
-            ' Splits at the first "=", name before and value after. A cookie without "=" makes
-            ' IndexOf return -1, and Substring then throws.
-            c.DataGridView1.Rows.Add(c1.ToString.Substring(0, c1.ToString.IndexOf("=")), c1.ToString.Substring(c1.ToString.IndexOf("=") + 1))
+            ' Splits at the first "=", name before and value after. A cookie without "=" is a
+            ' name with an empty value.
+            Dim parts As String() = c1.ToString.Split(New Char() {"="c}, 2)
+            c.DataGridView1.Rows.Add(parts(0), If(parts.Length > 1, parts(1), ""))
         Next
         c.ShowDialog()
     End Sub
