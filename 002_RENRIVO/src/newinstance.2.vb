@@ -37,7 +37,7 @@ Partial Public Class newinstance
                 MailtToemailToolStripMenuItem.Text = "Mailt to $email".Replace("$email", selectedemailaddress)
                 emailinkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             ElseIf settings.isvalidurl(e.Info.SelectionText.ToLower.ToString) Then
-                selectedurlcoontext = e.Info.SelectionText.ToLower
+                selectedurlcoontext = e.Info.SelectionText
                 contentmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             Else
                 selectedurlcoontext = Nothing
@@ -128,22 +128,22 @@ Partial Public Class newinstance
 
         If urlTextBox.Text.StartsWith("http://") Then
 
-            Dim url = urlTextBox.Text.Replace("http://", "")
+            Dim url = urlTextBox.Text.Substring("http://".Length)
             Clipboard.SetText(url)
         ElseIf urlTextBox.Text.StartsWith("https://") Then
-            Dim url = urlTextBox.Text.Replace("https://", "")
+            Dim url = urlTextBox.Text.Substring("https://".Length)
             Clipboard.SetText(url)
         ElseIf urlTextBox.Text.StartsWith("ftp://") Then
-            Dim url = urlTextBox.Text.Replace("ftp://", "")
+            Dim url = urlTextBox.Text.Substring("ftp://".Length)
             Clipboard.SetText(url)
         ElseIf urlTextBox.Text.StartsWith("ftps://") Then
-            Dim url = urlTextBox.Text.Replace("ftps://", "")
+            Dim url = urlTextBox.Text.Substring("ftps://".Length)
             Clipboard.SetText(url)
         ElseIf urlTextBox.Text.StartsWith("file://") Then
-            Dim url = urlTextBox.Text.Replace("file://", "")
+            Dim url = urlTextBox.Text.Substring("file://".Length)
             Clipboard.SetText(url)
         ElseIf urlTextBox.Text.StartsWith("mailto:") Then
-            Dim url = urlTextBox.Text.Replace("mailto:", "")
+            Dim url = urlTextBox.Text.Substring("mailto:".Length)
             Clipboard.SetText(url)
         Else
             Clipboard.SetText(urlTextBox.Text)

@@ -480,17 +480,16 @@ Partial Public Class newinstance
         End If
         Select Case ns
             Case 1
-                stp.start("http://" & selectedurlcoontext.ToLower.ToString, 1)
+                stp.start("http://" & selectedurlcoontext.ToString, 1)
             Case 0
-                stp.start(selectedurlcoontext.ToLower.ToString, 1)
+                stp.start(selectedurlcoontext.ToString, 1)
         End Select
 
     End Sub
 
     Private Sub OpenLinkInnewinstanceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenLinkInnewinstanceToolStripMenuItem.Click
         Dim noh As Integer
-        ' Same prefixing and lowercasing as for view source, but opened without the second
-        ' argument.
+        ' Same prefixing as for view source, but opened without the second argument.
         If selectedurlcoontext.StartsWith("http://") OrElse selectedurlcoontext.StartsWith("https://") Then
             noh = 0
         Else
@@ -498,9 +497,9 @@ Partial Public Class newinstance
         End If
         Select Case noh
             Case 1
-                stp.start("http://" & selectedurlcoontext.ToLower.ToString)
+                stp.start("http://" & selectedurlcoontext.ToString)
             Case 0
-                stp.start(selectedurlcoontext.ToLower.ToString)
+                stp.start(selectedurlcoontext.ToString)
         End Select
     End Sub
     Private Sub saveselectionasa()
@@ -624,7 +623,7 @@ Partial Public Class newinstance
                         ToolStripMenuItem8.Enabled = True
                         ToolStripMenuItem11.Enabled = True
                     Case 0
-                        If WebControl1.Source.ToString.StartsWith("data") Or WebControl1.Source.ToString.StartsWith("about://") Then
+                        If WebControl1.Source.ToString.StartsWith("data") Or WebControl1.Source.ToString.StartsWith("about:") Then
                             If WebControl1.CanGoBack Then
                                 ToolStripMenuItem1.Enabled = True
                             Else

@@ -1064,7 +1064,7 @@ Partial Class newinstance
         'ToolStripMenuItem2
         Me.ToolStripMenuItem2.ForeColor = System.Drawing.Color.Black
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.ToolStripMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.Right), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem2.ShowShortcutKeys = False
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(184, 22)
         Me.ToolStripMenuItem2.Text = "&Forward"
