@@ -25,14 +25,15 @@ Public Class SettingsWindowTests
             Assert.Equal("http://127.0.0.1:1/search?q=", Settings.currentsearchstring)
             Assert.Equal(name, Settings.currentsearchengine)
 
-            ' A name that is not in the list leaves no search string.
+            ' A name that is not in the list keeps the engine and search string in use.
             WindowThread.Run(Sub()
                                  f.searchengine.Items.Add("Unknown")
                                  f.searchengine.SelectedItem = "Unknown"
                                  f.Button4.PerformClick()
                                  f.Close()
                              End Sub)
-            Assert.Equal("", Settings.currentsearchstring)
+            Assert.Equal("http://127.0.0.1:1/search?q=", Settings.currentsearchstring)
+            Assert.Equal(name, Settings.currentsearchengine)
         Finally
             Settings.searchenginestringcollection.RemoveAt(Settings.searchprovidordb.IndexOf(name))
             Settings.searchprovidordb.Remove(name)

@@ -209,14 +209,14 @@ Partial Public Class settings
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Try
             ' IndexOf returns -1 when the name is not in the list, and indexing with -1 throws
-            ' into the Catch block. With duplicate names, IndexOf returns the first one, so a
-            ' later duplicate's search string is never selected.
+            ' into the Catch block, which keeps the engine and search string in use. With
+            ' duplicate names, IndexOf returns the first one, so a later duplicate's search string
+            ' is never selected.
             My.Settings.currentsearchstring = My.Settings.searchenginestringcollection(My.Settings.searchprovidordb.IndexOf(searchengine.Text))
             My.Settings.currentsearchengine = searchengine.Text
             My.Settings.Save()
             MsgBox("Switched Successfully!", MsgBoxStyle.Information)
         Catch ex As Exception
-            My.Settings.currentsearchstring = ""
             MsgBox("There was an error changing search engine!", MsgBoxStyle.Critical)
         End Try
     End Sub
