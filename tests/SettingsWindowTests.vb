@@ -41,10 +41,20 @@ Public Class SettingsWindowTests
     End Sub
 
     <Fact>
-    Public Sub HomepageCheckTakesKnownDomainsOnly()
+    Public Sub AHomepageNeedsAKnownDomainAndMayHaveAPath()
         Assert.True(RENRIVO.settings.isvalidurl("example.com"))
         Assert.True(RENRIVO.settings.isvalidurl("http://example.com/page"))
         Assert.False(RENRIVO.settings.isvalidurl("example.invalid"))
         Assert.False(RENRIVO.settings.isvalidurl("exa mple.com"))
+
+        ' Set takes an address with a path after the domain
+        WindowThread.Run(Sub()
+                             Dim f As New RENRIVO.settings
+                             f.Show()
+                             f.homepage.Text = "http://example.com/page"
+                             f.Button1.PerformClick()
+                             f.Close()
+                         End Sub)
+        Assert.Equal("http://example.com/page", Settings.homepage)
     End Sub
 End Class

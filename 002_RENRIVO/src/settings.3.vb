@@ -136,7 +136,7 @@ Partial Public Class settings
         ElseIf homepage.Text.StartsWith("https://") = True Then
             homepage.Text = homepage.Text.Remove(0, 8)
         End If
-        If isvalidurl(homepage.Text) Then
+        If isvalidurl("http://" & homepage.Text) Then
             My.Settings.homepage = "http://" & homepage.Text
             My.Settings.Save()
             homepage.Text = My.Settings.homepage
