@@ -13,7 +13,7 @@ Partial Public Class settings
         Else
             RadioButton7.Checked = True
         End If
-        If My.Computer.Info.OSVersion <= "6" Then
+        If Val(My.Computer.Info.OSVersion) < 6 Then
             Panel8.Enabled = False
         End If
         For Each srce As String In My.Settings.searchprovidordb
