@@ -22,6 +22,7 @@ Public Class copypaymentinfo
     Private Sub autoclear_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles autoclear.Tick
         If ProgressBar1.Value = 100 Then
             My.Computer.Clipboard.Clear()
+            autoclear.Enabled = False
             ProgressBar1.Value = 0
             Return
         End If
