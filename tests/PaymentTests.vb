@@ -90,6 +90,26 @@ Public Class PaymentTests
     End Sub
 
     <Fact>
+    Public Sub APaypalProfileWithALowercaseEmailIsSavedAndUpdatedEncrypted()
+        RENRIVO.My.Settings.paymentaf = Nothing
+        Dim f As New creditcardinfo
+        f.Show()
+        f.ComboBox1.SelectedItem = "Paypal"
+        f.pname.Text = "Wallet" : f.paypalemail.Text = "me@example.org" : f.paypalpassword.Text = "first-secret"
+        Dialogs.Answer({"OK"}, Sub() f.Button1.PerformClick())
+        Assert.Equal(1, RENRIVO.My.Settings.paymentaf.Rows.Count)
+
+        Dim edit As New copypaymentinfo With {.iseditable = True, .itm = 0}
+        edit.upd.Show()
+        edit.Show()
+        edit.type.Text = "Paypal" : edit.pname.Text = "Wallet" : edit.ppemail.Text = "me@example.org" : edit.pppassword.Text = "new-secret"
+        Dialogs.Answer({"OK"}, Sub() edit.upd.PerformClick())
+        Using c As New Crypto
+            Assert.Equal("new-secret", c.DecryptStringFromBase64String(RENRIVO.My.Settings.paymentaf.Rows(0)(7).ToString, "YRCG", c.gkey(CryptoTests.Paskey)))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnInvalidCardNumberIsNotSaved()
         RENRIVO.My.Settings.paymentaf = Nothing
         Dim f As New creditcardinfo
