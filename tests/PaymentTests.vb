@@ -48,6 +48,12 @@ Public Class PaymentTests
             Assert.Equal("05\27", c.DecryptStringFromBase64String(row(4).ToString, "YRCG", c.gkey(CryptoTests.Paskey)))
         End Using
 
+        ' the storage policy link clears the saved profiles only when the user agrees
+        Dim again As New creditcardinfo
+        again.Show()
+        Dialogs.Answer({"No"}, Sub() LocalSite.ClickLink(again.LinkLabel2))
+        Assert.Equal(1, RENRIVO.My.Settings.paymentaf.Rows.Count)
+
         ' editing through copypaymentinfo keeps the table readable
         Dim edit As New copypaymentinfo With {.iseditable = True, .itm = 0}
         edit.upd.Show()

@@ -292,8 +292,10 @@ Public Class creditcardinfo
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        My.Settings.paymentaf = Nothing
-        My.Settings.Save()
+        If MessageBox.Show("Are you sure you want to clear all saved payment info?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            My.Settings.paymentaf = Nothing
+            My.Settings.Save()
+        End If
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged
