@@ -140,18 +140,25 @@ Public Class SummaryTests
     End Sub
 
     <Fact>
-    Public Sub ClearHistoryEmptiesTheSavedHistory()
+    Public Sub ClearHistoryAndClearDownloadsEmptyTheirLists()
         Dim dir = WindowThread.FreshDataFolder()
         File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<User_History_Backup>" & vbLf & "  <URL>Old²²http://old.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>")
         Settings.historycollection.Add("Kept²²http://kept.example/²²1/1/2024")
 
         Dim s = OpenSummary()
         Assert.Contains("http://old.example/", Column(s.DataGridView1, 1))
-        WindowThread.Run(Sub() s.ClearHistoryToolStripMenuItem.PerformClick())
+        Assert.Contains("http://old.example/a.zip", Column(s.DataGridView3, 1))
+        WindowThread.Run(Sub()
+                             s.ClearHistoryToolStripMenuItem.PerformClick()
+                             s.ClearDownloadsToolStripMenuItem.PerformClick()
+                         End Sub)
 
         Assert.Equal(0, Settings.historycollection.Count)
         Assert.Empty(Column(s.DataGridView1, 1))
         Assert.DoesNotContain("<URL>", File.ReadAllText(Path.Combine(dir, "appdata.YHIST")))
+        Assert.Empty(Column(s.DataGridView3, 1))
+        Assert.DoesNotContain("<URL>", File.ReadAllText(Path.Combine(dir, "appdata.YDOWN")))
         WindowThread.Run(Sub() s.Close())
     End Sub
 

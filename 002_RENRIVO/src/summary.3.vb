@@ -251,7 +251,7 @@ Partial Public Class summary
 
     ''' <summary>
     ''' This rewrites appdata.YHIST with no entries and empties My.Settings.historycollection.
-    ''' The cache, the grid and the message follow after the Try.
+    ''' The cache, the grid and the message follow after the Try when the write succeeded.
     ''' </summary>
     Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearHistoryToolStripMenuItem.Click
 
@@ -275,9 +275,9 @@ Partial Public Class summary
                 .Close()
             End With
         Catch ex As Exception
-            ' After a write error, execution still falls through and clears the cache and the
-            ' grid.
+            ' After a write error the cache and the grid are kept and no success is reported.
             MsgBox("There seems to be a file system error, cannot write user data!" + vbNewLine + "Information: " + ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
         hiscache.Items.Clear()
         MsgBox("History has been cleared.")
