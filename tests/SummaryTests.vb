@@ -163,6 +163,27 @@ Public Class SummaryTests
     End Sub
 
     <Fact>
+    Public Sub AMissingCatalogIsMadeAgainAndTheOtherListStillLoads()
+        ' A first run has no downloads catalog yet.
+        Dim dir = WindowThread.FreshDataFolder()
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup><URL>Old²²http://old.example/²²1/1/2024</URL></User_History_Backup>")
+        File.Delete(Path.Combine(dir, "appdata.YDOWN"))
+        Dim s = OpenSummary()
+        Assert.Equal({"http://old.example/"}, Column(s.DataGridView1, 1))
+        Assert.True(File.Exists(Path.Combine(dir, "appdata.YDOWN")))
+        WindowThread.Run(Sub() s.Close())
+
+        ' No history catalog and no history kept in the settings.
+        dir = WindowThread.FreshDataFolder()
+        File.Delete(Path.Combine(dir, "appdata.YHIST"))
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>")
+        s = OpenSummary()
+        Assert.Equal({"http://old.example/a.zip"}, Column(s.DataGridView3, 1))
+        Assert.True(File.Exists(Path.Combine(dir, "appdata.YHIST")))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
     Public Sub RemoveTakesOutAHistoryAndADownloadEntryWithAnApostrophe()
         Dim dir = WindowThread.FreshDataFolder()
         File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup>" & vbLf & "<URL>Kiwi's Page²²http://kiwi.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")

@@ -347,9 +347,9 @@ Partial Public Class summary
                         ' catalog then holds only its root element.
                         .WriteEndDocument()
                         .Close()
-                        ' Exit Sub leaves summary_Load, so the downloads catalog is not read and
-                        ' historyloader is not started.
-                        Exit Sub
+                        ' Exit Try skips the second close below; the downloads catalog is still
+                        ' read and historyloader still started.
+                        Exit Try
                     End If
 
                     'End file 
@@ -407,8 +407,8 @@ Partial Public Class summary
                     Else
                         .WriteEndDocument()
                         .Close()
-                        ' As with history, Exit Sub skips starting historyloader.
-                        Exit Sub
+                        ' As with history, Exit Try goes on to start historyloader.
+                        Exit Try
                     End If
 
                     'End file 
@@ -422,8 +422,7 @@ Partial Public Class summary
         End If
 
 
-        ' Started once per load with no IsBusy check. This line is reached only when neither
-        ' catalog branch exited early.
+        ' Started once per load with no IsBusy check.
         historyloader.RunWorkerAsync()
 
 
