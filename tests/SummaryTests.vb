@@ -184,6 +184,21 @@ Public Class SummaryTests
     End Sub
 
     <Fact>
+    Public Sub ViewFullHistoryChosenAgainWhileItLoadsListsEachEntryOnce()
+        Dim dir = WindowThread.FreshDataFolder()
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup>" & vbLf & "<URL>Old²²http://old.example/²²1/1/2024</URL>" & vbLf & "<URL>New²²http://new.example/²²2/1/2024</URL>" & vbLf & "</User_History_Backup>")
+
+        Dim s = OpenSummary()
+        WindowThread.Run(Sub()
+                             s.ViewFullHistoryToolStripMenuItem.PerformClick()
+                             s.ViewFullHistoryToolStripMenuItem.PerformClick()
+                         End Sub)
+        Assert.True(WindowThread.WaitFor(Function() Not s.fullhisloader.IsBusy))
+        Assert.Equal({"http://new.example/", "http://old.example/"}, Column(s.DataGridView1, 1))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
     Public Sub RemoveTakesOutAHistoryAndADownloadEntryWithAnApostrophe()
         Dim dir = WindowThread.FreshDataFolder()
         File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup>" & vbLf & "<URL>Kiwi's Page²²http://kiwi.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")

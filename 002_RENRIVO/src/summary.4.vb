@@ -46,8 +46,9 @@ Partial Public Class summary
     End Sub
 
     Private Sub ViewFullHistoryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewFullHistoryToolStripMenuItem.Click
-        ' Clearing first stops a reload from duplicating rows. RunWorkerAsync throws if the worker
-        ' is still busy.
+        ' Clearing first stops a reload from duplicating rows. While a load is still running the
+        ' choice is ignored, as RunWorkerAsync would throw and that load's rows are still to come.
+        If fullhisloader.IsBusy Then Exit Sub
         DataGridView1.Rows.Clear()
         fullhisloader.RunWorkerAsync()
     End Sub
