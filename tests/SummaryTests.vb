@@ -199,6 +199,16 @@ Public Class SummaryTests
     End Sub
 
     <Fact>
+    Public Sub CancellingTheNoteExportSaysSoAndWritesNothing()
+        Settings.notes.Add("Note²²text")
+        Dim s = OpenSummary()
+        WindowThread.Run(Sub() s.DataGridView4.Rows(0).Selected = True)
+        ' The save dialog is closed unanswered, then the box that tells of the cancel.
+        Assert.Equal(2, Dialogs.Answer({}, Sub() s.ToolStripMenuItem10.PerformClick()))
+        WindowThread.Run(Sub() s.Close())
+    End Sub
+
+    <Fact>
     Public Sub RemoveTakesOutAHistoryAndADownloadEntryWithAnApostrophe()
         Dim dir = WindowThread.FreshDataFolder()
         File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup>" & vbLf & "<URL>Kiwi's Page²²http://kiwi.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")

@@ -386,7 +386,7 @@ Partial Public Class summary
         exportsaver.InitialDirectory = "Desktop"
         exportsaver.Filter = "Rich Text File |*.rtf|Notepad File|*.txt|Word File |*.doc"
         exportsaver.DefaultExt = "rtf"
-        If exportsaver.ShowDialog <> 0 Then
+        If exportsaver.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The third argument False overwrites an existing file. The text is cell 0, a blank
             ' line, then cell 1.
             My.Computer.FileSystem.WriteAllText(exportsaver.FileName.ToString, DataGridView4.SelectedRows(0).Cells(0).Value & vbNewLine & vbNewLine & DataGridView4.SelectedRows(0).Cells(1).Value, False)
