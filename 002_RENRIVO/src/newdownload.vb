@@ -53,7 +53,7 @@ Partial Public Class newdownload
             If dwnitm.CanCancel = True Then
                 Cancel.Enabled = True
             Else
-                Cancel.Enabled = True
+                Cancel.Enabled = False
             End If
         Else
             ' For folder downloads currenturi must be set before the panel loads. Nothing starts
@@ -116,11 +116,13 @@ Partial Public Class newdownload
         Me.Height = Me.Height - 14
         openfile.Hide()
         ProgressBar1.Hide()
+        ' A folder download's panel stays, so the user can close it.
+        closebutton.Show()
         status.Text = "Download aborted by User on " & My.Computer.Clock.LocalTime.DayOfWeek.ToString & " " & My.Computer.Clock.LocalTime.Day.ToString & " at " & My.Computer.Clock.LocalTime.TimeOfDay.Hours.ToString & ":" & My.Computer.Clock.LocalTime.TimeOfDay.Minutes.ToString
     End Sub
     Private Sub complete()
-        ' The close button is hidden until this point, so a panel can only be closed once it has
-        ' finished.
+        ' The close button is hidden until this point or a cancel or failure, so a panel can only
+        ' be closed once it has ended.
         closebutton.Show()
         openfile.Hide()
         If iswebdownload = True Then
@@ -211,6 +213,7 @@ Partial Public Class newdownload
 
     Private Sub downloader_FileDownloadFailed(ByVal sender As Object, ByVal e As Exception) Handles downloader.FileDownloadFailed
         canceltaskperform()
+        status.Text = "Download failed: " & e.Message
     End Sub
 
     Private Sub downloader_FileDownloadStarted(ByVal sender As Object, ByVal e As EventArgs) Handles downloader.FileDownloadStarted
