@@ -35,6 +35,11 @@ Public Class ContextMenuTests
         MouseOn(tab, "b@example.net", MouseButtons.Right, True)
         Assert.Equal("Mailt to b@example.net", WindowThread.Run(Function() tab.MailtToemailToolStripMenuItem.Text))
         WindowThread.Run(Sub() tab.emailinkmenu.Close())
+
+        ' A selected address keeps its case.
+        MouseOn(tab, "http://example.com/Abc", MouseButtons.Right, True)
+        Assert.Equal("Open http://example.com/Abc", WindowThread.Run(Function() tab.OpenlinkToolStripMenuItem.Text))
+        WindowThread.Run(Sub() tab.contentmenu.Close())
     End Sub
 
     <Fact>

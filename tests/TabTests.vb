@@ -5,7 +5,7 @@ Imports RENRIVO
 ' this machine (jobs R3, R4, R5, R8, R10, R25, R26).
 Friend Module TabPages
     Friend Const Home As String = "<html><head><title>Page home</title></head><body><p>Some kittens and a <a href=""/two"">second page</a>.</p>" &
-        "<p><a href=""/two"" target=""_blank"">new window</a></p><p>Mail a@example.org or b@example.net</p>" &
+        "<p><a href=""/two"" target=""_blank"">new window</a></p><p>Mail a@example.org or b@example.net</p><p>See http://example.com/Abc</p>" &
         "<p>Name: <input type=""text"" id=""name"" value=""abc""></p></body></html>"
 
     ''' <summary>Serves Home at /, a page titled after its path elsewhere; /slow answers after two seconds.</summary>
