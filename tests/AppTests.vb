@@ -75,5 +75,19 @@ Public Class AppTests
                              Assert.True(app.urlTextBox.ReadOnly)
                              app.Close()
                          End Sub)
+
+        ' A second launch with the editable app argument hands the page whole to the running one,
+        ' which opens it in an app window whose address can be edited.
+        Dim edit = WindowThread.Run(Function()
+                                        Dim a = RENRIVO.My.Application
+                                        Dim e As New StartupNextInstanceEventArgs(New ReadOnlyCollection(Of String)({AppArgument.Replace("&var=", "&edit=true&var=") & url}), True)
+                                        a.GetType().GetMethod("MyApplication_StartupNextInstance", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(a, {a, e})
+                                        Return Application.OpenForms.OfType(Of RENRIVO.newinstance)().LastOrDefault(Function(f) f IsNot app)
+                                    End Function)
+        Assert.Equal(url, WindowThread.Run(Function() edit.WebControl1.Source.AbsoluteUri))
+        WindowThread.Run(Sub()
+                             Assert.False(edit.urlTextBox.ReadOnly)
+                             edit.Close()
+                         End Sub)
     End Sub
 End Class
