@@ -19,7 +19,7 @@ Public Class BackupTests
         saver.CheckBox1.Checked = True
         saver.CheckBox2.Checked = True
         saver.userpass = passkey
-        saver.dowork(file)
+        saver.doworkbeforeupdate(file)
         s.bkmcollection.Clear()
         s.historycollection.Clear()
         IO.File.WriteAllText(data & "\appdata.YHIST", "<User_History_Backup/>")

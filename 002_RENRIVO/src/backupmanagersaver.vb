@@ -18,7 +18,7 @@ Public Class backupmanagersaver
     'Function to call doworkbeforeupdate
     Friend Sub doworkbeforeupdate(path As String)
         'Backup user information
-        dowork()
+        dowork(path)
     End Sub
     Private Sub backupmanagersaver_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
