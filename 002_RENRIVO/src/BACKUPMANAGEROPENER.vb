@@ -24,6 +24,7 @@ Public Class backupmanageropener
     Private hashomepage As Boolean = False
     Private hasuseragent As Boolean = False
     Private Sub detect()
+        hasbkm = False : hashis = False : hassett = False : hashomepage = False : hasuseragent = False
         If Me.readarrays.Items.Contains("<Bookmarks>") And Me.readarrays.Items.Contains("</Bookmarks>") = True Then
             hasbkm = True
             Me.CheckBox1.Enabled = True
