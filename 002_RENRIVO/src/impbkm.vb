@@ -59,42 +59,42 @@ Public Class impbkm
     End Sub
     Friend Sub readbkm()
 
-        Dim configfile As New StreamReader(TextBox1.Text)
+        Using configfile As New StreamReader(TextBox1.Text)
 
-        ' Backups keep bookmarks between tag lines. Any other file is read as one bookmark per
-        ' line.
-        If TextBox1.Text.EndsWith("yrcbck") = True Then
-            While configfile.Peek > -1
-                _crypto = New TELNONEX.Crypto()
-                Dim line = configfile.ReadLine()
-                ' Each file line is decrypted on its own as a separate Base64 string.
-                Dim decline As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
-                ' Every "??" in a decrypted line becomes "²²", so both the preview split and the
-                ' stored entries use that separator.
-                decline = decline.Replace("??", "²²")
-                readarrays.Items.Add(decline)
+            ' Backups keep bookmarks between tag lines. Any other file is read as one bookmark per
+            ' line.
+            If TextBox1.Text.EndsWith("yrcbck") = True Then
+                While configfile.Peek > -1
+                    _crypto = New TELNONEX.Crypto()
+                    Dim line = configfile.ReadLine()
+                    ' Each file line is decrypted on its own as a separate Base64 string.
+                    Dim decline As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
+                    ' Every "??" in a decrypted line becomes "²²", so both the preview split and the
+                    ' stored entries use that separator.
+                    decline = decline.Replace("??", "²²")
+                    readarrays.Items.Add(decline)
 
-            End While
-            detect()
-        Else
+                End While
+                detect()
+            Else
 
-            While configfile.Peek > -1
-                _crypto = New TELNONEX.Crypto()
-                Dim line = configfile.ReadLine()
-                Dim decline As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
-                decline = decline.Replace("??", "²²")
-                ListBox1.Items.Add(decline)
-            End While
-            For Each item As Object In ListBox1.Items
-                Dim bkmtitleloc As Integer
-                bkmtitleloc = item.IndexOf("²²")
-                Dim startingloc As Integer = item.LastIndexOf("²²") + 2
-                Dim bkmurl As String = item.Substring(0, bkmtitleloc)
-                Dim bkmtitle As String = item.Substring(startingloc)
-                DataGridView1.Rows.Add(bkmurl, bkmtitle)
-            Next
-        End If
-        configfile.Close()
+                While configfile.Peek > -1
+                    _crypto = New TELNONEX.Crypto()
+                    Dim line = configfile.ReadLine()
+                    Dim decline As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
+                    decline = decline.Replace("??", "²²")
+                    ListBox1.Items.Add(decline)
+                End While
+                For Each item As Object In ListBox1.Items
+                    Dim bkmtitleloc As Integer
+                    bkmtitleloc = item.IndexOf("²²")
+                    Dim startingloc As Integer = item.LastIndexOf("²²") + 2
+                    Dim bkmurl As String = item.Substring(0, bkmtitleloc)
+                    Dim bkmtitle As String = item.Substring(startingloc)
+                    DataGridView1.Rows.Add(bkmurl, bkmtitle)
+                Next
+            End If
+        End Using
 
     End Sub
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
