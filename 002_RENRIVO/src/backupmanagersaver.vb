@@ -252,6 +252,7 @@ Public Class backupmanagersaver
             enableall()
             decheght()
             ProgressBar1.Hide()
+            ProgressBar1.Value = 0
             Label1.Hide()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
