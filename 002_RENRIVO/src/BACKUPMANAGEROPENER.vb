@@ -169,16 +169,16 @@ Public Class backupmanageropener
     End Sub
     Private Sub dowork()
         Try
-            Dim openfile As StreamReader = New IO.StreamReader(TextBox1.Text)
-            While openfile.Peek() > -1
-                Dim readstw1 As String = Nothing
-                Dim readstw2 As String = Nothing
-                _crypto = New Crypto()
-                readstw1 = _crypto.DecryptStringFromBase64String(openfile.ReadLine, "YRCG", _crypto.gkey(paskey))
-                readstw2 = readstw1.Replace("??", "²²")
-                Me.readarrays.Items.Add(readstw2)
-            End While
-            openfile.Close()
+            Using openfile As StreamReader = New IO.StreamReader(TextBox1.Text)
+                While openfile.Peek() > -1
+                    Dim readstw1 As String = Nothing
+                    Dim readstw2 As String = Nothing
+                    _crypto = New Crypto()
+                    readstw1 = _crypto.DecryptStringFromBase64String(openfile.ReadLine, "YRCG", _crypto.gkey(paskey))
+                    readstw2 = readstw1.Replace("??", "²²")
+                    Me.readarrays.Items.Add(readstw2)
+                End While
+            End Using
             Me.Panel2.Enabled = True
             Dim checknull As String = Me.readarrays.Items(0)
             If checknull.Contains("-") = False Then
