@@ -292,6 +292,7 @@ Public Class backupmanageropener
 
         slash = filepath.LastIndexOf("\")
         dot = filepath.LastIndexOf(".")
+        If dot <= slash Then dot = filepath.Length
 
         Return filepath.Substring(slash + 1, dot - slash - 1)
     End Function
