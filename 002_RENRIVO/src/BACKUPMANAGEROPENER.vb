@@ -382,6 +382,7 @@ Public Class backupmanageropener
     Protected Friend Sub restore(ByVal path As String)
         Try
             TextBox1.Text = path
+            Me.readarrays.Items.Clear()
             dowork()
             Dim _recover As ListBox = New ListBox()
             Dim _recover2 As ListBox = New ListBox()
