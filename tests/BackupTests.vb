@@ -72,6 +72,27 @@ Public Class BackupTests
     End Sub
 
     <Fact>
+    Public Sub AFileThatIsNotABackupLeavesNothingTickedToRestore()
+        Dim file = BackUp("")
+        Dim opener As New backupmanageropener
+        opener.Show()
+        opener.TextBox1.Text = file
+        opener.checkbackup()
+        opener.CheckBox1.Checked = True
+        Dim notABackup = Path.GetTempFileName()
+        ' "This is not a valid DORRODEX Backup File", then "Please select one or more information to restore!"
+        Dialogs.Answer({"OK", "OK"}, Sub()
+                                         opener.TextBox1.Text = notABackup
+                                         opener.checkbackup()
+                                         opener.Button2.PerformClick()
+                                     End Sub)
+        Assert.Empty(s.bkmcollection)
+        Assert.False(opener.Timer1.Enabled)
+        IO.File.Delete(file)
+        IO.File.Delete(notABackup)
+    End Sub
+
+    <Fact>
     Public Sub ASecondBackupMadeOrOpenedInTheSameWindowHoldsNothingOfTheFirst()
         Dim first = BackUp("")
         ' The same saver window makes a second backup with its Make backup button, history only.

@@ -195,6 +195,7 @@ Public Class backupmanageropener
             Me.settinfo.Text = ""
             Me.frminfo.Text = ""
             Me.bkminfo.Text = ""
+            Me.CheckBox1.Checked = False : Me.CheckBox2.Checked = False : Me.CheckBox3.Checked = False : Me.CheckBox4.Checked = False
             Me.Panel2.Enabled = False
         End Try
     End Sub
