@@ -84,4 +84,20 @@ Public Class PageInfoTests
         Assert.Equal({site & "info", "127.0.0.1", "UTF-8", "There are 2 cookies associated on this page", "No security certificate is present", "No autofill information present"}, shown)
         Assert.Equal({"session=abc", "theme=dark"}, rows)
     End Sub
+
+    <Fact>
+    Public Sub PageInfoOpensWithJavaScriptOff()
+        Dim tab = LocalSite.OpenTab(LocalSite.Serve(Function(ctx) "<html><head><title>Plain page</title></head><body>text</body></html>"), "Plain page")
+        ' As the JavaScript setting off gives the tab at start.
+        WindowThread.Run(Sub() tab.MainWebSessionProvider.Preferences = New Awesomium.Core.WebPreferences With {.Javascript = False})
+        Assert.False(tab.WebControl1.IsJavascriptEnabled)
+        Dim cookies As String = Nothing
+        WhenShown(Of RENRIVO.pageinfo)(Sub(info)
+                                           cookies = info.cookies.Text
+                                           info.BeginInvoke(Sub() info.Close())
+                                       End Sub)
+        WindowThread.Run(Sub() tab.WebControl1.RequestPageInfo())
+        Assert.True(WindowThread.WaitFor(Function() cookies IsNot Nothing))
+        Assert.Equal("No cookies are associated with this page", cookies)
+    End Sub
 End Class
