@@ -52,6 +52,10 @@ End Class
 
 <Collection("windows")>
 Public Class SummaryTests
+    ' A history and a downloads catalog with one entry each.
+    Private Const OldHistory As String = "<User_History_Backup><URL>Old²²http://old.example/²²1/1/2024</URL></User_History_Backup>"
+    Private Const OldDownload As String = "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>"
+
     Private Shared ReadOnly Property Settings As RENRIVO.My.MySettings
         Get
             Return RENRIVO.My.MySettings.Default
@@ -124,8 +128,8 @@ Public Class SummaryTests
     <Fact>
     Public Sub AnEmptyHistorySearchReloadsEachListOnce()
         Dim dir = WindowThread.FreshDataFolder()
-        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup><URL>Old²²http://old.example/²²1/1/2024</URL></User_History_Backup>")
-        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), OldHistory)
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), OldDownload)
         Settings.bkmcollection.AddRange({"A²²http://a.example/", "B²²http://b.example/"})
         Settings.notes.Add("Note²²text")
 
@@ -143,7 +147,7 @@ Public Class SummaryTests
     Public Sub ClearHistoryAndClearDownloadsEmptyTheirLists()
         Dim dir = WindowThread.FreshDataFolder()
         File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<User_History_Backup>" & vbLf & "  <URL>Old²²http://old.example/²²1/1/2024</URL>" & vbLf & "</User_History_Backup>")
-        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), OldDownload)
         Settings.historycollection.Add("Kept²²http://kept.example/²²1/1/2024")
 
         Dim s = OpenSummary()
@@ -166,7 +170,7 @@ Public Class SummaryTests
     Public Sub AMissingCatalogIsMadeAgainAndTheOtherListStillLoads()
         ' A first run has no downloads catalog yet.
         Dim dir = WindowThread.FreshDataFolder()
-        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), "<User_History_Backup><URL>Old²²http://old.example/²²1/1/2024</URL></User_History_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YHIST"), OldHistory)
         File.Delete(Path.Combine(dir, "appdata.YDOWN"))
         Dim s = OpenSummary()
         Assert.Equal({"http://old.example/"}, Column(s.DataGridView1, 1))
@@ -176,7 +180,7 @@ Public Class SummaryTests
         ' No history catalog and no history kept in the settings.
         dir = WindowThread.FreshDataFolder()
         File.Delete(Path.Combine(dir, "appdata.YHIST"))
-        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), "<User_Download_Backup><URL>a.zip²²http://old.example/a.zip²²1/1/2024</URL></User_Download_Backup>")
+        File.WriteAllText(Path.Combine(dir, "appdata.YDOWN"), OldDownload)
         s = OpenSummary()
         Assert.Equal({"http://old.example/a.zip"}, Column(s.DataGridView3, 1))
         Assert.True(File.Exists(Path.Combine(dir, "appdata.YHIST")))
