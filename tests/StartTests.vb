@@ -69,7 +69,7 @@ Public Class StartTests
         ' folder is then that copy's (under XDG_CONFIG_HOME), and the restart it does ends at once.
         Dim folder = Path.Combine(Path.GetTempPath(), "reweb" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
-        Dim reweb = Path.Combine(Path.GetDirectoryName(GetType(StartTests).Assembly.Location), "..", "..", "..", "..", "002_RENRIVO", "src", "bin", "Debug", "net48", "reweb.exe")
+        Dim reweb = Path.Combine(Path.GetDirectoryName(GetType(StartTests).Assembly.Location), "..", "..", "..", "..", "RENRIVO", "src", "bin", "Debug", "net48", "reweb.exe")
         File.Copy(reweb, Path.Combine(folder, "reweb.exe"))
         File.Copy(reweb, Path.Combine(folder, "RENRIVO.exe"))
         Dim data = Path.Combine(folder, "config", "reweb", "reweb", "Browserdata")

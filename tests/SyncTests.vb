@@ -1,7 +1,7 @@
 Imports System.Collections.Specialized
 Imports RENRIVO
 
-' These tests need the MariaDB sync server with the schema of 002_RENRIVO/src/sync.sql (.ci/run starts it).
+' These tests need the MariaDB sync server with the schema of RENRIVO/src/sync.sql (.ci/run starts it).
 Public Class SyncTests
    Private Shared Function NewEmail() As String
       Return "t" & Guid.NewGuid().ToString("N") & "@example.com"

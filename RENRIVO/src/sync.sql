@@ -1,5 +1,5 @@
 -- Schema of the data sync server (MariaDB): accounts and the synced bookmarks, history and notes.
--- Load with: mysql < 002_RENRIVO/src/sync.sql (as root; re-runnable).
+-- Load with: mysql < RENRIVO/src/sync.sql (as root; re-runnable).
 CREATE DATABASE IF NOT EXISTS weblinksync CHARACTER SET utf8mb4 COLLATE utf8mb4_bin;
 USE weblinksync;
 CREATE TABLE IF NOT EXISTS account (email VARCHAR(254) NOT NULL PRIMARY KEY, passhash VARCHAR(64) NOT NULL) ENGINE=InnoDB;
