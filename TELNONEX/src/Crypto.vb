@@ -377,7 +377,7 @@ End Function
       Dim buffer(bufferSize * 1024 - 1) As Byte
       Dim data(255) As Byte
       Dim len As Integer, TotalRead, FileLen As Long
-      Dim str1 As String
+      Dim header As String
       Dim IV_IDString As String
       Dim provider As SymmetricAlgorithm
       'Setup up tthe EventArgs
@@ -391,9 +391,9 @@ End Function
       'Read the data from the inFile stream
       TotalRead += fsInFile.Read(data, 0, data.Length)
       'Convert the data to a string
-      str1 = System.Text.Encoding.ASCII.GetString(data)
+      header = System.Text.Encoding.ASCII.GetString(data)
       'Get the IV_IDString from the end of the earlier string
-      IV_IDString = str1.Substring(str1.Length - 2)
+      IV_IDString = header.Substring(header.Length - 2)
       'this is an encypted signature
       '""D E" = DESCryptoServiceProvider
       '""R C" = RC2CryptoServiceProvider
@@ -424,9 +424,9 @@ End Function
       'Assign the key to the provider
       provider.Key = stringofdata
       'Gete the IV_IDString data
-      provider.IV = Convert.FromBase64String(str1.Substring(127, 127).Trim)
+      provider.IV = Convert.FromBase64String(header.Substring(127, 127).Trim)
       'Now check the IV_IDString
-      If str1.Substring(0, 127).Trim <> HashStringToBase64String(Convert.ToBase64String(key) & Convert.ToBase64String(provider.IV)) Then
+      If header.Substring(0, 127).Trim <> HashStringToBase64String(Convert.ToBase64String(key) & Convert.ToBase64String(provider.IV)) Then
          'incase decryption is denied close up shop and bail
          'close up shop
          'Close the Streams
