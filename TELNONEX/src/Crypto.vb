@@ -414,15 +414,15 @@ End Function
          Throw New ArgumentException("Passkey is incorrect, Decryption Denied.")
       End If
       'setup some buffer sizes/variables
-      Dim stringofdata(provider.LegalKeySizes(0).MaxSize \ 8 - 1) As Byte
+      Dim keyBuffer(provider.LegalKeySizes(0).MaxSize \ 8 - 1) As Byte
       'set some base properties of the provider
       provider.BlockSize = provider.LegalBlockSizes(0).MaxSize
       'Create the Key
       Dim key() As Byte = HashStringToByteArray(password)
       'Copy part of the key to another buffer
-      Array.Copy(key, stringofdata, stringofdata.Length)
+      Array.Copy(key, keyBuffer, keyBuffer.Length)
       'Assign the key to the provider
-      provider.Key = stringofdata
+      provider.Key = keyBuffer
       'Gete the IV_IDString data
       provider.IV = Convert.FromBase64String(header.Substring(127, 127).Trim)
       'Now check the IV_IDString
