@@ -560,11 +560,11 @@ End Function
       'Sanity checks
       If bufferSize = Nothing Then bufferSize = 256
       If file Is Nothing OrElse file = "" Then Throw New ArgumentNullException("file", "file can not be nothing or empty.")
-      Dim daFileDeleteer As SecureFileDeleter
+      Dim fileDeleter As SecureFileDeleter
       Dim fs As FileStream
       If deleteFile Then
-         daFileDeleteer = New SecureFileDeleter
-         fs = daFileDeleteer.SecureDelete(file)
+         fileDeleter = New SecureFileDeleter
+         fs = fileDeleter.SecureDelete(file)
       Else
          fs = New FileStream(file, FileMode.Open, FileAccess.Write, FileShare.None, bufferSize)
       End If
@@ -595,7 +595,7 @@ End Function
       End While
       'Close the file in stream
       fs.Close()
-      If Not daFileDeleteer Is Nothing Then daFileDeleteer.Dispose()
+      If Not fileDeleter Is Nothing Then fileDeleter.Dispose()
       If deleteFile AndAlso Not ea.Cancel Then System.IO.File.Delete(file)
       ea.EndTime = Now
       RaiseEvent CryptoCompleted(Me, ea)
