@@ -2,7 +2,7 @@ Imports System.Collections.ObjectModel
 Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 
-' Save a page as an app (job R13): the tab's "Save as Application" wizard writes a launcher, and
+' Save a page as an app: the tab's "Save as Application" wizard writes a launcher, and
 ' the app argument it carries opens the page as an app window when the program starts with it.
 <Collection("windows")>
 Public Class AppTests

@@ -1,6 +1,6 @@
 Imports RENRIVO
 
-' The tab's context menus, translation and notes (jobs R11, R12, R16), right-clicking the page
+' The tab's context menus, translation and notes, right-clicking the page
 ' as a user does.
 <Collection("windows")>
 Public Class ContextMenuTests

@@ -3,7 +3,7 @@ Imports System.Net
 Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 
-' Start of the browser (jobs R1, R2) through My.Application's own Startup handler, and the restart
+' Start of the browser through My.Application's own Startup handler, and the restart
 ' helper reweb.exe run as the program runs it.
 <Collection("windows")>
 Public Class StartTests

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports RENRIVO
 
 ' The tab (newinstance) as stp opens it, driven as a user drives it, against pages served from
-' this machine (jobs R3, R4, R5, R8, R10, R25, R26).
+' this machine.
 Friend Module TabPages
     Friend Const Home As String = "<html><head><title>Page home</title></head><body><p>Some kittens and a <a href=""/two"">second page</a>.</p>" &
         "<p><a href=""/two"" target=""_blank"">new window</a></p><p>Mail a@example.org or b@example.net</p><p>See http://example.com/Abc</p>" &
