@@ -59,7 +59,7 @@ Public Class popup
 
     Private Sub Awesomium_Windows_Forms_WebControl_ShowCreatedWebView(ByVal sender As Object,
                                        ByVal e As Awesomium.Core.ShowCreatedWebViewEventArgs) Handles WebControl1.ShowCreatedWebView
-        Dim cf As New newinstance(False, False)
+        Dim newWindow As New newinstance(False, False)
 
         ' Decide how to handle the request (as a new window, popup or tab).
         If e.IsPopup AndAlso Not e.IsUserSpecsOnly Then
@@ -105,37 +105,37 @@ Public Class popup
             '' (in case of window.open, no other script operations can be called
             '' until the new view has been loaded)
             If e.IsPopup Then
-                Dim cr As New popup
+                Dim popupWindow As New popup
                 Dim bounds As New System.Drawing.Rectangle(e.Specs.InitialPosition.X, e.Specs.InitialPosition.Y, e.Specs.InitialPosition.Width, e.Specs.InitialPosition.Height + 36)
-                cr.WebSessionProvider1 = Me.WebSessionProvider1
-                cr.WebControl1.Source = e.TargetURL
+                popupWindow.WebSessionProvider1 = Me.WebSessionProvider1
+                popupWindow.WebControl1.Source = e.TargetURL
 
-                cr.WebControl1.NativeView = e.NewViewInstance
-                cr.FormBorderStyle = If(e.Specs.Resizable,
+                popupWindow.WebControl1.NativeView = e.NewViewInstance
+                popupWindow.FormBorderStyle = If(e.Specs.Resizable,
                                       System.Windows.Forms.FormBorderStyle.Sizable,
                                       System.Windows.Forms.FormBorderStyle.FixedSingle)
                 If Not bounds.Size.IsEmpty Then
-                    cr.ClientSize = bounds.Size
+                    popupWindow.ClientSize = bounds.Size
                 End If
-                cr.Show()
+                popupWindow.Show()
             Else
-                cf.WindowState = FormWindowState.Normal
-                cf.WebControl1.Source = e.TargetURL
-                cf.WebControl1.NativeView = e.NewViewInstance
-                cf.Show()
+                newWindow.WindowState = FormWindowState.Normal
+                newWindow.WebControl1.Source = e.TargetURL
+                newWindow.WebControl1.NativeView = e.NewViewInstance
+                newWindow.Show()
             End If
         Else
             e.Cancel = True
-            cf.WindowState = FormWindowState.Normal
+            newWindow.WindowState = FormWindowState.Normal
 
             ' If a created view requires chrome, show it.
 
             If Not e.Specs.InitialPosition.Size.IsEmpty Then
-                cf.Width = e.Specs.InitialPosition.Width
-                cf.Height = e.Specs.InitialPosition.Height
+                newWindow.Width = e.Specs.InitialPosition.Width
+                newWindow.Height = e.Specs.InitialPosition.Height
             End If
-            cf.WebControl1.Source = e.TargetURL
-            cf.Show()
+            newWindow.WebControl1.Source = e.TargetURL
+            newWindow.Show()
         End If
     End Sub
 
@@ -273,8 +273,8 @@ Public Class popup
             ElseIf e.Url.ToString = "weblink://backup/" Then
                 checkprotocol(e.Url.ToString)
             Else
-                Dim db As New Dialog4
-                If db.ShowDialog() = DialogResult.OK Then
+                Dim askDialog As New Dialog4
+                If askDialog.ShowDialog() = DialogResult.OK Then
                     Try
                         Process.Start(e.Url.ToString)
                     Catch ex As Exception
