@@ -236,19 +236,19 @@ Public Class popup
     End Sub
     
     Private Sub WebControl1_LoadingFrameFailed(sender As System.Object, e As Awesomium.Core.LoadingFrameFailedEventArgs) Handles WebControl1.LoadingFrameFailed
-        If (CInt(e.ErrorCode) = -106) Then
+        If (e.ErrorCode = -106) Then
             WebControl1.LoadHTML(My.Settings.notconnected.Replace("$site", e.Url.ToString))
-        ElseIf (CInt(e.ErrorCode) = -118) Then
+        ElseIf (e.ErrorCode = -118) Then
             WebControl1.LoadHTML(My.Settings.reqtimeout)
-        ElseIf (CInt(e.ErrorCode) = -404) Then
+        ElseIf (e.ErrorCode = -404) Then
             WebControl1.LoadHTML(My.Settings.nf.Replace("$site", e.Url.ToString))
-        ElseIf (CInt(e.ErrorCode) = -105) Then
+        ElseIf (e.ErrorCode = -105) Then
             WebControl1.LoadHTML(My.Settings.nf.Replace("$site", e.Url.ToString))
-        ElseIf (CInt(e.ErrorCode) = -401) Then
+        ElseIf (e.ErrorCode = -401) Then
             WebControl1.LoadHTML(My.Settings.cachereaderror)
-        ElseIf (CInt(e.ErrorCode) = -400) Then
+        ElseIf (e.ErrorCode = -400) Then
             WebControl1.LoadHTML(My.Settings.cahcemismatch)
-        ElseIf (CInt(e.ErrorCode) = -3) Then
+        ElseIf (e.ErrorCode = -3) Then
             If e.Url.ToString.StartsWith("http://") Then
             ElseIf e.Url.ToString.StartsWith("https://") Then
             ElseIf e.Url.ToString.StartsWith("ftps://") Then
@@ -288,23 +288,23 @@ Public Class popup
     End Sub
 
     Private Sub checkprotocol(ByVal url As String)
-        If url.ToString = "weblink://update/" Then
+        If url = "weblink://update/" Then
             If Not stp.BackgroundWorker1.IsBusy Then stp.BackgroundWorker1.RunWorkerAsync()
-        ElseIf url.ToString = "weblink://signin/" Then
+        ElseIf url = "weblink://signin/" Then
             login_datasync.Show()
-        ElseIf url.ToString = "weblink://sethomepage/" Then
+        ElseIf url = "weblink://sethomepage/" Then
             MsgBox("Update protocol", MsgBoxStyle.Information)
-        ElseIf url.ToString = "weblink://home/" Then
+        ElseIf url = "weblink://home/" Then
             Me.WebControl1.GoToHome()
-        ElseIf url.ToString = "weblink://settings/" Then
+        ElseIf url = "weblink://settings/" Then
             MsgBox("Update protocol", MsgBoxStyle.Information)
-        ElseIf url.ToString = "weblink://privacy/" Then
+        ElseIf url = "weblink://privacy/" Then
             MsgBox("Update protocol", MsgBoxStyle.Information)
-        ElseIf url.ToString = "weblink://summary/" Then
+        ElseIf url = "weblink://summary/" Then
             summary.Show()
-        ElseIf url.ToString = "weblink://sync/" Then
+        ElseIf url = "weblink://sync/" Then
             sync.Show()
-        ElseIf url.ToString = "weblink://backup/" Then
+        ElseIf url = "weblink://backup/" Then
             backupmanager.Show()
         End If
     End Sub
