@@ -244,7 +244,7 @@ Partial Public Class newinstance
         Dim trnsprmpt As New translationprompt
         trnsprmpt.urltotranslate = WebControl1.Source.ToString
         If trnsprmpt.ShowDialog = Windows.Forms.DialogResult.OK Then
-            WebControl1.Source = New Uri(trnsprmpt.newur)
+            WebControl1.Source = New Uri(trnsprmpt.newurl)
             NotificationManager.Show(WebControl1, "The website has been translated!" + Chr(13) + Chr(10) + "We love you Google for helping it out!!", Color.Purple, 3000)
         End If
     End Sub

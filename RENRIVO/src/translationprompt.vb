@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Dialog that turns a source and target language choice into a translation-service address for the
-''' page in urltotranslate; the caller reads newur when DialogResult is OK.
+''' page in urltotranslate; the caller reads newurl when DialogResult is OK.
 ''' </summary>
 Public Class translationprompt
     Dim translangcode As String
@@ -19,7 +19,7 @@ Public Class translationprompt
     ''' Holds the built address. Read it only when DialogResult is OK; on Cancel it keeps whatever
     ''' it held before.
     ''' </summary>
-    Friend newur As String
+    Friend newurl As String
     ''' <summary>
     ''' calculatelangvar sets DialogResult and closes the form, so the caller gets OK or Cancel from
     ''' this click.
@@ -343,12 +343,12 @@ Public Class translationprompt
         Try
             ' Example: source "Auto Detect" (65) and target index 15 give
             ' "...translate?sl=auto&tl=en&u=" followed by the page address, escaped as one parameter.
-            newur = "http://translate.google.com/translate?sl=" + sourcelangcode + "&tl=" + translangcode + "&u=" + Uri.EscapeDataString(urltotranslate)
-            ' Setting DialogResult on a modal form also closes it. OK tells the caller newur is
+            newurl = "http://translate.google.com/translate?sl=" + sourcelangcode + "&tl=" + translangcode + "&u=" + Uri.EscapeDataString(urltotranslate)
+            ' Setting DialogResult on a modal form also closes it. OK tells the caller newurl is
             ' ready.
             DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
-            ' Cancel tells the caller not to use newur, which may still hold an earlier address.
+            ' Cancel tells the caller not to use newurl, which may still hold an earlier address.
             DialogResult = Windows.Forms.DialogResult.Cancel
             MsgBox(ex.Message)
         End Try
