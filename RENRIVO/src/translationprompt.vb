@@ -24,7 +24,7 @@ Public Class translationprompt
     ''' calculatelangvar sets DialogResult and closes the form, so the caller gets OK or Cancel from
     ''' this click.
     ''' </summary>
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         calculatelangvar()
         Me.Close()
     End Sub
