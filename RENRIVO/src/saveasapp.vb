@@ -1,7 +1,7 @@
 Imports System.Security.Permissions
 Imports System.IO
 Public Class saveasapp
-    Dim iconurls As String = Application.ExecutablePath
+    Dim iconlocation As String = Application.ExecutablePath
     Private Shared Function PinUnpinTaskBar(ByVal filePath As String, ByVal pin As Boolean) As Boolean
         Try
             Dim shell As New Shell32.Shell
@@ -28,12 +28,12 @@ Public Class saveasapp
     End Function
     Private Function CreateShortCut(url As String, ByVal shortcutName As String, ByVal creationDir As String, ByVal targetFullpath As String, ByVal workingDir As String, ByVal iconFile As String, ByVal iconNumber As Integer) As Boolean
         Try
-            Dim searchvars As String = Nothing
+            Dim argprefix As String = Nothing
             ' SelectedIndex 0 is the non-editable entry, also the default when nothing is chosen.
             If ComboBox1.SelectedIndex <= 0 Then
-                searchvars = "RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var="
+                argprefix = "RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var="
             Else
-                searchvars = "RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var="
+                argprefix = "RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var="
             End If
             If Directory.Exists(creationDir) = False Then
 
@@ -52,7 +52,7 @@ Public Class saveasapp
             lnk.TargetPath = targetFullpath
             lnk.WindowStyle = 1
             ' The address goes last, after the var= key of the fixed prefix.
-            lnk.Arguments = searchvars & url
+            lnk.Arguments = argprefix & url
             lnk.Description = shortcutName
             lnk.WindowStyle = 2
             lnk.WorkingDirectory = workingDir
@@ -139,14 +139,14 @@ Public Class saveasapp
         ' interval, that is the 12th tick, about 12 seconds in. A step that skips 55 reaches 100
         ' and closes the form without saving.
         If ProgressBar1.Value = 55 Then
-            Dim stringg As String = "The Application has been succesfully saved!"
-            ' iconurls keeps the executable path unless an icon was picked.
+            Dim donemessage As String = "The Application has been succesfully saved!"
+            ' iconlocation keeps the executable path unless an icon was picked.
             If iconpath.Text = "Default" Then
             Else
-                iconurls = iconpath.Text
+                iconlocation = iconpath.Text
             End If
             ' A declined folder or a failed save gives no launcher, so no success is shown.
-            Dim saved As Boolean = CreateShortCut(url.Text, appname.Text, savepath.Text, Application.ExecutablePath, Application.StartupPath, iconurls, 0)
+            Dim saved As Boolean = CreateShortCut(url.Text, appname.Text, savepath.Text, Application.ExecutablePath, Application.StartupPath, iconlocation, 0)
             ProgressBar1.Value = 100
             Timer1.Enabled = False
             If saved AndAlso isplatformsupported() = True Then
@@ -154,11 +154,11 @@ Public Class saveasapp
                     ' This path must match the one CreateShortCut builds from the same folder and
                     ' name.
                     If PinUnpinTaskBar(IO.Path.Combine(savepath.Text, appname.Text & ".lnk"), True) Then
-                        stringg = "The Application has been succesfully saved & pinned to the taskbar!"
+                        donemessage = "The Application has been succesfully saved & pinned to the taskbar!"
                     End If
                 End If
             End If
-            If saved Then MsgBox(stringg, MsgBoxStyle.Information)
+            If saved Then MsgBox(donemessage, MsgBoxStyle.Information)
 
         End If
         ' This check follows the 55 branch so the same tick that sets 100 also closes the form.
