@@ -9,31 +9,31 @@ Public Class pageinfo
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim c As New showcookie
-        For Each c1 In cookiesinfo
+        Dim cookiewindow As New showcookie
+        For Each cookie In cookiesinfo
             ' Splits at the first "=", name before and value after. A cookie without "=" is a
             ' name with an empty value.
-            Dim parts As String() = c1.ToString.Split(New Char() {"="c}, 2)
-            c.DataGridView1.Rows.Add(parts(0), If(parts.Length > 1, parts(1), ""))
+            Dim parts As String() = cookie.ToString.Split(New Char() {"="c}, 2)
+            cookiewindow.DataGridView1.Rows.Add(parts(0), If(parts.Length > 1, parts(1), ""))
         Next
-        c.ShowDialog()
+        cookiewindow.ShowDialog()
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
-        Dim c As New autofillinformation
+        Dim infowindow As New autofillinformation
         For i = 0 To My.Settings.af.Rows.Count - 1
             If My.Settings.af.Rows(i)(0).ToString = Me.host.Text Then
                 Dim username As String = My.Settings.af.Rows(i)(1)
                 Dim password As String = _crypto.DecryptStringFromBase64String(My.Settings.af.Rows(i)(2).ToString, "YRCG", _crypto.gkey(paskey))
-                Dim encryptedpass As String = Nothing
+                Dim maskedpass As String = Nothing
                 ' Decrypted only for its length: six characters show as "******". An empty
                 ' password leaves the cell Nothing.
                 For j = 0 To password.Length - 1
-                    encryptedpass &= "*"
+                    maskedpass &= "*"
                 Next
-                c.DataGridView1.Rows.Add(username, encryptedpass)
+                infowindow.DataGridView1.Rows.Add(username, maskedpass)
             End If
         Next
-        c.ShowDialog()
+        infowindow.ShowDialog()
     End Sub
 End Class
