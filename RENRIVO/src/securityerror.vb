@@ -14,10 +14,10 @@ Public Class securityerror
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
-        Dim fm As New newinstance
-        fm.WebControl1.Source = New Uri("http://www.troublefixers.com/security-certificate-error-while-opening-web-sites/")
+        Dim articlewindow As New newinstance
+        articlewindow.WebControl1.Source = New Uri("http://www.troublefixers.com/security-certificate-error-while-opening-web-sites/")
         ' Show, not ShowDialog, so the article opens without blocking this dialog.
-        fm.Show()
+        articlewindow.Show()
 
     End Sub
 
