@@ -107,11 +107,11 @@ Public Class backupmanageropener
                     setlocat = a1
                 End If
                 If Me.readarrays.Items(a1) = "</Useragent>" Then
-                    closesattag = a1
+                    closesetloc = a1
                 End If
             Next
             useragentloc = setlocat + 1
-            For set1 = setlocat + 1 To closesattag - 1 Step 1
+            For set1 = setlocat + 1 To closesetloc - 1 Step 1
                 counter = counter + 1
             Next
             For a1 = 0 To Me.readarrays.Items.Count - 1 Step 1
@@ -119,11 +119,11 @@ Public Class backupmanageropener
                     setlocat = a1
                 End If
                 If Me.readarrays.Items(a1) = "</Homepage>" Then
-                    closesattag = a1
+                    closesetloc = a1
                 End If
             Next
             homepageloc = setlocat + 1
-            For set2 = setlocat + 1 To closesattag - 1 Step 1
+            For set2 = setlocat + 1 To closesetloc - 1 Step 1
                 counter = counter + 1
             Next
 
@@ -134,11 +134,11 @@ Public Class backupmanageropener
                     setlocat = a1
                 End If
                 If Me.readarrays.Items(a1) = "</Popupblocker>" Then
-                    closesattag = a1
+                    closesetloc = a1
                 End If
             Next
-            popupblokervalue = setlocat + 1
-            For set3 = setlocat + 1 To closesattag - 1 Step 1
+            popupblockerloc = setlocat + 1
+            For set3 = setlocat + 1 To closesetloc - 1 Step 1
                 counter = counter + 1
             Next
             For a1 = 0 To Me.readarrays.Items.Count - 1 Step 1
@@ -146,11 +146,11 @@ Public Class backupmanageropener
                     setlocat = a1
                 End If
                 If Me.readarrays.Items(a1) = "</Searchengineurl>" Then
-                    closesattag = a1
+                    closesetloc = a1
                 End If
             Next
-            searchengineurl = setlocat + 1
-            For set4 = setlocat + 1 To closesattag - 1 Step 1
+            searchengineloc = setlocat + 1
+            For set4 = setlocat + 1 To closesetloc - 1 Step 1
                 counter = counter + 1
             Next
             Me.settinfo.Text = counter.ToString() & " Settings Available on this backup!"
@@ -375,9 +375,9 @@ Public Class backupmanageropener
     Private hislocat As Integer = 0
     Private closehisloc As Integer = 0
     Private setlocat As Integer = 0
-    Private closesattag As Integer = 0
-    Private popupblokervalue As Integer = 0
-    Private searchengineurl As Integer = 0
+    Private closesetloc As Integer = 0
+    Private popupblockerloc As Integer = 0
+    Private searchengineloc As Integer = 0
     Private homepageloc As Integer = 0
     Private useragentloc As Integer = 0
     Protected Friend Sub restore(ByVal path As String)
@@ -441,8 +441,8 @@ Public Class backupmanageropener
                     My.Settings.newua = Me.readarrays.Items(useragentloc)
                 End If
                 If hassett = True Then
-                    My.Settings.popupblocker = Convert.ToBoolean(Me.readarrays.Items(popupblokervalue))
-                    My.Settings.searchenginestringcollection(0) = Me.readarrays.Items(searchengineurl)
+                    My.Settings.popupblocker = Convert.ToBoolean(Me.readarrays.Items(popupblockerloc))
+                    My.Settings.searchenginestringcollection(0) = Me.readarrays.Items(searchengineloc)
                 End If
             End If
             Application.Exit()
@@ -480,8 +480,8 @@ Public Class backupmanageropener
                     My.Settings.newua = Me.readarrays.Items(useragentloc)
                 End If
                 If hassett = True Then
-                    My.Settings.popupblocker = Convert.ToBoolean(Me.readarrays.Items(popupblokervalue))
-                    My.Settings.searchenginestringcollection(0) = Me.readarrays.Items(searchengineurl)
+                    My.Settings.popupblocker = Convert.ToBoolean(Me.readarrays.Items(popupblockerloc))
+                    My.Settings.searchenginestringcollection(0) = Me.readarrays.Items(searchengineloc)
                 End If
             End If
             My.Settings.Save()
