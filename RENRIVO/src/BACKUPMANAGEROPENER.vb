@@ -172,11 +172,9 @@ Public Class backupmanageropener
             Using openfile As StreamReader = New IO.StreamReader(TextBox1.Text)
                 While openfile.Peek() > -1
                     Dim readstw1 As String = Nothing
-                    Dim readstw2 As String = Nothing
                     _crypto = New Crypto()
                     readstw1 = _crypto.DecryptStringFromBase64String(openfile.ReadLine, "YRCG", _crypto.gkey(paskey))
-                    readstw2 = readstw1.Replace("??", "²²")
-                    Me.readarrays.Items.Add(readstw2)
+                    Me.readarrays.Items.Add(readstw1.Replace("??", "²²"))
                 End While
             End Using
             Me.Panel2.Enabled = True
