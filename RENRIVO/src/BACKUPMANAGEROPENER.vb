@@ -171,15 +171,15 @@ Public Class backupmanageropener
         Try
             Using openfile As StreamReader = New IO.StreamReader(TextBox1.Text)
                 While openfile.Peek() > -1
-                    Dim readstw1 As String = Nothing
+                    Dim decrypted As String = Nothing
                     _crypto = New Crypto()
-                    readstw1 = _crypto.DecryptStringFromBase64String(openfile.ReadLine, "YRCG", _crypto.gkey(paskey))
-                    Me.readarrays.Items.Add(readstw1.Replace("??", "²²"))
+                    decrypted = _crypto.DecryptStringFromBase64String(openfile.ReadLine, "YRCG", _crypto.gkey(paskey))
+                    Me.readarrays.Items.Add(decrypted.Replace("??", "²²"))
                 End While
             End Using
             Me.Panel2.Enabled = True
-            Dim checknull As String = Me.readarrays.Items(0)
-            If checknull.Contains("-") = False Then
+            Dim backupdate As String = Me.readarrays.Items(0)
+            If backupdate.Contains("-") = False Then
                 Throw New Exception
             End If
             Me.Text = "'" & Me.Text & "'" & " - backed up on " & Me.readarrays.Items(0) & " at " & Me.readarrays.Items(1)
@@ -245,12 +245,12 @@ Public Class backupmanageropener
                 While passkey <> Me.readarrays.Items(3).ToString
                     passkey = InputBox("This backup is protected with a passkey, Please enter the same to restore:", "Backup Security")
                     If passkey = "" Then
-                        incoreect()
+                        wrongpasskey()
                         Return
                     End If
                     attempts = attempts + 1
                     If attempts = 5 Then
-                        incoreect()
+                        wrongpasskey()
                         Return
                     End If
                 End While
@@ -260,7 +260,7 @@ Public Class backupmanageropener
             End If
         End If
     End Sub
-    Private Sub incoreect()
+    Private Sub wrongpasskey()
         MsgBox("You have provided a wrong passkey, Cannot continue restoration process!" & vbNewLine & "To restore press restore and provide a valid passkey!", MsgBoxStyle.Exclamation)
         decheght()
         Me.ProgressBar1.Hide()
@@ -270,9 +270,9 @@ Public Class backupmanageropener
         ProgressBar1.Value = 0
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim delete As MsgBoxResult
-        delete = MsgBox("Are you sure you want to cancel the restoration process?", MsgBoxStyle.YesNo)
-        If delete = MsgBoxResult.Yes Then
+        Dim stoprestore As MsgBoxResult
+        stoprestore = MsgBox("Are you sure you want to cancel the restoration process?", MsgBoxStyle.YesNo)
+        If stoprestore = MsgBoxResult.Yes Then
             decheght()
             Me.ProgressBar1.Hide()
             Me.Label1.Hide()
