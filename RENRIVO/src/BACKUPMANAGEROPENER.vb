@@ -383,26 +383,26 @@ Public Class backupmanageropener
             TextBox1.Text = path
             Me.readarrays.Items.Clear()
             dowork()
-            Dim _recover As ListBox = New ListBox()
-            Dim _recover2 As ListBox = New ListBox()
+            Dim recoverbkm As ListBox = New ListBox()
+            Dim recoverhis As ListBox = New ListBox()
             If CheckBox1.CheckState = CheckState.Checked Then
                 If hasbkm = True Then
                     For i = bkmtaglocation + 1 To closebkmtagloc - 1 Step 1
-                        _recover.Items.Add(Me.readarrays.Items(i))
+                        recoverbkm.Items.Add(Me.readarrays.Items(i))
                     Next
                 End If
-                For Each recover_Data In _recover.Items
+                For Each recover_Data In recoverbkm.Items
                     My.Settings.bkmcollection.Add(recover_Data)
                 Next
             End If
             If CheckBox2.CheckState = CheckState.Checked Then
                 If hashis = True Then
                     For i = hislocat + 1 To closehisloc - 1 Step 1
-                        _recover2.Items.Add(Me.readarrays.Items(i))
+                        recoverhis.Items.Add(Me.readarrays.Items(i))
                     Next
                 End If
                 If IO.File.Exists(stp.WebSessionProvider1.DataPath & "\" & "appdata.YHIST") Then
-                    For Each recover_Data In _recover2.Items
+                    For Each recover_Data In recoverhis.Items
                         Dim xmlDoc As XDocument = XDocument.Load(stp.WebSessionProvider1.DataPath & "\" & "appdata.YHIST")
                         Dim xmlTags As XElement = New XElement("URL", recover_Data)
                         xmlDoc.Element("User_History_Backup").Add(xmlTags)
@@ -416,7 +416,7 @@ Public Class backupmanageropener
                             .WriteStartDocument()
                             .WriteComment("DORRODEX Weblink Software Engine Rapid 9")
                             .WriteStartElement("User_History_Backup")
-                            For Each recover_Data In _recover2.Items
+                            For Each recover_Data In recoverhis.Items
                                 .WriteStartElement("URL")
                                 .WriteString(recover_Data)
                                 .WriteEndElement()
@@ -450,25 +450,25 @@ Public Class backupmanageropener
     End Sub
     Private Sub restore()
         Try
-            Dim _recover As ListBox = New ListBox()
-            Dim _recover2 As ListBox = New ListBox()
+            Dim recoverbkm As ListBox = New ListBox()
+            Dim recoverhis As ListBox = New ListBox()
             If CheckBox1.CheckState = CheckState.Checked Then
                 If hasbkm = True Then
                     For i = bkmtaglocation + 1 To closebkmtagloc - 1 Step 1
-                        _recover.Items.Add(Me.readarrays.Items(i))
+                        recoverbkm.Items.Add(Me.readarrays.Items(i))
                     Next
                 End If
-                For Each recover_Data In _recover.Items
+                For Each recover_Data In recoverbkm.Items
                     My.Settings.bkmcollection.Add(recover_Data)
                 Next
             End If
             If CheckBox2.CheckState = CheckState.Checked Then
                 If hashis = True Then
                     For i = hislocat + 1 To closehisloc - 1 Step 1
-                        _recover2.Items.Add(Me.readarrays.Items(i))
+                        recoverhis.Items.Add(Me.readarrays.Items(i))
                     Next
                 End If
-                stp.addhistory(_recover2.Items.Cast(Of String).ToArray)
+                stp.addhistory(recoverhis.Items.Cast(Of String).ToArray)
             End If
             If CheckBox3.CheckState = CheckState.Checked Then
                 If hashomepage = True Then
