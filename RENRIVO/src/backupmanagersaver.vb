@@ -25,7 +25,7 @@ Public Class backupmanagersaver
     End Sub
 
     'Form load subroutine
-    Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub backupmanagersaver_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         'Reading the appdata.yhist file and adding to the current autocomplete cache
         If IO.File.Exists(stp.WebSessionProvider1.DataPath + "\appdata.YHIST") Then
             ' Create an XmlTextReader.
@@ -72,7 +72,7 @@ Public Class backupmanagersaver
     Protected Friend Sub dowork(path As String)
         'Procedure for backupmanager to doupdate
         TextBox1.Text = path
-        Dim dastr As String = CStr(My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString)
+        Dim datestr As String = CStr(My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString)
         Dim timestr As String = DateTime.Now.ToLongTimeString()
         Dim osname As String = My.Computer.Info.OSFullName.ToString
         Dim appvers As String = Application.ProductVersion.ToString
@@ -81,7 +81,7 @@ Public Class backupmanagersaver
 
         Try
             writearray.Items.Clear()
-            writearray.Items.Add(dastr)
+            writearray.Items.Add(datestr)
             writearray.Items.Add(timestr)
             writearray.Items.Add(osname)
 
@@ -169,7 +169,7 @@ Public Class backupmanagersaver
     Private Sub dowork()
         'Procedure for backupmanager to doupdate
 
-        Dim dastr As String = CStr(My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString)
+        Dim datestr As String = CStr(My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString)
         Dim timestr As String = DateTime.Now.ToLongTimeString()
         Dim osname As String = My.Computer.Info.OSFullName.ToString
         Dim appvers As String = Application.ProductVersion.ToString
@@ -178,7 +178,7 @@ Public Class backupmanagersaver
 
         Try
             writearray.Items.Clear()
-            writearray.Items.Add(dastr)
+            writearray.Items.Add(datestr)
             writearray.Items.Add(timestr)
             writearray.Items.Add(osname)
 
@@ -248,7 +248,7 @@ Public Class backupmanagersaver
             Next
 
             sw.Close()
-            MsgBox("Backup process successfully completed!" + vbNewLine + "Backup Synced to File:" + vbNewLine + TextBox1.Text + vbNewLine + vbNewLine + "Backup Synced on: " + dastr + " at " + timestr + vbNewLine + vbNewLine + "Backup Maker: DORRODEX Backup Manager" + vbNewLine + "Ver: " + appvers, MsgBoxStyle.Information)
+            MsgBox("Backup process successfully completed!" + vbNewLine + "Backup Synced to File:" + vbNewLine + TextBox1.Text + vbNewLine + vbNewLine + "Backup Synced on: " + datestr + " at " + timestr + vbNewLine + vbNewLine + "Backup Maker: DORRODEX Backup Manager" + vbNewLine + "Ver: " + appvers, MsgBoxStyle.Information)
             enableall()
             decheght()
             ProgressBar1.Hide()
