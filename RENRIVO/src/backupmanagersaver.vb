@@ -72,10 +72,10 @@ Public Class backupmanagersaver
     Protected Friend Sub dowork(path As String)
         'Procedure for backupmanager to doupdate
         TextBox1.Text = path
-        Dim datestr As String = CStr(My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString)
+        Dim datestr As String = My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString
         Dim timestr As String = DateTime.Now.ToLongTimeString()
-        Dim osname As String = My.Computer.Info.OSFullName.ToString
-        Dim appvers As String = Application.ProductVersion.ToString
+        Dim osname As String = My.Computer.Info.OSFullName
+        Dim appvers As String = Application.ProductVersion
         Dim count As Integer
         Dim percentval As Integer = 0
 
@@ -169,10 +169,10 @@ Public Class backupmanagersaver
     Private Sub dowork()
         'Procedure for backupmanager to doupdate
 
-        Dim datestr As String = CStr(My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString)
+        Dim datestr As String = My.Computer.Clock.GmtTime.Date.Day.ToString + "-" + My.Computer.Clock.GmtTime.Date.Month.ToString + "-" + My.Computer.Clock.GmtTime.Date.Year.ToString
         Dim timestr As String = DateTime.Now.ToLongTimeString()
-        Dim osname As String = My.Computer.Info.OSFullName.ToString
-        Dim appvers As String = Application.ProductVersion.ToString
+        Dim osname As String = My.Computer.Info.OSFullName
+        Dim appvers As String = Application.ProductVersion
         Dim count As Integer
         Dim percentval As Integer = 0
 
