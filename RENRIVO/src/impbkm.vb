@@ -15,8 +15,8 @@ Public Class impbkm
 
         ' Both tags must appear as whole lines. If a tag repeats, the loop keeps its last index.
         ' If the closing tag comes first, the range is empty and nothing is added.
-        Dim seek As Boolean = readarrays.Items.Contains("<Bookmarks>") And readarrays.Items.Contains("</Bookmarks>")
-        If seek = True Then
+        Dim hastags As Boolean = readarrays.Items.Contains("<Bookmarks>") And readarrays.Items.Contains("</Bookmarks>")
+        If hastags = True Then
             hasbkm = True
             Dim bkmcount As Integer = 0
             For i As Integer = 0 To readarrays.Items.Count() - 1
@@ -59,31 +59,31 @@ Public Class impbkm
     End Sub
     Friend Sub readbkm()
 
-        Using configfile As New StreamReader(TextBox1.Text)
+        Using reader As New StreamReader(TextBox1.Text)
 
             ' Backups keep bookmarks between tag lines. Any other file is read as one bookmark per
             ' line.
             If TextBox1.Text.EndsWith("yrcbck") = True Then
-                While configfile.Peek > -1
+                While reader.Peek > -1
                     _crypto = New TELNONEX.Crypto()
-                    Dim line = configfile.ReadLine()
+                    Dim line = reader.ReadLine()
                     ' Each file line is decrypted on its own as a separate Base64 string.
-                    Dim decline As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
+                    Dim decrypted As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
                     ' Every "??" in a decrypted line becomes "²²", so both the preview split and the
                     ' stored entries use that separator.
-                    decline = decline.Replace("??", "²²")
-                    readarrays.Items.Add(decline)
+                    decrypted = decrypted.Replace("??", "²²")
+                    readarrays.Items.Add(decrypted)
 
                 End While
                 detect()
             Else
 
-                While configfile.Peek > -1
+                While reader.Peek > -1
                     _crypto = New TELNONEX.Crypto()
-                    Dim line = configfile.ReadLine()
-                    Dim decline As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
-                    decline = decline.Replace("??", "²²")
-                    ListBox1.Items.Add(decline)
+                    Dim line = reader.ReadLine()
+                    Dim decrypted As String = _crypto.DecryptStringFromBase64String(line, "YRCG", _crypto.gkey(paskey))
+                    decrypted = decrypted.Replace("??", "²²")
+                    ListBox1.Items.Add(decrypted)
                 End While
                 For Each item As Object In ListBox1.Items
                     Dim bkmtitleloc As Integer
