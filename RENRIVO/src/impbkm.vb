@@ -37,13 +37,13 @@ Public Class impbkm
                 Next s
             End If
             For Each item As Object In sycnedbookmarks.Items
-                Dim bkmtitleloc As Integer
+                Dim separatorloc As Integer
                 ' Text before the first "²²" goes in the first column and text after the last "²²"
                 ' in the second. For "a²²b", IndexOf is 1 and LastIndexOf + 2 is 3, giving "a" and
                 ' "b". A line with no "²²" makes Substring(0, -1) throw, which ends the preview.
-                bkmtitleloc = item.IndexOf("²²")
+                separatorloc = item.IndexOf("²²")
                 Dim startingloc As Integer = item.LastIndexOf("²²") + 2
-                Dim bkmurl As String = item.Substring(0, bkmtitleloc)
+                Dim bkmurl As String = item.Substring(0, separatorloc)
                 Dim bkmtitle As String = item.Substring(startingloc)
                 DataGridView1.Rows.Add(bkmurl, bkmtitle)
 
@@ -86,10 +86,10 @@ Public Class impbkm
                     ListBox1.Items.Add(decrypted)
                 End While
                 For Each item As Object In ListBox1.Items
-                    Dim bkmtitleloc As Integer
-                    bkmtitleloc = item.IndexOf("²²")
+                    Dim separatorloc As Integer
+                    separatorloc = item.IndexOf("²²")
                     Dim startingloc As Integer = item.LastIndexOf("²²") + 2
-                    Dim bkmurl As String = item.Substring(0, bkmtitleloc)
+                    Dim bkmurl As String = item.Substring(0, separatorloc)
                     Dim bkmtitle As String = item.Substring(startingloc)
                     DataGridView1.Rows.Add(bkmurl, bkmtitle)
                 Next
