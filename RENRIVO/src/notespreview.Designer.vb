@@ -25,7 +25,7 @@ Partial Class notespreview
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Title = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.url = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Body = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.notetitle = New System.Windows.Forms.Label()
         Me.notebody = New System.Windows.Forms.Label()
@@ -40,7 +40,7 @@ Partial Class notespreview
         Me.DataGridView1.BackgroundColor = System.Drawing.Color.White
         Me.DataGridView1.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Title, Me.url})
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Title, Me.Body})
         Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1.Location = New System.Drawing.Point(0, 37)
         Me.DataGridView1.Name = "DataGridView1"
@@ -67,12 +67,12 @@ Partial Class notespreview
         Me.Title.Name = "Title"
         Me.Title.ReadOnly = True
         '
-        'url
+        'Body
         '
-        Me.url.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
-        Me.url.HeaderText = "Note Body"
-        Me.url.Name = "url"
-        Me.url.ReadOnly = True
+        Me.Body.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
+        Me.Body.HeaderText = "Note Body"
+        Me.Body.Name = "Body"
+        Me.Body.ReadOnly = True
         '
         'Panel1
         '
@@ -129,7 +129,7 @@ Partial Class notespreview
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Title As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents url As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Body As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents notetitle As System.Windows.Forms.Label
     Friend WithEvents notebody As System.Windows.Forms.Label
