@@ -77,7 +77,6 @@ Public Class backupmanagersaver
         Dim osname As String = My.Computer.Info.OSFullName
         Dim appvers As String = Application.ProductVersion
         Dim count As Integer
-        Dim percentval As Integer = 0
 
         Try
             writearray.Items.Clear()
@@ -104,7 +103,6 @@ Public Class backupmanagersaver
                 End If
             End If
 
-            percentval = 0
             If CheckBox2.CheckState = CheckState.Checked Then
                 If hiscache.Items.Count > 0 Then
                     writearray.Items.Add("<History>")
@@ -174,7 +172,6 @@ Public Class backupmanagersaver
         Dim osname As String = My.Computer.Info.OSFullName
         Dim appvers As String = Application.ProductVersion
         Dim count As Integer
-        Dim percentval As Integer = 0
 
         Try
             writearray.Items.Clear()
@@ -201,7 +198,6 @@ Public Class backupmanagersaver
                 End If
             End If
 
-            percentval = 0
             If CheckBox2.CheckState = CheckState.Checked Then
                 If hiscache.Items.Count > 0 Then
                     writearray.Items.Add("<History>")
