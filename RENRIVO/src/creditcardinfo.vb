@@ -216,36 +216,36 @@ Public Class creditcardinfo
             MsgBox("Please fill in every field of the chosen type with valid information!", MsgBoxStyle.Exclamation)
             Return
         End If
-        Dim passm As String = Nothing
+        Dim passmd5 As String = Nothing
         If pass.Text <> "" Then
-            passm = CreditCardUtility.MD5(pass.Text)
+            passmd5 = CreditCardUtility.MD5(pass.Text)
         End If
         Dim pname1 As String = pname.Text
-        Dim hn1 As String = holdername.Text
-        Dim ct1 As String = ComboBox1.Text
-        Dim cn1 As String = cardnumber.Text
-        Dim ex1 As String = mm.Text & "\" & yy.Text
+        Dim holdername1 As String = holdername.Text
+        Dim cardtype1 As String = ComboBox1.Text
+        Dim cardnumber1 As String = cardnumber.Text
+        Dim expiry1 As String = mm.Text & "\" & yy.Text
         Dim csv1 As String = csv.Text
-        Dim pem As String = paypalemail.Text
-        Dim pep As String = paypalpassword.Text
-        Dim gem As String = gglemail.Text
-        Dim gep As String = gglpassword.Text
+        Dim paypalemail1 As String = paypalemail.Text
+        Dim paypalpassword1 As String = paypalpassword.Text
+        Dim gglemail1 As String = gglemail.Text
+        Dim gglpassword1 As String = gglpassword.Text
         If ComboBox1.Text = "Paypal" Then
             pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
-            pem = ency.EncryptStringToBase64String(pem, ency.gkey(paskey))
-            pep = ency.EncryptStringToBase64String(pep, ency.gkey(paskey))
+            cardtype1 = ency.EncryptStringToBase64String(cardtype1, ency.gkey(paskey))
+            paypalemail1 = ency.EncryptStringToBase64String(paypalemail1, ency.gkey(paskey))
+            paypalpassword1 = ency.EncryptStringToBase64String(paypalpassword1, ency.gkey(paskey))
         ElseIf ComboBox1.Text = "Google Checkout" Then
             pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            gem = ency.EncryptStringToBase64String(gem, ency.gkey(paskey))
-            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
-            gep = ency.EncryptStringToBase64String(gep, ency.gkey(paskey))
+            gglemail1 = ency.EncryptStringToBase64String(gglemail1, ency.gkey(paskey))
+            cardtype1 = ency.EncryptStringToBase64String(cardtype1, ency.gkey(paskey))
+            gglpassword1 = ency.EncryptStringToBase64String(gglpassword1, ency.gkey(paskey))
         Else
             pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            ct1 = ency.EncryptStringToBase64String(ct1, ency.gkey(paskey))
-            cn1 = ency.EncryptStringToBase64String(cn1, ency.gkey(paskey))
-            ex1 = ency.EncryptStringToBase64String(ex1, ency.gkey(paskey))
-            hn1 = ency.EncryptStringToBase64String(hn1, ency.gkey(paskey))
+            cardtype1 = ency.EncryptStringToBase64String(cardtype1, ency.gkey(paskey))
+            cardnumber1 = ency.EncryptStringToBase64String(cardnumber1, ency.gkey(paskey))
+            expiry1 = ency.EncryptStringToBase64String(expiry1, ency.gkey(paskey))
+            holdername1 = ency.EncryptStringToBase64String(holdername1, ency.gkey(paskey))
             csv1 = ency.EncryptStringToBase64String(csv1, ency.gkey(paskey))
         End If
 
@@ -264,22 +264,22 @@ Public Class creditcardinfo
             My.Settings.paymentaf.Columns.Add("Googlepass", GetType(System.String))
             My.Settings.paymentaf.Columns.Add("Profilepass", GetType(System.String))
             If ComboBox1.Text = "Paypal" Then
-                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", pem, pep, "", "", passm)
+                My.Settings.paymentaf.Rows.Add(pname1, cardtype1, "", "", "", "", paypalemail1, paypalpassword1, "", "", passmd5)
             ElseIf ComboBox1.Text = "Google Checkout" Then
-                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", "", "", gem, gep, passm)
+                My.Settings.paymentaf.Rows.Add(pname1, cardtype1, "", "", "", "", "", "", gglemail1, gglpassword1, passmd5)
             Else
-                My.Settings.paymentaf.Rows.Add(pname1, ct1, cn1, hn1, ex1, csv1, "", "", "", "", passm)
+                My.Settings.paymentaf.Rows.Add(pname1, cardtype1, cardnumber1, holdername1, expiry1, csv1, "", "", "", "", passmd5)
             End If
             My.Settings.Save()
             MsgBox("The information was successfully added to the payment database, you can now use it!", MsgBoxStyle.Information)
             Me.Close()
         Else
             If ComboBox1.Text = "Paypal" Then
-                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", pem, pep, "", "", passm)
+                My.Settings.paymentaf.Rows.Add(pname1, cardtype1, "", "", "", "", paypalemail1, paypalpassword1, "", "", passmd5)
             ElseIf ComboBox1.Text = "Google Checkout" Then
-                My.Settings.paymentaf.Rows.Add(pname1, ct1, "", "", "", "", "", "", gem, gep, passm)
+                My.Settings.paymentaf.Rows.Add(pname1, cardtype1, "", "", "", "", "", "", gglemail1, gglpassword1, passmd5)
             Else
-                My.Settings.paymentaf.Rows.Add(pname1, ct1, cn1, hn1, ex1, csv1, "", "", "", "", passm)
+                My.Settings.paymentaf.Rows.Add(pname1, cardtype1, cardnumber1, holdername1, expiry1, csv1, "", "", "", "", passmd5)
             End If
             My.Settings.Save()
             MsgBox("The information was successfully added to the payment database, you can now use it!", MsgBoxStyle.Information)
