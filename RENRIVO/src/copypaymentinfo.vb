@@ -2,11 +2,11 @@ Public Class copypaymentinfo
     Friend itm As Integer = 0
     Friend iseditable As Boolean = False
     Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
-    Dim ency As New TELNONEX.Crypto
+    Dim _crypto As New TELNONEX.Crypto
     ' The table keeps every value encrypted, as creditcardinfo writes it and the tab decrypts it.
     Private Function enc(ByVal s As String) As String
         If s = "" Then Return ""
-        Return ency.EncryptStringToBase64String(s, ency.gkey(paskey))
+        Return _crypto.EncryptStringToBase64String(s, _crypto.gkey(paskey))
     End Function
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

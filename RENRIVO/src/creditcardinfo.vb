@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 
 Public Class creditcardinfo
     Dim paskey As String = "oCUB6+WS++526Ps89gvvMMgKz3HVtuD0lB86OQlqdArGFvIOYNg/UQNtXQeNmStEzZtqFw39ka9RILQbNWTTpA==                                       WjB6wDenACG60G4MRuRs9XCMFFGPe4cmz9gKjcNItqo=                                                                                   RIU530g2o81kM7+TF8Maf0sD1meSBL77eIiVrIiM0z2cY="
-    Dim ency As New TELNONEX.Crypto
+    Dim _crypto As New TELNONEX.Crypto
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.DialogResult = DialogResult.OK
         Me.Close()
@@ -231,22 +231,22 @@ Public Class creditcardinfo
         Dim gglemail1 As String = gglemail.Text
         Dim gglpassword1 As String = gglpassword.Text
         If ComboBox1.Text = "Paypal" Then
-            pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            cardtype1 = ency.EncryptStringToBase64String(cardtype1, ency.gkey(paskey))
-            paypalemail1 = ency.EncryptStringToBase64String(paypalemail1, ency.gkey(paskey))
-            paypalpassword1 = ency.EncryptStringToBase64String(paypalpassword1, ency.gkey(paskey))
+            pname1 = _crypto.EncryptStringToBase64String(pname1, _crypto.gkey(paskey))
+            cardtype1 = _crypto.EncryptStringToBase64String(cardtype1, _crypto.gkey(paskey))
+            paypalemail1 = _crypto.EncryptStringToBase64String(paypalemail1, _crypto.gkey(paskey))
+            paypalpassword1 = _crypto.EncryptStringToBase64String(paypalpassword1, _crypto.gkey(paskey))
         ElseIf ComboBox1.Text = "Google Checkout" Then
-            pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            gglemail1 = ency.EncryptStringToBase64String(gglemail1, ency.gkey(paskey))
-            cardtype1 = ency.EncryptStringToBase64String(cardtype1, ency.gkey(paskey))
-            gglpassword1 = ency.EncryptStringToBase64String(gglpassword1, ency.gkey(paskey))
+            pname1 = _crypto.EncryptStringToBase64String(pname1, _crypto.gkey(paskey))
+            gglemail1 = _crypto.EncryptStringToBase64String(gglemail1, _crypto.gkey(paskey))
+            cardtype1 = _crypto.EncryptStringToBase64String(cardtype1, _crypto.gkey(paskey))
+            gglpassword1 = _crypto.EncryptStringToBase64String(gglpassword1, _crypto.gkey(paskey))
         Else
-            pname1 = ency.EncryptStringToBase64String(pname1, ency.gkey(paskey))
-            cardtype1 = ency.EncryptStringToBase64String(cardtype1, ency.gkey(paskey))
-            cardnumber1 = ency.EncryptStringToBase64String(cardnumber1, ency.gkey(paskey))
-            expiry1 = ency.EncryptStringToBase64String(expiry1, ency.gkey(paskey))
-            holdername1 = ency.EncryptStringToBase64String(holdername1, ency.gkey(paskey))
-            csv1 = ency.EncryptStringToBase64String(csv1, ency.gkey(paskey))
+            pname1 = _crypto.EncryptStringToBase64String(pname1, _crypto.gkey(paskey))
+            cardtype1 = _crypto.EncryptStringToBase64String(cardtype1, _crypto.gkey(paskey))
+            cardnumber1 = _crypto.EncryptStringToBase64String(cardnumber1, _crypto.gkey(paskey))
+            expiry1 = _crypto.EncryptStringToBase64String(expiry1, _crypto.gkey(paskey))
+            holdername1 = _crypto.EncryptStringToBase64String(holdername1, _crypto.gkey(paskey))
+            csv1 = _crypto.EncryptStringToBase64String(csv1, _crypto.gkey(paskey))
         End If
 
         If My.Settings.paymentaf Is Nothing Then
