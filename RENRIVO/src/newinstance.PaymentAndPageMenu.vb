@@ -25,8 +25,8 @@ Partial Public Class newinstance
             End If
             Select Case ans
                 Case 1
-                    Dim deus As New paymentinfoselecter
-                    If deus.ShowDialog = DialogResult.OK Then
+                    Dim selector As New paymentinfoselecter
+                    If selector.ShowDialog = DialogResult.OK Then
                         Dim uname As String = Nothing
                         Dim pass As String = Nothing
                         Dim chk As String = Nothing
@@ -42,14 +42,14 @@ Partial Public Class newinstance
                         ' entries use columns 6 and 7, and Google Checkout entries use 8 and 9.
                         ' Any other type is treated as a card, with the number in 2, the holder in
                         ' 3, the date in 4 and the code in 5.
-                        If returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString) = "Paypal" Then
-                            uname = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(6).ToString)
-                            pass = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(7).ToString)
+                        If returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString) = "Paypal" Then
+                            uname = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(6).ToString)
+                            pass = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(7).ToString)
                             ' On any host outside paypal.com, filling only goes ahead after the
                             ' user answers Yes.
                             If Not hostinzone(WebControl1.Source.Host, "paypal.com") Then
-                                Dim konk As DialogResult = MessageBox.Show("The page on which you are filling your Paypal info is not a Paypal hosted webpage, do you still want to continue?", "Security Message", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
-                                If konk = Windows.Forms.DialogResult.Yes Then
+                                Dim proceed As DialogResult = MessageBox.Show("The page on which you are filling your Paypal info is not a Paypal hosted webpage, do you still want to continue?", "Security Message", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                                If proceed = Windows.Forms.DialogResult.Yes Then
                                     ' When JavaScript is disabled, nothing is filled and no
                                     ' message is shown, even after the user agreed to continue.
                                     If WebControl1.IsJavascriptEnabled Then
@@ -66,15 +66,15 @@ Partial Public Class newinstance
                                 End If
                             End If
 
-                        ElseIf returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString) = "Google Checkout" Then
-                            uname = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(8).ToString)
-                            pass = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(9).ToString)
+                        ElseIf returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString) = "Google Checkout" Then
+                            uname = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(8).ToString)
+                            pass = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(9).ToString)
 
                             ' Same confirmation as for Paypal, checked against google.com and the
                             ' google.co.* hosts that isgooglehost accepts.
                             If Not isgooglehost(WebControl1.Source.Host) Then
-                                Dim konk As DialogResult = MessageBox.Show("The page on which you are filling your Google Checkoutinfo is not a Google's hosted webpage, do you still want to continue?", "Security Message", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
-                                If konk = Windows.Forms.DialogResult.Yes Then
+                                Dim proceed As DialogResult = MessageBox.Show("The page on which you are filling your Google Checkoutinfo is not a Google's hosted webpage, do you still want to continue?", "Security Message", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                                If proceed = Windows.Forms.DialogResult.Yes Then
                                     If WebControl1.IsJavascriptEnabled Then
                                         WebControl1.ExecuteJavascript("document.getElementById('Email').value='" & Replace(Replace(uname, "\", "\\"), "'", "\'") & "';" & "document.getElementById('Passwd').value='" & Replace(Replace(pass, "\", "\\"), "'", "\'") & "';")
                                     End If
@@ -85,10 +85,10 @@ Partial Public Class newinstance
                                 End If
                             End If
                         Else
-                            cnum = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(2).ToString)
-                            csv = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(5).ToString)
-                            hname = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(3).ToString)
-                            d = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(4).ToString)
+                            cnum = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(2).ToString)
+                            csv = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(5).ToString)
+                            hname = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(3).ToString)
+                            d = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(4).ToString)
                             ' The stored date must hold a backslash between month and year:
                             ' "05\27" gives mm "05" and yy "27". Without one, IndexOf returns -1
                             ' and Substring(0, -1) throws, which the Catch below reports.
@@ -96,25 +96,25 @@ Partial Public Class newinstance
                             yy = d.Substring(d.IndexOf("\") + 1)
                             ' Card details are never injected into the page. They are only shown
                             ' in a copy window, for the user to transfer by hand.
-                            Dim asg As New copypaymentinfo
-                            asg.pname.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(0).ToString)
-                            asg.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
-                            asg.cnum.Text = cnum
-                            asg.hname.Text = hname
-                            asg.csv.Text = csv
-                            asg.mm.Text = mm
-                            asg.yy.Text = yy
+                            Dim copyinfo As New copypaymentinfo
+                            copyinfo.pname.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(0).ToString)
+                            copyinfo.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
+                            copyinfo.cnum.Text = cnum
+                            copyinfo.hname.Text = hname
+                            copyinfo.csv.Text = csv
+                            copyinfo.mm.Text = mm
+                            copyinfo.yy.Text = yy
                             ' Fields that do not belong to this entry type get "N/A" rather than
                             ' staying empty.
-                            asg.ppemail.Text = "N/A"
-                            asg.pppassword.Text = "N/A"
-                            asg.gemail.Text = "N/A"
-                            asg.gpass.Text = "N/A"
+                            copyinfo.ppemail.Text = "N/A"
+                            copyinfo.pppassword.Text = "N/A"
+                            copyinfo.gemail.Text = "N/A"
+                            copyinfo.gpass.Text = "N/A"
 
-                            asg.password.Text = "Hidden"
-                            asg.Show()
+                            copyinfo.password.Text = "Hidden"
+                            copyinfo.Show()
                         End If
-                    ElseIf deus.DialogResult = Windows.Forms.DialogResult.Yes Then
+                    ElseIf selector.DialogResult = Windows.Forms.DialogResult.Yes Then
 
                         Dim unamepp As String = Nothing
                         Dim passpp As String = Nothing
@@ -126,11 +126,11 @@ Partial Public Class newinstance
                         Dim yy As String = Nothing
                         Dim hname As String = Nothing
                         Dim d As String = Nothing
-                        Dim n As New copypaymentinfo With {.itm = deus.selecteditem}
+                        Dim n As New copypaymentinfo With {.itm = selector.selecteditem}
 
-                        If returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString) = "Paypal" Then
-                            unamepp = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(6).ToString)
-                            passpp = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(7).ToString)
+                        If returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString) = "Paypal" Then
+                            unamepp = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(6).ToString)
+                            passpp = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(7).ToString)
                             n.ppemail.UseSystemPasswordChar = False
                             n.pppassword.UseSystemPasswordChar = False
                             n.gemail.UseSystemPasswordChar = False
@@ -152,12 +152,12 @@ Partial Public Class newinstance
                             n.pname.ReadOnly = False
 
                             n.password.ReadOnly = False
-                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
+                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
 
 
-                            n.pname.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(0).ToString)
+                            n.pname.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(0).ToString)
 
-                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
+                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
 
 
                             n.cnum.Text = "N/A"
@@ -170,9 +170,9 @@ Partial Public Class newinstance
 
                             n.yy.Text = "N/A"
 
-                            n.ppemail.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(6).ToString)
+                            n.ppemail.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(6).ToString)
 
-                            n.pppassword.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(7).ToString)
+                            n.pppassword.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(7).ToString)
 
                             n.gemail.Text = "N/A"
 
@@ -182,10 +182,10 @@ Partial Public Class newinstance
                             n.upd.Show()
                             n.Show()
 
-                        ElseIf returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString) = "Google Checkout" Then
-                            unamegg = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(8).ToString)
-                            passgg = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(9).ToString)
-                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
+                        ElseIf returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString) = "Google Checkout" Then
+                            unamegg = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(8).ToString)
+                            passgg = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(9).ToString)
+                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
                             n.ppemail.UseSystemPasswordChar = False
                             n.pppassword.UseSystemPasswordChar = False
                             n.gemail.UseSystemPasswordChar = False
@@ -209,9 +209,9 @@ Partial Public Class newinstance
 
                             n.password.ReadOnly = False
 
-                            n.pname.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(0).ToString)
+                            n.pname.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(0).ToString)
 
-                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
+                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
 
                             n.cnum.Text = "N/A"
 
@@ -227,23 +227,23 @@ Partial Public Class newinstance
 
                             n.pppassword.Text = "N/A"
 
-                            n.gemail.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(8).ToString)
+                            n.gemail.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(8).ToString)
 
-                            n.gpass.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(9).ToString)
+                            n.gpass.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(9).ToString)
 
 
                             n.upd.Show()
                             n.Show()
                         Else
-                            cnum = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(2).ToString)
-                            csv = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(5).ToString)
-                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
-                            hname = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(3).ToString)
-                            d = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(4).ToString)
+                            cnum = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(2).ToString)
+                            csv = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(5).ToString)
+                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
+                            hname = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(3).ToString)
+                            d = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(4).ToString)
                             mm = d.Substring(0, d.IndexOf("\"))
                             yy = d.Substring(d.IndexOf("\") + 1)
-                            n.pname.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(0).ToString)
-                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(deus.selecteditem)(1).ToString)
+                            n.pname.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(0).ToString)
+                            n.type.Text = returnpfill(My.Settings.paymentaf.Rows(selector.selecteditem)(1).ToString)
                             n.cnum.Text = cnum
 
                             n.hname.Text = hname
