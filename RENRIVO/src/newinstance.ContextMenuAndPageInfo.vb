@@ -303,8 +303,8 @@ Partial Public Class newinstance
     ''' Declining discards every captured autofill value so a later save cannot reuse them.
     ''' </summary>
     Private Sub LinkLabel4_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
-        eml = Nothing
-        pwd = Nothing
+        emailtag = Nothing
+        pwdtag = Nothing
         emailautofillvalue = Nothing
         pwdautofillvalue = Nothing
         closenotificationpass()
@@ -329,13 +329,13 @@ Partial Public Class newinstance
                 My.Settings.af.Columns.Add("Password", GetType(String))
                 My.Settings.af.Columns.Add("emailtag", GetType(String))
                 My.Settings.af.Columns.Add("pwdtag", GetType(String))
-                My.Settings.af.Rows.Add(autofillurl.Host, emailautofillvalue.ToString, spwd.ToString, eml.ToString, pwd.ToString)
+                My.Settings.af.Rows.Add(autofillurl.Host, emailautofillvalue.ToString, spwd.ToString, emailtag.ToString, pwdtag.ToString)
                 My.Settings.autofillhosts.Add(autofillurl.Host)
                 My.Settings.Save()
             Else
                 ' Neither Rows.Add nor autofillhosts.Add checks for duplicates, so saving again
                 ' for the same host adds another row and another host entry.
-                My.Settings.af.Rows.Add(autofillurl.Host, emailautofillvalue.ToString, spwd.ToString, eml.ToString, pwd.ToString)
+                My.Settings.af.Rows.Add(autofillurl.Host, emailautofillvalue.ToString, spwd.ToString, emailtag.ToString, pwdtag.ToString)
                 My.Settings.autofillhosts.Add(autofillurl.Host)
                 My.Settings.Save()
             End If
@@ -343,8 +343,8 @@ Partial Public Class newinstance
         ' The captured values are cleared whether or not a row was saved.
         emailautofillvalue = Nothing
         pwdautofillvalue = Nothing
-        eml = Nothing
-        pwd = Nothing
+        emailtag = Nothing
+        pwdtag = Nothing
         closenotificationpass()
     End Sub
 

@@ -323,14 +323,14 @@ Partial Public Class newinstance
     Private Sub WebControl1_ShowJavascriptDialog(sender As Object, e As JavascriptDialogEventArgs) Handles WebControl1.ShowJavascriptDialog
         If e.Message.StartsWith("YRCG-AUTOFILL-NFO-STARTID-INFOAHEAD") Then
             e.Handled = True
-            Dim stval As String = e.Message.Substring(e.Message.IndexOf("(") + 1)
-            stval = stval.Substring(0, stval.IndexOf(")"))
-            eml = stval.Substring(0, stval.IndexOf("²²"))
-            pwd = stval.Substring(stval.IndexOf("²²") + 2)
-            Dim stval2 As String = e.Message.Substring(e.Message.IndexOf("[") + 1)
-            stval2 = stval2.Substring(0, stval2.LastIndexOf("]"))
-            emailautofillvalue = stval2.Substring(0, stval2.IndexOf("²²"))
-            pwdautofillvalue = stval2.Substring(stval2.IndexOf("²²") + 2)
+            Dim tags As String = e.Message.Substring(e.Message.IndexOf("(") + 1)
+            tags = tags.Substring(0, tags.IndexOf(")"))
+            emailtag = tags.Substring(0, tags.IndexOf("²²"))
+            pwdtag = tags.Substring(tags.IndexOf("²²") + 2)
+            Dim values As String = e.Message.Substring(e.Message.IndexOf("[") + 1)
+            values = values.Substring(0, values.LastIndexOf("]"))
+            emailautofillvalue = values.Substring(0, values.IndexOf("²²"))
+            pwdautofillvalue = values.Substring(values.IndexOf("²²") + 2)
             autofillurl = WebControl1.Source
             If Label1.Tag Is Nothing Then Label1.Tag = Label1.Text
             Label1.Text = Label1.Tag.ToString.Replace("#site", autofillurl.Host)

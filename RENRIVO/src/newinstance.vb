@@ -162,9 +162,9 @@ Partial Public Class newinstance
     ''' <summary>
     ''' These start as Nothing and nothing in their declarations sets them.
     ''' </summary>
-    Dim eml As String
+    Dim emailtag As String
     Dim usrnme As String
-    Dim pwd As String
+    Dim pwdtag As String
     ''' <summary>
     ''' This starts as Nothing, so code comparing it with the current address on the first pass sees
     ''' no earlier value.
