@@ -223,26 +223,24 @@ Partial Public Class newinstance
                 pageinfo.issuedto.ForeColor = System.Drawing.Color.DimGray
             End If
 
-            ' With JavaScript disabled, a stays empty and no cookies are counted.
-            Dim scrptin = "document.cookie"
-            Dim a As String = ""
+            ' With JavaScript disabled, cookietext stays empty and no cookies are counted.
+            Dim cookietext As String = ""
             If WebControl1.IsJavascriptEnabled = True Then
-                a = WebControl1.ExecuteJavascriptWithResult(scrptin)
+                cookietext = WebControl1.ExecuteJavascriptWithResult("document.cookie")
             End If
 
             ' Cookie count = separators + 1 for a non-empty string. "a=1; b=2" gives 2, and ""
             ' gives 0.
-            Dim coo As Integer = CountCharacter(a, ";")
-            If a.Length <> 0 Then
-                coo += 1
+            Dim cookiecount As Integer = CountCharacter(cookietext, ";")
+            If cookietext.Length <> 0 Then
+                cookiecount += 1
             End If
             ' The split limit equals the count. A count of 0 yields an empty array, so cookiesinfo
             ' is empty when there are no cookies.
-            Dim co = a.Split(New Char() {";"c}, coo)
-            pageinfo.cookiesinfo = co
+            pageinfo.cookiesinfo = cookietext.Split(New Char() {";"c}, cookiecount)
 
-            If coo > 0 Then
-                pageinfo.cookies.Text = "There are " & coo & " cookies associated on this page"
+            If cookiecount > 0 Then
+                pageinfo.cookies.Text = "There are " & cookiecount & " cookies associated on this page"
                 pageinfo.LinkLabel1.Show()
             Else
                 pageinfo.cookies.Text = "No cookies are associated with this page"
