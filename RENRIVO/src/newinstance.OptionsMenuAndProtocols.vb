@@ -352,24 +352,24 @@ Partial Public Class newinstance
         ShowBookmarksToolStripMenuItem.DropDown.BackColor = Color.White
         ShowBookmarksToolStripMenuItem.DropDown.DropShadowEnabled = False
         Dim rcnt As Integer = My.Settings.bkmcollection.Count - 1
-        Dim dummy As New ToolStripMenuItem
-        dummy.Enabled = False
-        dummy.Text = "Most Recent Bookmarks---"
-        ShowBookmarksToolStripMenuItem.DropDownItems.Add(dummy)
+        Dim header As New ToolStripMenuItem
+        header.Enabled = False
+        header.Text = "Most Recent Bookmarks---"
+        ShowBookmarksToolStripMenuItem.DropDownItems.Add(header)
         For i As Integer = 0 To 8
             Try
-                Dim url As String = Nothing
                 Dim title As String = Nothing
-                url = My.Settings.bkmcollection.Item(rcnt).Substring(0, My.Settings.bkmcollection.Item(rcnt).IndexOf("²²"))
-                title = My.Settings.bkmcollection.Item(rcnt).Substring(My.Settings.bkmcollection.Item(rcnt).IndexOf("²²") + 2)
-                Dim temp As New ToolStripMenuItem
-                If url.Length > 40 Then
-                    temp.Text = url.Substring(0, 37) + "..."
+                Dim url As String = Nothing
+                title = My.Settings.bkmcollection.Item(rcnt).Substring(0, My.Settings.bkmcollection.Item(rcnt).IndexOf("²²"))
+                url = My.Settings.bkmcollection.Item(rcnt).Substring(My.Settings.bkmcollection.Item(rcnt).IndexOf("²²") + 2)
+                Dim item As New ToolStripMenuItem
+                If title.Length > 40 Then
+                    item.Text = title.Substring(0, 37) + "..."
                 Else
-                    temp.Text = url
+                    item.Text = title
                 End If
-                AddHandler temp.Click, Function() bkmclickhandeler(title)
-                ShowBookmarksToolStripMenuItem.DropDownItems.Add(temp)
+                AddHandler item.Click, Function() bkmclickhandeler(url)
+                ShowBookmarksToolStripMenuItem.DropDownItems.Add(item)
                 rcnt = rcnt - 1
             Catch ex As Exception
             End Try
