@@ -33,10 +33,10 @@ Partial Public Class newinstance
             linkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
         ElseIf e.Info.HasSelection Then
             If IsValidEmailFormat(e.Info.SelectionText) Then
-                selectedemailaddress = e.Info.SelectionText.ToString
+                selectedemailaddress = e.Info.SelectionText
                 MailtToemailToolStripMenuItem.Text = "Mailt to $email".Replace("$email", selectedemailaddress)
                 emailinkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
-            ElseIf settings.isvalidurl(e.Info.SelectionText.ToLower.ToString) Then
+            ElseIf settings.isvalidurl(e.Info.SelectionText.ToLower) Then
                 selectedurlcoontext = e.Info.SelectionText
                 contentmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             Else
@@ -197,7 +197,7 @@ Partial Public Class newinstance
 
             pageinfo.type.Text = e.Info.ContentStatus.ToString
             pageinfo.address.Text = e.Info.PageURL.ToString
-            pageinfo.host.Text = WebControl1.Source.Host.ToString
+            pageinfo.host.Text = WebControl1.Source.Host
             pageinfo.errors.Text = WebControl1.HasCertificateError.ToString
 
             ' A non-empty issuer is what counts as "certificate present". The red or green colour
@@ -205,7 +205,7 @@ Partial Public Class newinstance
             If e.Info.CertIssuer.Length <> 0 Then
                 pageinfo.certificatepresent.Text = "Security certificate is present"
                 pageinfo.issuedto.Text = e.Info.CertSubject.ToString
-                pageinfo.issuer.Text = e.Info.CertIssuer.ToString
+                pageinfo.issuer.Text = e.Info.CertIssuer
                 pageinfo.encryption.Text = "The connection is encrypted"
                 If WebControl1.HasCertificateError = True Then
                     pageinfo.issuedto.ForeColor = System.Drawing.Color.DarkRed

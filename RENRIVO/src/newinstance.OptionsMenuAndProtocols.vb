@@ -78,7 +78,7 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub SaveImageAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveImageAsToolStripMenuItem.Click
-        stp.adddownload(mediasourceurl.ToString)
+        stp.adddownload(mediasourceurl)
     End Sub
 
     Private Sub SaveLinkAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveLinkAsToolStripMenuItem.Click
@@ -86,7 +86,7 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem27.Click
-        stp.adddownload(mediasourceurl.ToString)
+        stp.adddownload(mediasourceurl)
     End Sub
 
     Private Sub WebControl1_LoadingFrameFailed(ByVal sender As Object, ByVal e As Awesomium.Core.LoadingFrameFailedEventArgs) Handles WebControl1.LoadingFrameFailed
@@ -156,11 +156,11 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub checkprotocol(url As String)
-        If url.ToString = "weblink://update/" Then
+        If url = "weblink://update/" Then
             If Not stp.BackgroundWorker1.IsBusy Then stp.BackgroundWorker1.RunWorkerAsync()
-        ElseIf url.ToString = "weblink://signin/" Then
+        ElseIf url = "weblink://signin/" Then
             login_datasync.Show()
-        ElseIf url.ToString = "weblink://sethomepage/" Then
+        ElseIf url = "weblink://sethomepage/" Then
             Dim homep As String = Nothing
             homep = InputBox("Please provide your new homepage:", "Set New Homepage", "http://")
             If (homep = Nothing OrElse homep = "http://" OrElse homep = "https://" OrElse homep = "www") = False Then
@@ -173,20 +173,20 @@ Partial Public Class newinstance
             Else
                 MsgBox("This isn't a valid homepage!", vbCritical + vbOKOnly)
             End If
-        ElseIf url.ToString = "weblink://home/" Then
+        ElseIf url = "weblink://home/" Then
             WebControl1.GoToHome()
-        ElseIf url.ToString = "weblink://settings/" Then
+        ElseIf url = "weblink://settings/" Then
             settings.Show()
-        ElseIf url.ToString = "weblink://privacy/" Then
+        ElseIf url = "weblink://privacy/" Then
             settings.TabControl1.SelectedIndex = 1
             settings.Show()
-        ElseIf url.ToString = "weblink://summary/" Then
+        ElseIf url = "weblink://summary/" Then
             summary.Show()
-        ElseIf url.ToString = "weblink://about/" Then
+        ElseIf url = "weblink://about/" Then
             about.ShowDialog()
-        ElseIf url.ToString = "weblink://sync/" Then
+        ElseIf url = "weblink://sync/" Then
             sync.Show()
-        ElseIf url.ToString = "weblink://backup/" Then
+        ElseIf url = "weblink://backup/" Then
             backupmanager.Show()
         End If
     End Sub

@@ -480,9 +480,9 @@ Partial Public Class newinstance
         End If
         Select Case ns
             Case 1
-                stp.start("http://" & selectedurlcoontext.ToString, 1)
+                stp.start("http://" & selectedurlcoontext, 1)
             Case 0
-                stp.start(selectedurlcoontext.ToString, 1)
+                stp.start(selectedurlcoontext, 1)
         End Select
 
     End Sub
@@ -497,9 +497,9 @@ Partial Public Class newinstance
         End If
         Select Case noh
             Case 1
-                stp.start("http://" & selectedurlcoontext.ToString)
+                stp.start("http://" & selectedurlcoontext)
             Case 0
-                stp.start(selectedurlcoontext.ToString)
+                stp.start(selectedurlcoontext)
         End Select
     End Sub
     Private Sub saveselectionasa()
@@ -515,7 +515,7 @@ Partial Public Class newinstance
             MsgBox("Export was cancelled by the User itself!", MsgBoxStyle.Information)
             Return
         End If
-        My.Computer.FileSystem.WriteAllText(frk.FileName.ToString, Clipboard.GetText.ToString, False)
+        My.Computer.FileSystem.WriteAllText(frk.FileName, Clipboard.GetText, False)
 
     End Sub
 
