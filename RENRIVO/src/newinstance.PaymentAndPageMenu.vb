@@ -416,21 +416,20 @@ Partial Public Class newinstance
 
     Private Sub savepageasclick()
         Try
-            Dim webdd As New System.Net.WebClient
+            Dim client As New System.Net.WebClient
             ' The page is fetched again by a separate WebClient rather than taken from the
             ' control. The saved file is the server's response to this fresh request, which is
             ' made before the dialog opens, even if the user then cancels.
-            Dim n As String = WebControl1.Source.AbsoluteUri
-            Dim content As String = webdd.DownloadString(New Uri(n))
-            Dim c As New SaveFileDialog
-            c.Filter = "HTML Web Page |*.html|CSS File |*.css|Java Script Source Code|*.js"
-            c.Title = "Save Page As"
-            If c.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            Dim content As String = client.DownloadString(New Uri(WebControl1.Source.AbsoluteUri))
+            Dim savedialog As New SaveFileDialog
+            savedialog.Filter = "HTML Web Page |*.html|CSS File |*.css|Java Script Source Code|*.js"
+            savedialog.Title = "Save Page As"
+            If savedialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
 
             Else
                 ' The chosen filter only sets the file extension. The same text is written in
                 ' every case, and an existing file is overwritten.
-                My.Computer.FileSystem.WriteAllText(c.FileName, content, False)
+                My.Computer.FileSystem.WriteAllText(savedialog.FileName, content, False)
             End If
         Catch ef As Exception
             MsgBox(ef.Message, MsgBoxStyle.Critical)
@@ -503,19 +502,18 @@ Partial Public Class newinstance
         End Select
     End Sub
     Private Sub saveselectionasa()
-        Dim frk As New SaveFileDialog
+        Dim savedialog As New SaveFileDialog
         ' The selection reaches the file through the clipboard, so this replaces whatever the
         ' clipboard held. The text is saved as plain text whatever extension is chosen.
         WebControl1.Copy()
-        frk.InitialDirectory = "Desktop"
-        frk.Filter = "Rich Text File |*.rtf|Notepad File|*.txt|Word File |*.doc"
-        frk.DefaultExt = "txt"
-        Dim nes As Integer = frk.ShowDialog
-        If nes <> Windows.Forms.DialogResult.OK Then
+        savedialog.InitialDirectory = "Desktop"
+        savedialog.Filter = "Rich Text File |*.rtf|Notepad File|*.txt|Word File |*.doc"
+        savedialog.DefaultExt = "txt"
+        If savedialog.ShowDialog <> Windows.Forms.DialogResult.OK Then
             MsgBox("Export was cancelled by the User itself!", MsgBoxStyle.Information)
             Return
         End If
-        My.Computer.FileSystem.WriteAllText(frk.FileName, Clipboard.GetText, False)
+        My.Computer.FileSystem.WriteAllText(savedialog.FileName, Clipboard.GetText, False)
 
     End Sub
 
@@ -667,11 +665,11 @@ Partial Public Class newinstance
 
         ' The app dialog starts out filled with the page title, the desktop folder and the page's
         ' absolute address.
-        Dim ftt As New saveasapp
-        ftt.appname.Text = WebControl1.Title
-        ftt.savepath.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
-        ftt.url.Text = WebControl1.Source.AbsoluteUri
-        ftt.ShowDialog()
+        Dim appdialog As New saveasapp
+        appdialog.appname.Text = WebControl1.Title
+        appdialog.savepath.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
+        appdialog.url.Text = WebControl1.Source.AbsoluteUri
+        appdialog.ShowDialog()
     End Sub
 
     Private Sub textlinkmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles textlinkmenu.Opening
