@@ -21,7 +21,7 @@ Partial Public Class newinstance
     Private Sub WebControl1_ShowContextMenu(ByVal sender As Object, ByVal e As Awesomium.Core.ContextMenuEventArgs) Handles WebControl1.ShowContextMenu
         e.Handled = True
         selectedemailaddress = Nothing
-        selectedurlcoontext = Nothing
+        selectedurl = Nothing
 
         If e.Info.HasLinkURL And e.Info.MediaType = Awesomium.Core.MediaType.Image Then
             targetlinkprocessor = e.Info.LinkURL
@@ -37,10 +37,10 @@ Partial Public Class newinstance
                 MailtToemailToolStripMenuItem.Text = "Mailt to $email".Replace("$email", selectedemailaddress)
                 emailinkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             ElseIf settings.isvalidurl(e.Info.SelectionText.ToLower) Then
-                selectedurlcoontext = e.Info.SelectionText
+                selectedurl = e.Info.SelectionText
                 contentmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             Else
-                selectedurlcoontext = Nothing
+                selectedurl = Nothing
                 contentmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
             End If
         ElseIf e.Info.IsEditable Then

@@ -13,7 +13,7 @@ Partial Public Class newinstance
 
 
     Private Sub OpenlinkToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenlinkToolStripMenuItem.Click
-        stp.start(selectedurlcoontext)
+        stp.start(selectedurl)
     End Sub
 
     Private Sub ToolStripMenuItem24_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem24.Click

@@ -467,21 +467,21 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub CopyURLToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles CopyURLToolStripMenuItem1.Click
-        Clipboard.SetText(selectedurlcoontext.ToString)
+        Clipboard.SetText(selectedurl.ToString)
     End Sub
 
     Private Sub ViewsourceOfToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ViewsourceOfToolStripMenuItem.Click
         Dim ns As Integer
-        If selectedurlcoontext.StartsWith("http://") OrElse selectedurlcoontext.StartsWith("https://") Then
+        If selectedurl.StartsWith("http://") OrElse selectedurl.StartsWith("https://") Then
             ns = 0
         Else
             ns = 1
         End If
         Select Case ns
             Case 1
-                stp.start("http://" & selectedurlcoontext, 1)
+                stp.start("http://" & selectedurl, 1)
             Case 0
-                stp.start(selectedurlcoontext, 1)
+                stp.start(selectedurl, 1)
         End Select
 
     End Sub
@@ -489,16 +489,16 @@ Partial Public Class newinstance
     Private Sub OpenLinkInnewinstanceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenLinkInnewinstanceToolStripMenuItem.Click
         Dim noh As Integer
         ' Same prefixing as for view source, but opened without the second argument.
-        If selectedurlcoontext.StartsWith("http://") OrElse selectedurlcoontext.StartsWith("https://") Then
+        If selectedurl.StartsWith("http://") OrElse selectedurl.StartsWith("https://") Then
             noh = 0
         Else
             noh = 1
         End If
         Select Case noh
             Case 1
-                stp.start("http://" & selectedurlcoontext)
+                stp.start("http://" & selectedurl)
             Case 0
-                stp.start(selectedurlcoontext)
+                stp.start(selectedurl)
         End Select
     End Sub
     Private Sub saveselectionasa()
@@ -703,11 +703,11 @@ Partial Public Class newinstance
     Private Sub contentmenu_Opening(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles contentmenu.Opening
         ' In Visual Basic, a string compared with Nothing equals the empty string, so both Nothing
         ' and "" count as no link here.
-        If selectedurlcoontext <> Nothing Then
+        If selectedurl <> Nothing Then
             OpenlinkToolStripMenuItem.Enabled = True
             ViewSourceOflinkToolStripMenuItem.Enabled = True
-            OpenlinkToolStripMenuItem.Text = "Open " & selectedurlcoontext
-            ViewSourceOflinkToolStripMenuItem.Text = "View source of " & selectedurlcoontext
+            OpenlinkToolStripMenuItem.Text = "Open " & selectedurl
+            ViewSourceOflinkToolStripMenuItem.Text = "View source of " & selectedurl
         Else
             ViewSourceOflinkToolStripMenuItem.Enabled = False
             OpenlinkToolStripMenuItem.Enabled = False
@@ -722,6 +722,6 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub ViewSourceOflinkToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ViewSourceOflinkToolStripMenuItem.Click
-        stp.start(selectedurlcoontext, 1)
+        stp.start(selectedurl, 1)
     End Sub
 End Class

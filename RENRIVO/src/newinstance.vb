@@ -187,7 +187,7 @@ Partial Public Class newinstance
     ''' </summary>
     Dim imagex As Integer
     Dim mediasourceurl As String
-    Dim selectedurlcoontext As String
+    Dim selectedurl As String
     Dim imagey As Integer
 
     ''' <summary>
