@@ -24,12 +24,12 @@ Partial Public Class newinstance
         selectedurl = Nothing
 
         If e.Info.HasLinkURL And e.Info.MediaType = Awesomium.Core.MediaType.Image Then
-            targetlinkprocessor = e.Info.LinkURL
+            targetlinkurl = e.Info.LinkURL
             mediasourceurl = e.Info.SourceURL.ToString
-            getimageattributes(e.Info.MouseX, e.Info.MouseY)
+            storeimageposition(e.Info.MouseX, e.Info.MouseY)
             imagelinkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
         ElseIf e.Info.HasLinkURL Then
-            targetlinkprocessor = e.Info.LinkURL
+            targetlinkurl = e.Info.LinkURL
             linkmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
         ElseIf e.Info.HasSelection Then
             If IsValidEmailFormat(e.Info.SelectionText) Then
@@ -48,7 +48,7 @@ Partial Public Class newinstance
         ElseIf e.Info.MediaType = Awesomium.Core.MediaType.Image Then
             mediasourceurl = e.Info.SourceURL.ToString
             imagemenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)
-            getimageattributes(e.Info.MouseX, e.Info.MouseY)
+            storeimageposition(e.Info.MouseX, e.Info.MouseY)
 
         Else
             normalmenu.Show(WebControl1, New Point(e.Info.MouseX, e.Info.MouseY), ToolStripDropDownDirection.Default)

@@ -37,11 +37,11 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub OpenImageLinkInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageLinkInnewinstanceToolStripMenuItem.Click
-        stp.start(targetlinkprocessor.ToString)
+        stp.start(targetlinkurl.ToString)
     End Sub
 
     Private Sub CopyLinklocationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CopyLinklocationToolStripMenuItem.Click
-        Clipboard.SetText(targetlinkprocessor.ToString)
+        Clipboard.SetText(targetlinkurl.ToString)
     End Sub
 
     Private Sub MakeANoteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MakeANoteToolStripMenuItem.Click
@@ -53,19 +53,19 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub ToolStripMenuItem28_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem28.Click
-        stp.start(targetlinkprocessor.ToString)
+        stp.start(targetlinkurl.ToString)
     End Sub
 
     Private Sub ToolStripMenuItem30_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem30.Click
-        Clipboard.SetText(targetlinkprocessor.ToString)
+        Clipboard.SetText(targetlinkurl.ToString)
     End Sub
 
     Private Sub ToolStripMenuItem29_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem29.Click
-        stp.adddownload(targetlinkprocessor.ToString)
+        stp.adddownload(targetlinkurl.ToString)
     End Sub
 
     Private Sub SaveSelectedURLAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveSelectedURLAsToolStripMenuItem.Click
-        stp.adddownload(targetlinkprocessor.ToString)
+        stp.adddownload(targetlinkurl.ToString)
     End Sub
 
 
@@ -82,7 +82,7 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub SaveLinkAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveLinkAsToolStripMenuItem.Click
-        stp.adddownload(targetlinkprocessor.ToString)
+        stp.adddownload(targetlinkurl.ToString)
     End Sub
 
     Private Sub ToolStripMenuItem27_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem27.Click

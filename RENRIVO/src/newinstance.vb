@@ -170,7 +170,7 @@ Partial Public Class newinstance
     ''' no earlier value.
     ''' </summary>
     Dim previousurl As String
-    Dim targetlinkprocessor As Uri
+    Dim targetlinkurl As Uri
     ''' <summary>
     ''' Friend lets other code in the same assembly set this before the form is shown. It starts as
     ''' False.
@@ -244,7 +244,7 @@ Partial Public Class newinstance
         End Get
     End Property
 
-    Private Sub getimageattributes(x As Integer, y As Integer)
+    Private Sub storeimageposition(x As Integer, y As Integer)
         imagex = x
         imagey = y
     End Sub
