@@ -70,11 +70,11 @@ Partial Public Class newinstance
 
 
     Private Sub ToolStripMenuItem14_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem14.Click
-        saveselectionasa()
+        saveselectionas()
     End Sub
 
     Private Sub ToolStripMenuItem18_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem18.Click
-        saveselectionasa()
+        saveselectionas()
     End Sub
 
     Private Sub SaveImageAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveImageAsToolStripMenuItem.Click
@@ -368,7 +368,7 @@ Partial Public Class newinstance
                 Else
                     item.Text = title
                 End If
-                AddHandler item.Click, Function() bkmclickhandeler(url)
+                AddHandler item.Click, Function() bkmclickhandler(url)
                 ShowBookmarksToolStripMenuItem.DropDownItems.Add(item)
                 rcnt = rcnt - 1
             Catch ex As Exception
@@ -381,7 +381,7 @@ Partial Public Class newinstance
         ShowBookmarksToolStripMenuItem.DropDownItems.Add(showall)
     End Sub
 
-    Private Function bkmclickhandeler(ByVal address As String)
+    Private Function bkmclickhandler(ByVal address As String)
         WebControl1.Source = New Uri(address)
         Return True
     End Function

@@ -501,7 +501,7 @@ Partial Public Class newinstance
                 stp.start(selectedurl)
         End Select
     End Sub
-    Private Sub saveselectionasa()
+    Private Sub saveselectionas()
         Dim savedialog As New SaveFileDialog
         ' The selection reaches the file through the clipboard, so this replaces whatever the
         ' clipboard held. The text is saved as plain text whatever extension is chosen.
