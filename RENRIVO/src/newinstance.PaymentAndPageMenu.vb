@@ -307,8 +307,8 @@ Partial Public Class newinstance
                     creditcardinfoinfo.ShowDialog()
             End Select
 
-        Catch kw As Exception
-            MsgBox(kw.Message, MsgBoxStyle.Critical)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -431,8 +431,8 @@ Partial Public Class newinstance
                 ' every case, and an existing file is overwritten.
                 My.Computer.FileSystem.WriteAllText(savedialog.FileName, content, False)
             End If
-        Catch ef As Exception
-            MsgBox(ef.Message, MsgBoxStyle.Critical)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub ToolStripMenuItem7_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripMenuItem7.Click
