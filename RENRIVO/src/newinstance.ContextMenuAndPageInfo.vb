@@ -92,11 +92,11 @@ Partial Public Class newinstance
         urlTextBox.SelectAll()
     End Sub
 
-    Private Sub GoBackToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoBackToolStripMenuItem.Click
+    Private Sub CutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
         urlTextBox.Cut()
     End Sub
 
-    Private Sub GoForwardToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GoForwardToolStripMenuItem.Click
+    Private Sub CopyToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyToolStripMenuItem.Click
         urlTextBox.Copy()
     End Sub
 
@@ -124,7 +124,7 @@ Partial Public Class newinstance
     End Sub
 
 
-    Private Sub CopyURLWithProtocolToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyURLWithProtocolToolStripMenuItem.Click
+    Private Sub CopyURLWithoutProtocolToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyURLWithoutProtocolToolStripMenuItem.Click
 
         If urlTextBox.Text.StartsWith("http://") Then
 

@@ -120,8 +120,8 @@ Partial Class newinstance
         Me.WebControl1 = New Awesomium.Windows.Forms.WebControl(Me.components)
         Me.MainWebSessionProvider = New Awesomium.Windows.Forms.WebSessionProvider(Me.components)
         Me.textmenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.GoBackToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GoForwardToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PasteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UndoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
@@ -130,7 +130,7 @@ Partial Class newinstance
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.SelectAllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CopyURLToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CopyURLWithProtocolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CopyURLWithoutProtocolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ViewSourceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClearToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -873,19 +873,19 @@ Partial Class newinstance
         Me.MainWebSessionProvider.Views.Add(Me.WebControl1)
         'textmenu
         Me.textmenu.BackColor = System.Drawing.Color.White
-        Me.textmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GoBackToolStripMenuItem, Me.GoForwardToolStripMenuItem, Me.PasteToolStripMenuItem, Me.UndoToolStripMenuItem, Me.ToolStripSeparator4, Me.PasteGoToolStripMenuItem, Me.PasteSearchToolStripMenuItem, Me.ToolStripSeparator1, Me.SelectAllToolStripMenuItem, Me.CopyURLToolStripMenuItem, Me.CopyURLWithProtocolToolStripMenuItem, Me.ToolStripSeparator2, Me.ViewSourceToolStripMenuItem, Me.ClearToolStripMenuItem, Me.ToolStripSeparator3, Me.ChangeSearchEngineToolStripMenuItem})
+        Me.textmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CutToolStripMenuItem, Me.CopyToolStripMenuItem, Me.PasteToolStripMenuItem, Me.UndoToolStripMenuItem, Me.ToolStripSeparator4, Me.PasteGoToolStripMenuItem, Me.PasteSearchToolStripMenuItem, Me.ToolStripSeparator1, Me.SelectAllToolStripMenuItem, Me.CopyURLToolStripMenuItem, Me.CopyURLWithoutProtocolToolStripMenuItem, Me.ToolStripSeparator2, Me.ViewSourceToolStripMenuItem, Me.ClearToolStripMenuItem, Me.ToolStripSeparator3, Me.ChangeSearchEngineToolStripMenuItem})
         Me.textmenu.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.Table
         Me.textmenu.Name = "textmenu"
         Me.textmenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.textmenu.Size = New System.Drawing.Size(219, 292)
-        'GoBackToolStripMenuItem
-        Me.GoBackToolStripMenuItem.Name = "GoBackToolStripMenuItem"
-        Me.GoBackToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
-        Me.GoBackToolStripMenuItem.Text = "&Cut"
-        'GoForwardToolStripMenuItem
-        Me.GoForwardToolStripMenuItem.Name = "GoForwardToolStripMenuItem"
-        Me.GoForwardToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
-        Me.GoForwardToolStripMenuItem.Text = "C&opy"
+        'CutToolStripMenuItem
+        Me.CutToolStripMenuItem.Name = "CutToolStripMenuItem"
+        Me.CutToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
+        Me.CutToolStripMenuItem.Text = "&Cut"
+        'CopyToolStripMenuItem
+        Me.CopyToolStripMenuItem.Name = "CopyToolStripMenuItem"
+        Me.CopyToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
+        Me.CopyToolStripMenuItem.Text = "C&opy"
         'PasteToolStripMenuItem
         Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
         Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
@@ -916,10 +916,10 @@ Partial Class newinstance
         Me.CopyURLToolStripMenuItem.Name = "CopyURLToolStripMenuItem"
         Me.CopyURLToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
         Me.CopyURLToolStripMenuItem.Text = "Copy &URL"
-        'CopyURLWithProtocolToolStripMenuItem
-        Me.CopyURLWithProtocolToolStripMenuItem.Name = "CopyURLWithProtocolToolStripMenuItem"
-        Me.CopyURLWithProtocolToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
-        Me.CopyURLWithProtocolToolStripMenuItem.Text = "Copy URL without &Protocol"
+        'CopyURLWithoutProtocolToolStripMenuItem
+        Me.CopyURLWithoutProtocolToolStripMenuItem.Name = "CopyURLWithoutProtocolToolStripMenuItem"
+        Me.CopyURLWithoutProtocolToolStripMenuItem.Size = New System.Drawing.Size(218, 22)
+        Me.CopyURLWithoutProtocolToolStripMenuItem.Text = "Copy URL without &Protocol"
         'ToolStripSeparator2
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(215, 6)

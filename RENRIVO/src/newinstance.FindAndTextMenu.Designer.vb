@@ -13,8 +13,8 @@ Partial Class newinstance
     Friend WithEvents WebControl1 As Awesomium.Windows.Forms.WebControl
     Friend WithEvents MainWebSessionProvider As Awesomium.Windows.Forms.WebSessionProvider
     Friend WithEvents textmenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents GoBackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents GoForwardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UndoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
@@ -23,7 +23,7 @@ Partial Class newinstance
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SelectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CopyURLWithProtocolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopyURLWithoutProtocolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ViewSourceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
