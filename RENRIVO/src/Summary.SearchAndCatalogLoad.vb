@@ -59,21 +59,21 @@ Partial Public Class summary
                 'If you hit enter in text box and the data goes away... something is broke.
                 'and you will have to scan it
 
-                Dim MURL As String = downcache.Items(hcount).Substring(0, startpos)
+                Dim filename As String = downcache.Items(hcount).Substring(0, startpos)
 
-                Dim MTITLE As String = downcache.Items(hcount).Substring(startpos + 2, endpos - startpos - 4)
+                Dim url As String = downcache.Items(hcount).Substring(startpos + 2, endpos - startpos - 4)
 
 
                 ' For "a²²b²²c", removing the first 6 characters leaves the date "c".
-                Dim MNOTEDX As String = downcache.Items(hcount).Remove(0, startpos2)
+                Dim dt As String = downcache.Items(hcount).Remove(0, startpos2)
 
 
 
 
                 ' Only the file name is matched, and Contains is case-sensitive. BeginInvoke queues the
                 ' row, so rows appear after this method returns.
-                If MURL.Contains(TextBox2.Text) Then DataGridView3.BeginInvoke(New Action(Sub()
-                                                                                              DataGridView3.Rows.Add(MURL, MTITLE, MNOTEDX)
+                If filename.Contains(TextBox2.Text) Then DataGridView3.BeginInvoke(New Action(Sub()
+                                                                                              DataGridView3.Rows.Add(filename, url, dt)
 
                                                                                           End Sub))
 
@@ -243,18 +243,18 @@ Partial Public Class summary
 
                     'Main(FILE ²² URL ²² DATE)
 
-                    Dim MURL As String = downcache.Items(hcount).Substring(0, startpos)
+                    Dim filename As String = downcache.Items(hcount).Substring(0, startpos)
 
-                    Dim MTITLE As String = downcache.Items(hcount).Substring(startpos + 2, endpos - startpos - 4)
+                    Dim url As String = downcache.Items(hcount).Substring(startpos + 2, endpos - startpos - 4)
 
 
-                    Dim MNOTEDX As String = downcache.Items(hcount).Remove(0, startpos2)
+                    Dim dt As String = downcache.Items(hcount).Remove(0, startpos2)
 
 
                     ' Loads every entry unfiltered. A blank search relies on this to show the full
                     ' list.
                     DataGridView3.BeginInvoke(New Action(Sub()
-                                                             DataGridView3.Rows.Add(MURL, MTITLE, MNOTEDX)
+                                                             DataGridView3.Rows.Add(filename, url, dt)
 
                                                          End Sub))
 
