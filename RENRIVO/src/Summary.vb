@@ -37,7 +37,7 @@ Partial Public Class summary
     Friend WithEvents fullhisloader As System.ComponentModel.BackgroundWorker
 
     ''' <summary>
-    ''' Lists cached history entries whose address contains the filter text. An empty filter reloads
+    ''' Lists cached history entries whose title contains the filter text. An empty filter reloads
     ''' the full list in the background instead.
     ''' </summary>
     Private Sub findhistory()
@@ -54,25 +54,25 @@ Partial Public Class summary
             If hiscache.Items.Count <> Nothing Then
                 ' Walking backwards lists the last cached entry first.
                 For i As Integer = hiscache.Items.Count - 1 To 0 Step -1
-                    ' Each entry is read as "address²²title²²date"; for "a.com²²A²²1/1" the
-                    ' address ends at 5 and the date starts at 10.
-                    Dim strend As Integer = hiscache.Items.Item(i).IndexOf("²²")
+                    ' Each entry is read as "title²²address²²date"; for "A²²a.com²²1/1" the
+                    ' title ends at 1 and the date starts at 10.
+                    Dim titleend As Integer = hiscache.Items.Item(i).IndexOf("²²")
                     Dim dtend As Integer = hiscache.Items.Item(i).LastIndexOf("²²") + 2
                     Dim dtstart As Integer = hiscache.Items.Item(i).IndexOf("²²", hiscache.Items.Item(i).IndexOf("²²", 3)) + 2
 
-                    Dim str As String = hiscache.Items.Item(i).Substring(0, strend)
+                    Dim title As String = hiscache.Items.Item(i).Substring(0, titleend)
                     Dim dt As String = hiscache.Items.Item(i).Substring(dtend)
                     ' Dropping through the first separator and then cutting at the last one leaves
-                    ' only the title, "A" in the example.
-                    Dim titsrc As String = hiscache.Items.Item(i).Remove(0, strend + 2)
-                    Dim tit As String = titsrc.Remove(titsrc.LastIndexOf("²²"))
-                    ' Contains is case-sensitive, so the filter must match the address's exact
+                    ' only the address, "a.com" in the example.
+                    Dim addresssrc As String = hiscache.Items.Item(i).Remove(0, titleend + 2)
+                    Dim address As String = addresssrc.Remove(addresssrc.LastIndexOf("²²"))
+                    ' Contains is case-sensitive, so the filter must match the title's exact
                     ' case.
-                    If str.Contains(Me.urlTextBox.Text) Then
+                    If title.Contains(Me.urlTextBox.Text) Then
                         ' These variables are declared inside the loop, so each queued row keeps
                         ' its own values. The rows are added after the synchronous Clear above.
                         Me.DataGridView1.BeginInvoke(Sub()
-                                                         Me.DataGridView1.Rows.Add(str, tit, dt)
+                                                         Me.DataGridView1.Rows.Add(title, address, dt)
                                                      End Sub)
                     End If
                 Next
@@ -88,16 +88,15 @@ Partial Public Class summary
         Else
             If My.Settings.bkmcollection.Count <> Nothing Then
                 For Each bkm As String In My.Settings.bkmcollection
-                    ' Bookmarks are read as "title²²...²²date"; only the title is matched, and the
-                    ' middle part is not shown.
+                    ' Bookmarks are read as "title²²address"; only the title is matched.
                     Dim titend As Integer = bkm.IndexOf("²²")
-                    Dim dtend As Integer = bkm.LastIndexOf("²²") + 2
+                    Dim addressstart As Integer = bkm.LastIndexOf("²²") + 2
 
                     Dim tit As String = bkm.Substring(0, titend)
-                    Dim dt As String = bkm.Substring(dtend)
+                    Dim address As String = bkm.Substring(addressstart)
                     If tit.Contains(Me.TextBox1.Text) Then
                         Me.DataGridView2.BeginInvoke(Sub()
-                                                         Me.DataGridView2.Rows.Add(tit, dt)
+                                                         Me.DataGridView2.Rows.Add(tit, address)
                                                      End Sub)
 
                     End If
