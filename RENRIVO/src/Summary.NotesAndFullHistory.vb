@@ -64,23 +64,23 @@ Partial Public Class summary
                 ' Walks from the last cache item to the first, so the grid shows the cache in
                 ' reverse order.
                 For i = hiscache.Items.Count - 1 To 0 Step -1
+                    Dim dt As String
                     Dim title As String
-                    Dim url As String
-                    Dim date0 As String
-                    ' Each entry is url²²date²²title. For "a²²b²²c", firstIndex is 1 and lastIndex
-                    ' is 6, giving url "a", title "c" and date "b". An entry without ²² makes
+                    Dim address As String
+                    ' Each entry is title²²address²²date. For "a²²b²²c", firstIndex is 1 and lastIndex
+                    ' is 6, giving title "a", date "c" and address "b". An entry without ²² makes
                     ' Substring throw.
                     Dim firstIndex As Integer = hiscache.Items(i).IndexOf("²²")
                     Dim lastIndex As Integer = hiscache.Items(i).LastIndexOf("²²") + 2
                     Dim secIndex As Integer = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
-                    url = hiscache.Items(i).Substring(0, firstIndex)
-                    title = hiscache.Items(i).Substring(lastIndex)
-                    date0 = hiscache.Items(i).Remove(0, firstIndex + 2)
-                    date0 = date0.Remove(date0.LastIndexOf("²²"))
+                    title = hiscache.Items(i).Substring(0, firstIndex)
+                    dt = hiscache.Items(i).Substring(lastIndex)
+                    address = hiscache.Items(i).Remove(0, firstIndex + 2)
+                    address = address.Remove(address.LastIndexOf("²²"))
                     ' These variables are declared inside the loop, so each queued lambda keeps
                     ' its own iteration's values.
-                    DataGridView1.BeginInvoke(Sub() DataGridView1.Rows.Add(url, date0, title))
-                    urlTextBox.BeginInvoke(Sub() urlTextBox.AutoCompleteCustomSource.Add(url))
+                    DataGridView1.BeginInvoke(Sub() DataGridView1.Rows.Add(title, address, dt))
+                    urlTextBox.BeginInvoke(Sub() urlTextBox.AutoCompleteCustomSource.Add(title))
                 Next
             End If
         Catch ex As Exception
