@@ -8,31 +8,32 @@ Partial Public Class summary
     Friend WithEvents DataGridView2 As DataGridView
     Friend WithEvents DataGridView4 As DataGridView
 
-    ' The entry the loaders are at; SubT/HPT, SubTs/HPTs and SubTN/HPTN put it into the lists.
-    Private URLSubstring, TitleSubstring, substringstep As String
+    ' The entry the loaders are at; a note's text goes in AddressSubstring. The add...row and
+    ' add...suggestion subs below put it into the grids and the search boxes' suggestions.
+    Private TitleSubstring, AddressSubstring, DateSubstring As String
 
-    Private Sub SubT()
-        DataGridView1.Rows.Add(URLSubstring, TitleSubstring, substringstep)
+    Private Sub addhistoryrow()
+        DataGridView1.Rows.Add(TitleSubstring, AddressSubstring, DateSubstring)
     End Sub
 
-    Private Sub HPT()
-        urlTextBox.AutoCompleteCustomSource.Add(URLSubstring)
+    Private Sub addhistorysuggestion()
+        urlTextBox.AutoCompleteCustomSource.Add(TitleSubstring)
     End Sub
 
-    Private Sub SubTs()
-        DataGridView2.Rows.Add(URLSubstring, TitleSubstring)
+    Private Sub addbookmarkrow()
+        DataGridView2.Rows.Add(TitleSubstring, AddressSubstring)
     End Sub
 
-    Private Sub HPTs()
-        TextBox1.AutoCompleteCustomSource.Add(URLSubstring)
+    Private Sub addbookmarksuggestion()
+        TextBox1.AutoCompleteCustomSource.Add(TitleSubstring)
     End Sub
 
-    Private Sub SubTN()
-        DataGridView4.Rows.Add(URLSubstring, TitleSubstring)
+    Private Sub addnoterow()
+        DataGridView4.Rows.Add(TitleSubstring, AddressSubstring)
     End Sub
 
-    Private Sub HPTN()
-        TextBox3.AutoCompleteCustomSource.Add(URLSubstring)
+    Private Sub addnotesuggestion()
+        TextBox3.AutoCompleteCustomSource.Add(TitleSubstring)
     End Sub
 
     Private Sub historyloader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles historyloader.DoWork
@@ -46,35 +47,36 @@ Partial Public Class summary
                 ' fewer, the Else branch walks every entry.
                 If hiscache.Items.Count > 100 Then
                     For i As Integer = hiscache.Items.Count - 1 To hiscache.Items.Count - 100 Step -1
-                        ' An entry is split on "²²". For "a²²b²²c", spliter1 is 1 and the URL is
-                        ' "a". substringcount is 4 + 2 = 6, so substringstep is "c". Removing the
+                        ' An entry is split on "²²". For "a²²b²²c", spliter1 is 1 and the title is
+                        ' "a". substringcount is 4 + 2 = 6, so DateSubstring is "c". Removing the
                         ' first 3 characters gives "b²²c", and cutting at the last "²²" leaves the
-                        ' title "b". An entry without "²²" gives -1 here and Substring throws,
+                        ' address "b". An entry without "²²" gives -1 here and Substring throws,
                         ' which ends the loop through the Catch below.
                         spliter1 = hiscache.Items(i).IndexOf("²²")
                         substringcount = hiscache.Items(i).LastIndexOf("²²") + 2
                         startindex = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
-                        URLSubstring = hiscache.Items(i).Substring(0, spliter1)
-                        substringstep = hiscache.Items(i).Substring(substringcount)
-                        TitleSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
-                        TitleSubstring = TitleSubstring.Remove(TitleSubstring.LastIndexOf("²²"))
+                        TitleSubstring = hiscache.Items(i).Substring(0, spliter1)
+                        DateSubstring = hiscache.Items(i).Substring(substringcount)
+                        AddressSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
+                        AddressSubstring = AddressSubstring.Remove(AddressSubstring.LastIndexOf("²²"))
                         ' DoWork runs off the UI thread, so grid and textbox changes run on the UI
-                        ' thread with Invoke. Invoke waits for them, so SubT and HPT read this
-                        ' entry's fields before the next entry overwrites them.
-                        DataGridView1.Invoke(New System.Action(AddressOf SubT))
-                        urlTextBox.Invoke(New System.Action(AddressOf HPT))
+                        ' thread with Invoke. Invoke waits for them, so addhistoryrow and
+                        ' addhistorysuggestion read this entry's fields before the next entry
+                        ' overwrites them.
+                        DataGridView1.Invoke(New System.Action(AddressOf addhistoryrow))
+                        urlTextBox.Invoke(New System.Action(AddressOf addhistorysuggestion))
                     Next
                 Else
                     For i As Integer = hiscache.Items.Count - 1 To 0 Step -1
                         spliter1 = hiscache.Items(i).IndexOf("²²")
                         substringcount = hiscache.Items(i).LastIndexOf("²²") + 2
                         startindex = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
-                        URLSubstring = hiscache.Items(i).Substring(0, spliter1)
-                        substringstep = hiscache.Items(i).Substring(substringcount)
-                        TitleSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
-                        TitleSubstring = TitleSubstring.Remove(TitleSubstring.LastIndexOf("²²"))
-                        DataGridView1.Invoke(New System.Action(AddressOf SubT))
-                        urlTextBox.Invoke(New System.Action(AddressOf HPT))
+                        TitleSubstring = hiscache.Items(i).Substring(0, spliter1)
+                        DateSubstring = hiscache.Items(i).Substring(substringcount)
+                        AddressSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
+                        AddressSubstring = AddressSubstring.Remove(AddressSubstring.LastIndexOf("²²"))
+                        DataGridView1.Invoke(New System.Action(AddressOf addhistoryrow))
+                        urlTextBox.Invoke(New System.Action(AddressOf addhistorysuggestion))
                     Next
                 End If
             End If
@@ -110,10 +112,10 @@ Partial Public Class summary
                     Dim spliter1, substringcount As Integer
                     spliter1 = r.IndexOf("²²")
                     substringcount = r.LastIndexOf("²²") + 2
-                    URLSubstring = r.Substring(0, spliter1)
-                    TitleSubstring = r.Substring(substringcount)
-                    DataGridView2.Invoke(New System.Action(AddressOf SubTs))
-                    TextBox1.Invoke(New System.Action(AddressOf HPTs))
+                    TitleSubstring = r.Substring(0, spliter1)
+                    AddressSubstring = r.Substring(substringcount)
+                    DataGridView2.Invoke(New System.Action(AddressOf addbookmarkrow))
+                    TextBox1.Invoke(New System.Action(AddressOf addbookmarksuggestion))
                 Next
 
             End If
@@ -148,10 +150,10 @@ Partial Public Class summary
                     ' text after the last "²²".
                     spliter1 = n.IndexOf("²²")
                     substringcount = n.LastIndexOf("²²") + 2
-                    URLSubstring = n.Substring(0, spliter1)
-                    TitleSubstring = n.Substring(substringcount)
-                    DataGridView4.Invoke(New System.Action(AddressOf SubTN))
-                    TextBox3.Invoke(New System.Action(AddressOf HPTN))
+                    TitleSubstring = n.Substring(0, spliter1)
+                    AddressSubstring = n.Substring(substringcount)
+                    DataGridView4.Invoke(New System.Action(AddressOf addnoterow))
+                    TextBox3.Invoke(New System.Action(AddressOf addnotesuggestion))
                 Next
             End If
 
