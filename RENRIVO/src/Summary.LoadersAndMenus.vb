@@ -429,17 +429,17 @@ Partial Public Class summary
     ''' read-only.
     ''' </summary>
     Private Sub DataGridView4_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView4.CellContentDoubleClick
-        Dim fn As New addnote
-        fn.urlTextBox.ReadOnly = True
-        fn.RichTextBox1.ReadOnly = True
-        fn.urlTextBox.Text = DataGridView4.Rows(e.RowIndex).Cells(0).Value
-        fn.RichTextBox1.Text = DataGridView4.Rows(e.RowIndex).Cells(1).Value
-        fn.MaximizeBox = True
-        fn.Text = "Note on " & DataGridView4.Rows(e.RowIndex).Cells(0).Value
-        fn.Button1.Text = "Close"
-        fn.Button2.Hide()
-        fn.clear.Hide()
-        fn.Show()
+        Dim noteWindow As New addnote
+        noteWindow.urlTextBox.ReadOnly = True
+        noteWindow.RichTextBox1.ReadOnly = True
+        noteWindow.urlTextBox.Text = DataGridView4.Rows(e.RowIndex).Cells(0).Value
+        noteWindow.RichTextBox1.Text = DataGridView4.Rows(e.RowIndex).Cells(1).Value
+        noteWindow.MaximizeBox = True
+        noteWindow.Text = "Note on " & DataGridView4.Rows(e.RowIndex).Cells(0).Value
+        noteWindow.Button1.Text = "Close"
+        noteWindow.Button2.Hide()
+        noteWindow.clear.Hide()
+        noteWindow.Show()
 
     End Sub
 
