@@ -258,11 +258,11 @@ Partial Public Class summary
     Private Sub ClearHistoryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearHistoryToolStripMenuItem.Click
 
         Try
-            Dim save As New XmlWriterSettings()
-            save.Indent = True
-            Dim write As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST", save)
+            Dim settings As New XmlWriterSettings()
+            settings.Indent = True
+            Dim writer As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath + "\" + "appdata.YHIST", settings)
 
-            With write
+            With writer
 
 
                 .WriteStartDocument()
@@ -297,11 +297,11 @@ Partial Public Class summary
         downcache.Items.Clear()
 
         Try
-            Dim save As New XmlWriterSettings()
-            save.Indent = True
-            Dim write As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN", save)
+            Dim settings As New XmlWriterSettings()
+            settings.Indent = True
+            Dim writer As XmlWriter = XmlWriter.Create(stp.WebSessionProvider1.DataPath + "\" + "appdata.YDOWN", settings)
 
-            With write
+            With writer
                 .WriteStartDocument()
                 .WriteComment("DORRODEX Weblink Software Engine Rapid 9")
                 .WriteStartElement("User_Download_Backup")
