@@ -40,7 +40,6 @@ Partial Public Class summary
         Try
             If hiscache.Items.Count <> 0 Then
                 Dim spliter1, substringcount, startindex As Integer
-                Dim itemcount As Integer = hiscache.Items.Count
 
                 ' Only the newest 100 entries are shown, walking back from the end of the cache.
                 ' With 250 entries, the loop covers indices 249 down to 150. With exactly 100 or

@@ -60,7 +60,6 @@ Partial Public Class summary
     Private Sub fullhisloader_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles fullhisloader.DoWork
         Try
             If Not hiscache.Items.Count = 0 Then
-                Dim tot As Integer = hiscache.Items.Count
                 ' Walks from the last cache item to the first, so the grid shows the cache in
                 ' reverse order.
                 For i = hiscache.Items.Count - 1 To 0 Step -1
