@@ -390,7 +390,7 @@ Partial Public Class summary
         If exportsaver.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The third argument False overwrites an existing file. The text is cell 0, a blank
             ' line, then cell 1.
-            My.Computer.FileSystem.WriteAllText(exportsaver.FileName.ToString, DataGridView4.SelectedRows(0).Cells(0).Value & vbNewLine & vbNewLine & DataGridView4.SelectedRows(0).Cells(1).Value, False)
+            My.Computer.FileSystem.WriteAllText(exportsaver.FileName, DataGridView4.SelectedRows(0).Cells(0).Value & vbNewLine & vbNewLine & DataGridView4.SelectedRows(0).Cells(1).Value, False)
             MsgBox("Export Successfull", MsgBoxStyle.Information)
         Else
             MsgBox("Export was cancelled by the User itself!", MsgBoxStyle.Information)
