@@ -95,9 +95,9 @@ Public Class stp
             Catch ex As Exception
             End Try
         End If
-        ceatefilltable()
+        createautofilltable()
     End Sub
-    Private Sub ceatefilltable()
+    Private Sub createautofilltable()
         If My.Settings.af Is Nothing Then
             My.Settings.af = New DataTable
             My.Settings.af.TableName = "Autofill"
@@ -352,7 +352,7 @@ Public Class stp
             ni.Show()
         End If
     End Sub
-    Private Sub generateesdownloassfile()
+    Private Sub generatedownloadsfile()
         Try
             Dim config As New XmlWriterSettings()
             config.Indent = True
@@ -524,7 +524,7 @@ Public Class stp
             generatehistoryfile()
         End If
         If My.Computer.FileSystem.FileExists(WebSessionProvider1.DataPath & "\appdata.YDOWN") = False Then
-            generateesdownloassfile()
+            generatedownloadsfile()
         End If
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
