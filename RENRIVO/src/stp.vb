@@ -426,8 +426,7 @@ Public Class stp
     Friend Sub writedownload(url As String)
         Try
             Dim userdata As XDocument = XDocument.Load(WebSessionProvider1.DataPath & "\appdata.YDOWN")
-            Dim neww = New XElement("URL", url)
-            userdata.Element("User_Download_Backup").Add(neww)
+            userdata.Element("User_Download_Backup").Add(New XElement("URL", url))
             userdata.Save(WebSessionProvider1.DataPath & "\appdata.YDOWN")
         Catch ex As Exception
             Try
