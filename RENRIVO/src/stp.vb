@@ -9,7 +9,7 @@ Imports System.Xml.Linq
 Public Class stp
     Dim webstringer As WebClient = New WebClient
     Dim downloadedversion As String = 0
-    Dim downl As String = Nothing
+    Dim updatelink As String = Nothing
     Dim downdesc As String = Nothing
     Dim updateavailable As Boolean = False
     Friend issyncing As Boolean = False
@@ -537,9 +537,9 @@ Public Class stp
         Else
             If downloadedversion > currentversion Then
                 updatenotif.TextBox1.Text = vbNewLine & downdesc
-                updatenotif.link = downl
+                updatenotif.link = updatelink
                 If updatenotif.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    start(downl)
+                    start(updatelink)
                 End If
             End If
         End If
@@ -547,7 +547,7 @@ Public Class stp
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             downloadedversion = webstringer.DownloadString(My.Settings.updateserver & "updateversion.txt")
-            downl = webstringer.DownloadString(My.Settings.updateserver & "updateurl.txt")
+            updatelink = webstringer.DownloadString(My.Settings.updateserver & "updateurl.txt")
             downdesc = webstringer.DownloadString(My.Settings.updateserver & "updateinfo.txt")
         Catch ex As Exception
             downloadedversion = ""
@@ -604,7 +604,7 @@ Public Class stp
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
         Try
             downloadedversion = webstringer.DownloadString(My.Settings.updateserver & "updateversion.txt")
-            downl = webstringer.DownloadString(My.Settings.updateserver & "updateurl.txt")
+            updatelink = webstringer.DownloadString(My.Settings.updateserver & "updateurl.txt")
             downdesc = webstringer.DownloadString(My.Settings.updateserver & "updateinfo.txt")
         Catch ex As Exception
             downloadedversion = "N/A"
@@ -619,7 +619,7 @@ Public Class stp
             Else
                 If downloadedversion > currentversion Then
                     updatenotif.TextBox1.Text = vbNewLine & downdesc
-                    about.updatelink = downl
+                    about.updatelink = updatelink
                     about.update = True
                     about.Label4.Cursor = Cursors.Hand
                     about.PictureBox2.Image = My.Resources.Resources.Information_icon
