@@ -471,7 +471,7 @@ Public Class stp
         mydl.filepath = e.Info.SavePath
         downloadmanager.Panel2.Controls.Add(mydl)
         downloadmanager.Show()
-        writedownload(e.Info.FileName.ToString & "²²" & e.Info.Url.ToString & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)
+        writedownload(e.Info.FileName & "²²" & e.Info.Url.ToString & "²²" & My.Computer.Clock.LocalTime.ToShortTimeString & " on " & My.Computer.Clock.LocalTime.ToShortDateString)
         My.Settings.Save()
 
     End Sub
