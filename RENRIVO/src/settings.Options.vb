@@ -190,17 +190,17 @@ Partial Public Class settings
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim nse As String = InputBox("Search Engine Name", "New Search Engine", "N/A")
+        Dim enginename As String = InputBox("Search Engine Name", "New Search Engine", "N/A")
         ' "N/A" is the prefilled default, and InputBox returns "" on Cancel. Either value stops
         ' the entry.
-        If nse <> "N/A" And nse <> "" Then
-            Dim nses As String = InputBox(nse & "'s search string (with ?)", "Search String", "N/A")
-            If nses <> "N/A" And nses <> "" Then
+        If enginename <> "N/A" And enginename <> "" Then
+            Dim searchstring As String = InputBox(enginename & "'s search string (with ?)", "Search String", "N/A")
+            If searchstring <> "N/A" And searchstring <> "" Then
                 ' The names and search strings are kept as two parallel collections matched by
                 ' position. Button4 relies on both receiving exactly one entry here, in the same
                 ' order.
-                My.Settings.searchprovidordb.Add(nse)
-                My.Settings.searchenginestringcollection.Add(nses)
+                My.Settings.searchprovidordb.Add(enginename)
+                My.Settings.searchenginestringcollection.Add(searchstring)
                 MsgBox("Search Engine saved!", MsgBoxStyle.Information)
             End If
         End If
@@ -447,20 +447,20 @@ Partial Public Class settings
     Private Sub LinkLabel1_LinkClicked_1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         ' The current index is kept so that a cancelled dialog puts the combo box back where it
         ' was.
-        Dim cise As Integer = My.Settings.proxyconfig
-        Dim psf As New proxysettings
-        If psf.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Dim previousindex As Integer = My.Settings.proxyconfig
+        Dim proxydialog As New proxysettings
+        If proxydialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Index 2 is the manual proxy entry. ComboBox1_SelectedIndexChanged shows the proxy
             ' link and Button9 only for this index.
             My.Settings.proxyconfig = 2
             ' Stored as host and port joined by a colon, for example "host:8080".
-            My.Settings.proxyurl = psf.TextBox1.Text & ":" & psf.NumericUpDown1.Value.ToString
+            My.Settings.proxyurl = proxydialog.TextBox1.Text & ":" & proxydialog.NumericUpDown1.Value.ToString
             My.Settings.Save()
             MsgBox("Proxified, The browser will now reboot to run with this proxy settings!", MsgBoxStyle.Information)
             Process.Start(IO.Path.Combine(Application.StartupPath, "reweb.exe"), "DORRODEX-APP-DIAG-SERVICESETTINGS-CHANGE")
             End
         Else
-            ComboBox1.SelectedIndex = cise
+            ComboBox1.SelectedIndex = previousindex
 
         End If
     End Sub
