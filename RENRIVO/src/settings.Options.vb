@@ -475,7 +475,7 @@ Partial Public Class settings
         End If
         ' The index is saved on every change, including the one raised by Load when it sets
         ' SelectedIndex.
-        My.Settings.proxyconfig = ComboBox1.SelectedIndex.ToString
+        My.Settings.proxyconfig = ComboBox1.SelectedIndex
         My.Settings.Save()
     End Sub
 
