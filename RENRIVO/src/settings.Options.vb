@@ -304,7 +304,6 @@ Partial Public Class settings
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If MessageBox.Show("Are you sure you want to clear the entire cache, this will erase all the data associated with websites?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
-            Dim myProcess As Process = Nothing
             Dim myProcessStartInfo As New ProcessStartInfo()
             myProcessStartInfo.FileName = IO.Path.Combine(Application.StartupPath, "reweb.exe")
             ' The "runas" verb is honoured only when UseShellExecute is True, as set below. It
@@ -316,7 +315,7 @@ Partial Public Class settings
             ' The message is shown before Process.Start because End follows straight after and
             ' would close the application before the user could see it.
             MsgBox("Application will now exit for clearing the cache!", MsgBoxStyle.Information)
-            myProcess = System.Diagnostics.Process.Start(myProcessStartInfo)
+            System.Diagnostics.Process.Start(myProcessStartInfo)
             End
         Else
 
@@ -325,7 +324,6 @@ Partial Public Class settings
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         If MessageBox.Show("Are you sure you want to clear the entire cookies, this will erase all the data like your facebook, twitter logins, website specific cookies etc?", "DORRODEX Weblink", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
-            Dim myProcess As Process = Nothing
             Dim myProcessStartInfo As New ProcessStartInfo()
             myProcessStartInfo.FileName = IO.Path.Combine(Application.StartupPath, "reweb.exe")
             myProcessStartInfo.Verb = "runas"
@@ -334,7 +332,7 @@ Partial Public Class settings
             myProcessStartInfo.WindowStyle = ProcessWindowStyle.Normal
             myProcessStartInfo.UseShellExecute = True
             MsgBox("Application will now exit for clearing the cache!", MsgBoxStyle.Information)
-            myProcess = System.Diagnostics.Process.Start(myProcessStartInfo)
+            System.Diagnostics.Process.Start(myProcessStartInfo)
             End
         Else
 
