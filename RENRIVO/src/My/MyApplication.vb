@@ -151,7 +151,7 @@ Namespace My
 
         Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
 
-            errorlog.DataGridView1.Rows.Add("Unhandeled Exception", e.Exception.Message.ToString)
+            errorlog.DataGridView1.Rows.Add("Unhandeled Exception", e.Exception.Message)
 
         End Sub
     End Class
