@@ -37,23 +37,23 @@ Namespace My
 
                     If e.CommandLine.Count > 0 Then ' this will look for any arguments given to the running app or to be given to the next instance that will open newly.
 
-                        For Each Str As String In e.CommandLine
+                        For Each arg As String In e.CommandLine
 
                             ' Exit Sub ends the whole handler, so any arguments after STARTUP are
                             ' ignored.
-                            If Str = "STARTUP" Then Exit Sub
+                            If arg = "STARTUP" Then Exit Sub
 
                             ' The edit prefix does not start with this prefix, so the order of
                             ' these two checks does not matter.
-                            If Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var=") Then
-                                Dim SessionParam As String = Str.Remove(0, 51)
+                            If arg.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var=") Then
+                                Dim SessionParam As String = arg.Remove(0, 51)
                                 stp.start(SessionParam, True)
-                            ElseIf Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var=") Then
-                                Dim SessionParam As String = Str.Remove(0, 61)
+                            ElseIf arg.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var=") Then
+                                Dim SessionParam As String = arg.Remove(0, 61)
                                 stp.editableapp(SessionParam)
                             Else
                                 ' Any argument without a known prefix is passed on as it is.
-                                stp.start(Str)
+                                stp.start(arg)
                             End If
 
                         Next
@@ -94,18 +94,18 @@ Namespace My
 
                 If e.CommandLine.Count > 0 Then ' this will look for any arguments given to the running app or to be given to the next instance that will open newly.
 
-                    For Each Str As String In e.CommandLine
+                    For Each arg As String In e.CommandLine
 
-                        If Str = "STARTUP" Then Exit Sub
+                        If arg = "STARTUP" Then Exit Sub
 
-                        If Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var=") Then
-                            Dim SessionParam As String = Str.Remove(0, 51)
+                        If arg.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&var=") Then
+                            Dim SessionParam As String = arg.Remove(0, 51)
                             stp.start(SessionParam, True)
-                        ElseIf Str.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var=") Then
-                            Dim SessionParam As String = Str.Remove(0, 61)
+                        ElseIf arg.StartsWith("RENRIVO<APPVERSION_RC1><BROWSERAPP><ENGINE_R9>&edit=true&var=") Then
+                            Dim SessionParam As String = arg.Remove(0, 61)
                             stp.editableapp(SessionParam)
                         Else
-                            stp.start(Str)
+                            stp.start(arg)
                         End If
 
                     Next
