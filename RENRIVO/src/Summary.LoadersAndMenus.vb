@@ -39,7 +39,7 @@ Partial Public Class summary
     Private Sub historyloader_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles historyloader.DoWork
         Try
             If hiscache.Items.Count <> 0 Then
-                Dim spliter1, substringcount, startindex As Integer
+                Dim spliter1, lastpartindex, startindex As Integer
 
                 ' Only the newest 100 entries are shown, walking back from the end of the cache.
                 ' With 250 entries, the loop covers indices 249 down to 150. With exactly 100 or
@@ -47,15 +47,15 @@ Partial Public Class summary
                 If hiscache.Items.Count > 100 Then
                     For i As Integer = hiscache.Items.Count - 1 To hiscache.Items.Count - 100 Step -1
                         ' An entry is split on "²²". For "a²²b²²c", spliter1 is 1 and the title is
-                        ' "a". substringcount is 4 + 2 = 6, so DateSubstring is "c". Removing the
+                        ' "a". lastpartindex is 4 + 2 = 6, so DateSubstring is "c". Removing the
                         ' first 3 characters gives "b²²c", and cutting at the last "²²" leaves the
                         ' address "b". An entry without "²²" gives -1 here and Substring throws,
                         ' which ends the loop through the Catch below.
                         spliter1 = hiscache.Items(i).IndexOf("²²")
-                        substringcount = hiscache.Items(i).LastIndexOf("²²") + 2
+                        lastpartindex = hiscache.Items(i).LastIndexOf("²²") + 2
                         startindex = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
                         TitleSubstring = hiscache.Items(i).Substring(0, spliter1)
-                        DateSubstring = hiscache.Items(i).Substring(substringcount)
+                        DateSubstring = hiscache.Items(i).Substring(lastpartindex)
                         AddressSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
                         AddressSubstring = AddressSubstring.Remove(AddressSubstring.LastIndexOf("²²"))
                         ' DoWork runs off the UI thread, so grid and textbox changes run on the UI
@@ -68,10 +68,10 @@ Partial Public Class summary
                 Else
                     For i As Integer = hiscache.Items.Count - 1 To 0 Step -1
                         spliter1 = hiscache.Items(i).IndexOf("²²")
-                        substringcount = hiscache.Items(i).LastIndexOf("²²") + 2
+                        lastpartindex = hiscache.Items(i).LastIndexOf("²²") + 2
                         startindex = hiscache.Items(i).IndexOf("²²", hiscache.Items(i).IndexOf("²²", 3)) + 2
                         TitleSubstring = hiscache.Items(i).Substring(0, spliter1)
-                        DateSubstring = hiscache.Items(i).Substring(substringcount)
+                        DateSubstring = hiscache.Items(i).Substring(lastpartindex)
                         AddressSubstring = hiscache.Items(i).Remove(0, spliter1 + 2)
                         AddressSubstring = AddressSubstring.Remove(AddressSubstring.LastIndexOf("²²"))
                         DataGridView1.Invoke(New System.Action(AddressOf addhistoryrow))
@@ -108,11 +108,11 @@ Partial Public Class summary
                 ' the text before the first "²²" goes to cell 0 and the text after the last "²²"
                 ' to cell 1, the address that visiting opens.
                 For Each r As String In My.Settings.bkmcollection
-                    Dim spliter1, substringcount As Integer
+                    Dim spliter1, lastpartindex As Integer
                     spliter1 = r.IndexOf("²²")
-                    substringcount = r.LastIndexOf("²²") + 2
+                    lastpartindex = r.LastIndexOf("²²") + 2
                     TitleSubstring = r.Substring(0, spliter1)
-                    AddressSubstring = r.Substring(substringcount)
+                    AddressSubstring = r.Substring(lastpartindex)
                     DataGridView2.Invoke(New System.Action(AddressOf addbookmarkrow))
                     TextBox1.Invoke(New System.Action(AddressOf addbookmarksuggestion))
                 Next
@@ -144,13 +144,13 @@ Partial Public Class summary
             If My.Settings.notes.Count <> 0 Then
                 For Each n As String In My.Settings.notes
 
-                    Dim spliter1, substringcount As Integer
+                    Dim spliter1, lastpartindex As Integer
                     ' Notes use the same split as bookmarks: cell text before the first "²²", note
                     ' text after the last "²²".
                     spliter1 = n.IndexOf("²²")
-                    substringcount = n.LastIndexOf("²²") + 2
+                    lastpartindex = n.LastIndexOf("²²") + 2
                     TitleSubstring = n.Substring(0, spliter1)
-                    AddressSubstring = n.Substring(substringcount)
+                    AddressSubstring = n.Substring(lastpartindex)
                     DataGridView4.Invoke(New System.Action(AddressOf addnoterow))
                     TextBox3.Invoke(New System.Action(AddressOf addnotesuggestion))
                 Next
