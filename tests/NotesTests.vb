@@ -8,7 +8,7 @@ Public Class NotesTests
         RENRIVO.My.Settings.notes.Clear()
         Dim n As New addnote
         n.Show()
-        n.urlTextBox.Text = "Page title"
+        n.titleTextBox.Text = "Page title"
         n.RichTextBox1.Text = "the selected text"
         n.Button1.PerformClick()
         Assert.Equal({"Page title²²the selected text"}, RENRIVO.My.Settings.notes.Cast(Of String)().ToArray())
@@ -29,9 +29,9 @@ Public Class NotesTests
         RENRIVO.My.Settings.notes.Clear()
         Dim n As New addnote
         n.Show()
-        n.urlTextBox.ReadOnly = True
+        n.titleTextBox.ReadOnly = True
         n.RichTextBox1.ReadOnly = True
-        n.urlTextBox.Text = "Page title"
+        n.titleTextBox.Text = "Page title"
         n.RichTextBox1.Text = "kept text"
         n.Button1.PerformClick()
         Assert.Empty(RENRIVO.My.Settings.notes)

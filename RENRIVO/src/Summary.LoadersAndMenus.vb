@@ -429,9 +429,9 @@ Partial Public Class summary
     ''' </summary>
     Private Sub DataGridView4_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView4.CellContentDoubleClick
         Dim noteWindow As New addnote
-        noteWindow.urlTextBox.ReadOnly = True
+        noteWindow.titleTextBox.ReadOnly = True
         noteWindow.RichTextBox1.ReadOnly = True
-        noteWindow.urlTextBox.Text = DataGridView4.Rows(e.RowIndex).Cells(0).Value
+        noteWindow.titleTextBox.Text = DataGridView4.Rows(e.RowIndex).Cells(0).Value
         noteWindow.RichTextBox1.Text = DataGridView4.Rows(e.RowIndex).Cells(1).Value
         noteWindow.MaximizeBox = True
         noteWindow.Text = "Note on " & DataGridView4.Rows(e.RowIndex).Cells(0).Value

@@ -10,9 +10,9 @@ Partial Public Class summary
         Dim noteWindow As New addnote
         ' The add-note form is reused for viewing, with its fields locked and its extra buttons
         ' hidden.
-        noteWindow.urlTextBox.ReadOnly = True
+        noteWindow.titleTextBox.ReadOnly = True
         noteWindow.RichTextBox1.ReadOnly = True
-        noteWindow.urlTextBox.Text = DataGridView4.SelectedRows(0).Cells(0).Value
+        noteWindow.titleTextBox.Text = DataGridView4.SelectedRows(0).Cells(0).Value
         noteWindow.RichTextBox1.Text = DataGridView4.SelectedRows(0).Cells(1).Value
         noteWindow.MaximizeBox = True
         noteWindow.Text = "Note on " & DataGridView4.SelectedRows(0).Cells(0).Value

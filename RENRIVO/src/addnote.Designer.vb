@@ -20,7 +20,7 @@ Partial Class addnote
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.urlTextBox = New System.Windows.Forms.TextBox()
+        Me.titleTextBox = New System.Windows.Forms.TextBox()
         Me.RichTextBox1 = New System.Windows.Forms.RichTextBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.clear = New System.Windows.Forms.Button()
@@ -39,13 +39,13 @@ Partial Class addnote
         Me.Label1.Text = "Note on:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'urlTextBox
+        'titleTextBox
         '
-        Me.urlTextBox.Dock = System.Windows.Forms.DockStyle.Top
-        Me.urlTextBox.Location = New System.Drawing.Point(0, 24)
-        Me.urlTextBox.Name = "urlTextBox"
-        Me.urlTextBox.Size = New System.Drawing.Size(484, 20)
-        Me.urlTextBox.TabIndex = 1
+        Me.titleTextBox.Dock = System.Windows.Forms.DockStyle.Top
+        Me.titleTextBox.Location = New System.Drawing.Point(0, 24)
+        Me.titleTextBox.Name = "titleTextBox"
+        Me.titleTextBox.Size = New System.Drawing.Size(484, 20)
+        Me.titleTextBox.TabIndex = 1
         '
         'RichTextBox1
         '
@@ -102,7 +102,7 @@ Partial Class addnote
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(484, 361)
         Me.Controls.Add(Me.RichTextBox1)
-        Me.Controls.Add(Me.urlTextBox)
+        Me.Controls.Add(Me.titleTextBox)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Panel1)
         Me.MaximizeBox = False
@@ -118,7 +118,7 @@ Partial Class addnote
 
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents urlTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents titleTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RichTextBox1 As System.Windows.Forms.RichTextBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents clear As System.Windows.Forms.Button

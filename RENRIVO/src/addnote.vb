@@ -4,7 +4,7 @@ Public Class addnote
     ' notespreview split. Opened from the summary to show a note, the fields are read-only and
     ' the button only closes.
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        If urlTextBox.ReadOnly Then
+        If titleTextBox.ReadOnly Then
             Me.Close()
             Return
         End If
@@ -12,7 +12,7 @@ Public Class addnote
             MsgBox("Please write something to keep in the note!", MsgBoxStyle.Exclamation)
             Return
         End If
-        My.Settings.notes.Add(urlTextBox.Text & "²²" & RichTextBox1.Text)
+        My.Settings.notes.Add(titleTextBox.Text & "²²" & RichTextBox1.Text)
         My.Settings.Save()
         Me.DialogResult = DialogResult.OK
         Me.Close()

@@ -46,7 +46,7 @@ Partial Public Class newinstance
 
     Private Sub MakeANoteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MakeANoteToolStripMenuItem.Click
         Dim nt As New addnote
-        nt.urlTextBox.Text = WebControl1.Title
+        nt.titleTextBox.Text = WebControl1.Title
         nt.RichTextBox1.Text = WebControl1.Selection.Text
         nt.Button2.TabIndex = 0
         nt.ShowDialog()
