@@ -11,7 +11,7 @@ Partial Class newinstance
         Dim WebPreferences1 As Awesomium.Core.WebPreferences = New Awesomium.Core.WebPreferences(True)
         Me.CopyElementHTMLToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.textlinkmenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.OpenLinkInnewinstanceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenLinkInNewTabToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CopyURLToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
         Me.SaveSelectedURLAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -60,7 +60,7 @@ Partial Class newinstance
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator15 = New System.Windows.Forms.ToolStripSeparator()
-        Me.OpenImageLinkInnewinstanceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenImageLinkInNewTabToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SaveLinkAsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CopyLinklocationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.imagemenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -88,7 +88,7 @@ Partial Class newinstance
         Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator()
         Me.SelectAllToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.imagelinkmenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.OpenImageInnewinstanceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenImageInNewTabToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CopyImageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
         Me.LinkLabel2 = New System.Windows.Forms.LinkLabel()
@@ -249,14 +249,14 @@ Partial Class newinstance
         Me.CopyElementHTMLToolStripMenuItem.Text = "Copy &Element HTML"
         'textlinkmenu
         Me.textlinkmenu.BackColor = System.Drawing.Color.White
-        Me.textlinkmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenLinkInnewinstanceToolStripMenuItem, Me.CopyURLToolStripMenuItem1, Me.ToolStripSeparator9, Me.SaveSelectedURLAsToolStripMenuItem, Me.ViewsourceOfToolStripMenuItem})
+        Me.textlinkmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenLinkInNewTabToolStripMenuItem, Me.CopyURLToolStripMenuItem1, Me.ToolStripSeparator9, Me.SaveSelectedURLAsToolStripMenuItem, Me.ViewsourceOfToolStripMenuItem})
         Me.textlinkmenu.Name = "textlinkmenu"
         Me.textlinkmenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.textlinkmenu.Size = New System.Drawing.Size(184, 98)
-        'OpenLinkInnewinstanceToolStripMenuItem
-        Me.OpenLinkInnewinstanceToolStripMenuItem.Name = "OpenLinkInnewinstanceToolStripMenuItem"
-        Me.OpenLinkInnewinstanceToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
-        Me.OpenLinkInnewinstanceToolStripMenuItem.Text = "Open link in &new tab"
+        'OpenLinkInNewTabToolStripMenuItem
+        Me.OpenLinkInNewTabToolStripMenuItem.Name = "OpenLinkInNewTabToolStripMenuItem"
+        Me.OpenLinkInNewTabToolStripMenuItem.Size = New System.Drawing.Size(183, 22)
+        Me.OpenLinkInNewTabToolStripMenuItem.Text = "Open link in &new tab"
         'CopyURLToolStripMenuItem1
         Me.CopyURLToolStripMenuItem1.Name = "CopyURLToolStripMenuItem1"
         Me.CopyURLToolStripMenuItem1.Size = New System.Drawing.Size(183, 22)
@@ -462,10 +462,10 @@ Partial Class newinstance
         'ToolStripSeparator15
         Me.ToolStripSeparator15.Name = "ToolStripSeparator15"
         Me.ToolStripSeparator15.Size = New System.Drawing.Size(199, 6)
-        'OpenImageLinkInnewinstanceToolStripMenuItem
-        Me.OpenImageLinkInnewinstanceToolStripMenuItem.Name = "OpenImageLinkInnewinstanceToolStripMenuItem"
-        Me.OpenImageLinkInnewinstanceToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
-        Me.OpenImageLinkInnewinstanceToolStripMenuItem.Text = "Open &link in new tab"
+        'OpenImageLinkInNewTabToolStripMenuItem
+        Me.OpenImageLinkInNewTabToolStripMenuItem.Name = "OpenImageLinkInNewTabToolStripMenuItem"
+        Me.OpenImageLinkInNewTabToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.OpenImageLinkInNewTabToolStripMenuItem.Text = "Open &link in new tab"
         'SaveLinkAsToolStripMenuItem
         Me.SaveLinkAsToolStripMenuItem.Name = "SaveLinkAsToolStripMenuItem"
         Me.SaveLinkAsToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
@@ -572,14 +572,14 @@ Partial Class newinstance
         Me.SelectAllToolStripMenuItem1.Text = "Select &All"
         'imagelinkmenu
         Me.imagelinkmenu.BackColor = System.Drawing.Color.White
-        Me.imagelinkmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenImageInnewinstanceToolStripMenuItem, Me.CopyImageToolStripMenuItem, Me.CopyImageAddressToolStripMenuItem, Me.SaveImageAsToolStripMenuItem, Me.ToolStripSeparator15, Me.OpenImageLinkInnewinstanceToolStripMenuItem, Me.SaveLinkAsToolStripMenuItem, Me.CopyLinklocationToolStripMenuItem})
+        Me.imagelinkmenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenImageInNewTabToolStripMenuItem, Me.CopyImageToolStripMenuItem, Me.CopyImageAddressToolStripMenuItem, Me.SaveImageAsToolStripMenuItem, Me.ToolStripSeparator15, Me.OpenImageLinkInNewTabToolStripMenuItem, Me.SaveLinkAsToolStripMenuItem, Me.CopyLinklocationToolStripMenuItem})
         Me.imagelinkmenu.Name = "textlinkmenu"
         Me.imagelinkmenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
         Me.imagelinkmenu.Size = New System.Drawing.Size(203, 164)
-        'OpenImageInnewinstanceToolStripMenuItem
-        Me.OpenImageInnewinstanceToolStripMenuItem.Name = "OpenImageInnewinstanceToolStripMenuItem"
-        Me.OpenImageInnewinstanceToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
-        Me.OpenImageInnewinstanceToolStripMenuItem.Text = "Open &Image in New Tab"
+        'OpenImageInNewTabToolStripMenuItem
+        Me.OpenImageInNewTabToolStripMenuItem.Name = "OpenImageInNewTabToolStripMenuItem"
+        Me.OpenImageInNewTabToolStripMenuItem.Size = New System.Drawing.Size(202, 22)
+        Me.OpenImageInNewTabToolStripMenuItem.Text = "Open &Image in New Tab"
         'CopyImageToolStripMenuItem
         Me.CopyImageToolStripMenuItem.Name = "CopyImageToolStripMenuItem"
         Me.CopyImageToolStripMenuItem.Size = New System.Drawing.Size(202, 22)

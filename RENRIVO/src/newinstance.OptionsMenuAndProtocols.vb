@@ -32,11 +32,11 @@ Partial Public Class newinstance
         Clipboard.SetText(mediasourceurl)
     End Sub
 
-    Private Sub OpenImageInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageInnewinstanceToolStripMenuItem.Click
+    Private Sub OpenImageInNewTabToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageInNewTabToolStripMenuItem.Click
         stp.start(mediasourceurl)
     End Sub
 
-    Private Sub OpenImageLinkInnewinstanceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageLinkInnewinstanceToolStripMenuItem.Click
+    Private Sub OpenImageLinkInNewTabToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenImageLinkInNewTabToolStripMenuItem.Click
         stp.start(targetlinkurl.ToString)
     End Sub
 

@@ -486,7 +486,7 @@ Partial Public Class newinstance
 
     End Sub
 
-    Private Sub OpenLinkInnewinstanceToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenLinkInnewinstanceToolStripMenuItem.Click
+    Private Sub OpenLinkInNewTabToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenLinkInNewTabToolStripMenuItem.Click
         Dim noh As Integer
         ' Same prefixing as for view source, but opened without the second argument.
         If selectedurl.StartsWith("http://") OrElse selectedurl.StartsWith("https://") Then

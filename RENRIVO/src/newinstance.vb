@@ -22,7 +22,7 @@ Partial Public Class newinstance
     ''' </summary>
     Friend WithEvents CopyElementHTMLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents textlinkmenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents OpenLinkInnewinstanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenLinkInNewTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyURLToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SaveSelectedURLAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -69,7 +69,7 @@ Partial Public Class newinstance
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents OpenImageLinkInnewinstanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenImageLinkInNewTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveLinkAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyLinklocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents imagemenu As System.Windows.Forms.ContextMenuStrip
@@ -102,7 +102,7 @@ Partial Public Class newinstance
     Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SelectAllToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents imagelinkmenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents OpenImageInnewinstanceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenImageInNewTabToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
