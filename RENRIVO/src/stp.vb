@@ -112,13 +112,13 @@ Public Class stp
     Friend Sub start(url As String, source As Integer)
         If My.Settings.tabbing = True Then
             Dim ni As New newinstance
-            Dim bvf As Integer
+            Dim addprotocol As Integer
             If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                bvf = 1
+                addprotocol = 1
             Else
-                bvf = 0
+                addprotocol = 0
             End If
-            If bvf = 1 Then
+            If addprotocol = 1 Then
                 url = "http://" & url
             End If
             If source = 1 Then
@@ -140,13 +140,13 @@ Public Class stp
             End If
         Else
             Dim ni As New newinstance
-            Dim bvf As Integer
+            Dim addprotocol As Integer
             If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                bvf = 1
+                addprotocol = 1
             Else
-                bvf = 0
+                addprotocol = 0
             End If
-            If bvf = 1 Then
+            If addprotocol = 1 Then
                 url = "http://" & url
             End If
             If source = 1 Then
@@ -165,13 +165,13 @@ Public Class stp
     Friend Sub start(url As String, notif As String)
         If My.Settings.tabbing = True Then
             Dim ni As New newinstance
-            Dim bvf As Integer
+            Dim addprotocol As Integer
             If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                bvf = 1
+                addprotocol = 1
             Else
-                bvf = 0
+                addprotocol = 0
             End If
-            If bvf = 1 Then
+            If addprotocol = 1 Then
                 url = "http://" & url
             End If
             ni.WebControl1.Source = New Uri(url)
@@ -191,13 +191,13 @@ Public Class stp
             End If
         Else
             Dim ni As New newinstance
-            Dim bvf As Integer
+            Dim addprotocol As Integer
             If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                bvf = 1
+                addprotocol = 1
             Else
-                bvf = 0
+                addprotocol = 0
             End If
-            If bvf = 1 Then
+            If addprotocol = 1 Then
                 url = "http://" & url
             End If
             ni.WebControl1.Source = New Uri(url)
@@ -213,13 +213,13 @@ Public Class stp
                 If url.Contains("\") Then
                     url = "file://" & url
                 Else
-                    Dim bvf As Integer
+                    Dim addprotocol As Integer
                     If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                        bvf = 1
+                        addprotocol = 1
                     Else
-                        bvf = 0
+                        addprotocol = 0
                     End If
-                    If bvf = 1 Then
+                    If addprotocol = 1 Then
                         url = "http://" & url
                     End If
                 End If
@@ -238,13 +238,13 @@ Public Class stp
                 End If
             Else
                 Dim ni As New newinstance
-                Dim bvf As Integer
+                Dim addprotocol As Integer
                 If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                    bvf = 1
+                    addprotocol = 1
                 Else
-                    bvf = 0
+                    addprotocol = 0
                 End If
-                If bvf = 1 Then
+                If addprotocol = 1 Then
                     url = "http://" & url
                 End If
                 ni.WebControl1.Source = New Uri(url)
@@ -261,13 +261,13 @@ Public Class stp
         If isapp = False Then
             If My.Settings.tabbing = True Then
                 Dim ni As New newinstance(False, isapp)
-                Dim bvf As Integer
+                Dim addprotocol As Integer
                 If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                    bvf = 1
+                    addprotocol = 1
                 Else
-                    bvf = 0
+                    addprotocol = 0
                 End If
-                If bvf = 1 Then
+                If addprotocol = 1 Then
                     url = "http://" & url
                 End If
                 ni.WebControl1.Source = New Uri(url)
@@ -284,13 +284,13 @@ Public Class stp
 
             Else
                 Dim ni As New newinstance(False, isapp)
-                Dim bvf As Integer
+                Dim addprotocol As Integer
                 If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                    bvf = 1
+                    addprotocol = 1
                 Else
-                    bvf = 0
+                    addprotocol = 0
                 End If
-                If bvf = 1 Then
+                If addprotocol = 1 Then
                     url = "http://" & url
                 End If
                 ni.WebControl1.Source = New Uri(url)
@@ -300,13 +300,13 @@ Public Class stp
             End If
         Else
             Dim ni As New newinstance(False, isapp)
-            Dim bvf As Integer
+            Dim addprotocol As Integer
             If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-                bvf = 1
+                addprotocol = 1
             Else
-                bvf = 0
+                addprotocol = 0
             End If
-            If bvf = 1 Then
+            If addprotocol = 1 Then
                 url = "http://" & url
             End If
             ni.WebControl1.Source = New Uri(url)
@@ -318,13 +318,13 @@ Public Class stp
     End Sub
     Friend Sub editableapp(url As String)
         Dim ni As New newinstance(False, True)
-        Dim bvf As Integer
+        Dim addprotocol As Integer
         If url.StartsWith("http://") = False AndAlso url.StartsWith("https://") = False AndAlso url.StartsWith("ftp://") = False AndAlso url.StartsWith("ftps://") = False AndAlso url.StartsWith("file://") = False AndAlso url.StartsWith("telnet://") = False AndAlso url.StartsWith("update::weblink") = False Then
-            bvf = 1
+            addprotocol = 1
         Else
-            bvf = 0
+            addprotocol = 0
         End If
-        If bvf = 1 Then
+        If addprotocol = 1 Then
             url = "http://" & url
         End If
         ni.WebControl1.Source = New Uri(url)
