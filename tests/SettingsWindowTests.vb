@@ -56,5 +56,17 @@ Public Class SettingsWindowTests
                              f.Close()
                          End Sub)
         Assert.Equal("http://example.com/page", Settings.homepage)
+
+        ' "Use current page" takes the page of the tab that opened the window by weblink://settings/
+        Dim site = TabPages.ServeHome()
+        Dim tab = LocalSite.OpenTab(site & "one", "Page one")
+        TabPages.Go(tab, "weblink://settings/")
+        Dim shown As RENRIVO.settings = Nothing
+        Assert.True(WindowThread.WaitFor(Function()
+                                             shown = Application.OpenForms.OfType(Of RENRIVO.settings).FirstOrDefault()
+                                             Return shown IsNot Nothing
+                                         End Function))
+        WindowThread.Run(Sub() shown.Button2.PerformClick())
+        Assert.Equal(site & "one", Settings.homepage)
     End Sub
 End Class

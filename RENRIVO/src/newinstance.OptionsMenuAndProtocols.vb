@@ -176,8 +176,10 @@ Partial Public Class newinstance
         ElseIf url = "weblink://home/" Then
             WebControl1.GoToHome()
         ElseIf url = "weblink://settings/" Then
+            settings.current = previousurl
             settings.Show()
         ElseIf url = "weblink://privacy/" Then
+            settings.current = previousurl
             settings.TabControl1.SelectedIndex = 1
             settings.Show()
         ElseIf url = "weblink://summary/" Then
@@ -291,6 +293,7 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub ChangeSearchEngineToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeSearchEngineToolStripMenuItem.Click
+        settings.current = previousurl
         settings.TabControl1.SelectedIndex = 0
         settings.searchengine.Focus()
         settings.ShowDialog()
@@ -464,6 +467,7 @@ Partial Public Class newinstance
     End Sub
 
     Private Sub BrowserSettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BrowserSettingsToolStripMenuItem.Click
+        settings.current = previousurl
         settings.Show()
     End Sub
 

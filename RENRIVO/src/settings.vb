@@ -158,9 +158,9 @@ Partial Public Class settings
     Friend WithEvents Label38 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Nothing is already the default for a String field; the explicit initializer just makes it
-    ''' visible. Code reading this field must handle Nothing, not only an empty string, because
-    ''' nothing in this class assigns it.
+    ''' The address of the page shown by the tab that opens this window, which sets it before
+    ''' showing the window. It is Nothing until a tab has loaded a page, so code reading it must
+    ''' handle Nothing, not only an empty string.
     ''' </summary>
     Friend current As String = Nothing
 
