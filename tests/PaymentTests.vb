@@ -54,19 +54,19 @@ Public Class PaymentTests
         Dialogs.Answer({"No"}, Sub() LocalSite.ClickLink(again.LinkLabel2))
         Assert.Equal(1, RENRIVO.My.Settings.paymentaf.Rows.Count)
 
-        ' editing through copypaymentinfo keeps the table readable
+        ' editing through copypaymentinfo keeps the table readable and saves a changed card type
         Dim edit As New copypaymentinfo With {.iseditable = True, .itm = 0}
         edit.upd.Show()
         edit.Show()
-        edit.type.Text = "Visa Card"
+        edit.type.Text = "Master Card"
         edit.pname.Text = "Renamed card"
-        edit.cnum.Text = "4111111111111111" : edit.hname.Text = "A Holder" : edit.mm.Text = "06" : edit.yy.Text = "28" : edit.csv.Text = "321"
+        edit.cnum.Text = "5555555555554444" : edit.hname.Text = "A Holder" : edit.mm.Text = "06" : edit.yy.Text = "28" : edit.csv.Text = "321"
         Dialogs.Answer({"OK"}, Sub() edit.upd.PerformClick())
 
         Dim s As New paymentinfoselecter
         s.Show()
         Assert.Equal("Renamed card", s.DataGridView1.Rows(0).Cells(0).Value)
-        Assert.Equal("Visa Card", s.DataGridView1.Rows(0).Cells(1).Value)
+        Assert.Equal("Master Card", s.DataGridView1.Rows(0).Cells(1).Value)
         ' no passkey: choosing asks nothing and returns the row
         Assert.Equal(0, Dialogs.Answer({}, Sub() s.Button1.PerformClick()))
         Assert.Equal(0, s.selecteditem)

@@ -214,6 +214,7 @@ Public Class copypaymentinfo
 
             My.Settings.paymentaf.Rows(itm).Item(0) = enc(pname.Text)
             My.Settings.paymentaf.Rows(itm).Item(10) = If(password.Text = "", "", CreditCardUtility.MD5(password.Text))
+            My.Settings.paymentaf.Rows(itm).Item(1) = enc(type.Text)
             My.Settings.paymentaf.Rows(itm).Item(2) = enc(cnum.Text)
             My.Settings.paymentaf.Rows(itm).Item(3) = enc(hname.Text)
             My.Settings.paymentaf.Rows(itm).Item(4) = enc(mm.Text & "\" & yy.Text)
