@@ -76,6 +76,24 @@ End Class
 ' Downloads run on the window thread, whose message loop gets the downloader's events as a UI thread does.
 <Collection("windows")>
 Public Class DownloadTests
+   ' A download panel for url, started as newdownload's adddownload starts it once the folder
+   ' dialog answers OK.
+   Private Shared Function StartNewDownload(url As String, folder As String) As newdownload
+      Return WindowThread.Run(
+         Function()
+            Dim d As New newdownload
+            d.iswebdownload = False
+            d.currenturi = New Uri(url)
+            d.openFolderDialog.SelectedPath = folder
+            Dim downloader = CType(GetType(newdownload).GetProperty("downloader", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), FileDownloader)
+            downloader.Files.Clear()
+            downloader.LocalDirectory = folder
+            downloader.Files.Add(New FileDownloader.FileInfo(url))
+            downloader.Start()
+            Return d
+         End Function)
+   End Function
+
    <Fact>
    Public Sub NewDownloadSavesAServedFileIntoTheChosenFolderAndRecordsIt()
       Using server As New LocalServer
@@ -87,25 +105,13 @@ Public Class DownloadTests
          Dim folder = LocalServer.NewFolder()
          Dim dataFolder = WindowThread.FreshDataFolder()
          Dim url = server.Prefix & name
-         Dim dl = WindowThread.Run(
-            Function()
-               Dim d As New newdownload
-               d.iswebdownload = False
-               d.currenturi = New Uri(url)
-               d.openFolderDialog.SelectedPath = folder
-               ' What adddownload does once the folder dialog answers OK.
-               Dim downloader = CType(GetType(newdownload).GetProperty("downloader", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d), FileDownloader)
-               downloader.Files.Clear()
-               downloader.LocalDirectory = folder
-               downloader.Files.Add(New FileDownloader.FileInfo(url))
-               downloader.Start()
-               Return d
-            End Function)
+         Dim dl = StartNewDownload(url, folder)
 
          Assert.True(WindowThread.WaitFor(Function() dl.status.Text.StartsWith("Done on")))
          Assert.Equal(Path.Combine(folder, name), dl.filepath)
          Assert.Equal(data, File.ReadAllBytes(dl.filepath))
          Assert.Contains(name & "²²" & url & "²²", File.ReadAllText(Path.Combine(dataFolder, "appdata.YDOWN")))
+
          WindowThread.Run(
             Sub()
                dl.Dispose()
@@ -117,53 +123,55 @@ Public Class DownloadTests
       End Using
    End Sub
 
-   ' A downloader made as newdownload makes it: on the UI thread, whose context takes its events.
-   Private Shared Function UiMade() As FileDownloader
-      SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
-      Return New FileDownloader(False)
-   End Function
-
    <Fact>
-   Public Sub StopCancelsAndLeavesNoPartialFile()
+   Public Sub CancelLeavesNoPartialFileAndNoActiveDownload()
       Using server As New LocalServer
          server.Slow = True
          server.Files("big.bin") = New Byte(2000000) {}
          Dim folder = LocalServer.NewFolder()
-         Dim downloader = WindowThread.Run(Function() UiMade())
-         Dim canceled = False, succeeded = False
-         AddHandler downloader.ProgressChanged,
-            Sub()
-               If downloader.CurrentFileProgress > 0 AndAlso Not canceled Then
-                  ' In newdownload's order: Stop, then ask for the files to be removed.
-                  downloader.Stop()
-                  downloader.DeleteCompletedFilesAfterCancel = True
-               End If
-            End Sub
-         AddHandler downloader.Canceled, Sub() canceled = True
-         AddHandler downloader.FileDownloadSucceeded, Sub() succeeded = True
-         downloader.LocalDirectory = folder
-         downloader.Files.Add(New FileDownloader.FileInfo(server.Prefix & "big.bin"))
-         WindowThread.Run(Sub() downloader.Start())
+         Dim dl = StartNewDownload(server.Prefix & "big.bin", folder)
+         Assert.True(WindowThread.WaitFor(Function() dl.status.Text.Contains("MB completed")))
+         Assert.True(RENRIVO.My.MyProject.Forms.downloadmanager.isdownloading)
+         WindowThread.Run(Sub() Dialogs.Answer({"Yes"}, Sub() dl.Cancel.PerformClick()))
 
-         Assert.True(WindowThread.WaitFor(Function() canceled))
-         Assert.False(succeeded)
+         Assert.True(WindowThread.WaitFor(Function() dl.status.Text.StartsWith("Download aborted")))
          Assert.Empty(Directory.GetFiles(folder))
+         ' The download manager closes without asking about it.
+         Assert.False(RENRIVO.My.MyProject.Forms.downloadmanager.isdownloading)
       End Using
    End Sub
 
-   <Fact>
-   Public Sub AnAddressThatFailsRaisesFileDownloadFailed()
-      Using server As New LocalServer
-         Dim downloader = WindowThread.Run(Function() UiMade())
-         Dim failure As Exception = Nothing
-         AddHandler downloader.FileDownloadFailed, Sub(sender, e) failure = e
-         downloader.LocalDirectory = LocalServer.NewFolder()
-         downloader.Files.Add(New FileDownloader.FileInfo(server.Prefix & "missing.bin"))
-         WindowThread.Run(Sub() downloader.Start())
+   ' Serves one request on this machine with a file of 400000 bytes, and resets the
+   ' connection after the first 200000.
+   Private Shared Function ServeBrokenTransfer() As String
+      Dim listener As New TcpListener(IPAddress.Loopback, 0)
+      listener.Start()
+      Dim t As New Thread(
+         Sub()
+            Dim client = listener.AcceptSocket()
+            client.Receive(New Byte(4095) {})
+            client.Send(Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Type: application/octet-stream" & vbCrLf & "Content-Length: 400000" & vbCrLf & vbCrLf))
+            For i = 1 To 25
+               client.Send(New Byte(7999) {})
+               Thread.Sleep(50)
+            Next
+            ' Closed with no linger time, without a shutdown first: the connection is reset.
+            client.LingerState = New LingerOption(True, 0)
+            client.Close()
+            listener.Stop()
+         End Sub)
+      t.IsBackground = True
+      t.Start()
+      Return "http://127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port & "/broken.bin"
+   End Function
 
-         Assert.True(WindowThread.WaitFor(Function() failure IsNot Nothing))
-         Assert.IsType(Of WebException)(failure)
-      End Using
+   <Fact>
+   Public Sub ATransferThatBreaksOffFailsAndIsNoLongerActive()
+      Dim dl = StartNewDownload(ServeBrokenTransfer(), LocalServer.NewFolder())
+      Assert.True(WindowThread.WaitFor(Function() dl.status.Text.Contains("MB completed")))
+
+      Assert.True(WindowThread.WaitFor(Function() dl.status.Text.StartsWith("Download failed: ")))
+      Assert.False(RENRIVO.My.MyProject.Forms.downloadmanager.isdownloading)
    End Sub
 
    <Fact>

@@ -197,6 +197,7 @@ Partial Public Class newdownload
     End Sub
 
     Private Sub downloader_Canceled(ByVal sender As Object, ByVal e As EventArgs) Handles downloader.Canceled
+        downloadmanager.isdownloading = False
         canceltaskperform()
 
     End Sub
@@ -212,6 +213,7 @@ Partial Public Class newdownload
     End Sub
 
     Private Sub downloader_FileDownloadFailed(ByVal sender As Object, ByVal e As Exception) Handles downloader.FileDownloadFailed
+        downloadmanager.isdownloading = False
         canceltaskperform()
         status.Text = "Download failed: " & e.Message
     End Sub
