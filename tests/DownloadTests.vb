@@ -112,11 +112,21 @@ Public Class DownloadTests
          Assert.Equal(data, File.ReadAllBytes(dl.filepath))
          Assert.Contains(name & "²²" & url & "²²", File.ReadAllText(Path.Combine(dataFolder, "appdata.YDOWN")))
 
+         ' Three new downloads by address from one host each get their panel at once: the
+         ' response stp reads for a redirect does not keep a connection to the host.
+         Dim dm = RENRIVO.My.MyProject.Forms.downloadmanager
+         Dim watch = Diagnostics.Stopwatch.StartNew()
+         WindowThread.Run(Sub() Dialogs.Answer({}, Sub()
+                                                      For i = 1 To 3
+                                                         RENRIVO.My.MyProject.Forms.stp.adddownload(url)
+                                                      Next
+                                                   End Sub))
+         Assert.Equal(3, dm.Panel2.Controls.OfType(Of newdownload)().Count())
+         Assert.True(watch.Elapsed.TotalSeconds < 30)
          WindowThread.Run(
             Sub()
                dl.Dispose()
                ' As the download manager's FormClosing does: its tray icon (showing the balloon) goes.
-               Dim dm = RENRIVO.My.MyProject.Forms.downloadmanager
                dm.NotifyIcon1.Dispose()
                dm.Dispose()
             End Sub)

@@ -41,6 +41,7 @@ Public Class stp
                        HttpStatusCode.SeeOther
                     newUri = resp.Headers(HttpResponseHeader.Location)
             End Select
+            resp.Close()
             If Not newUri Is Nothing Then
                 Dim mydl As New newdownload
                 mydl.iswebdownload = False
